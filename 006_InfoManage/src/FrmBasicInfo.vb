@@ -1,0 +1,151 @@
+Public Class FrmBasicInfo
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Avatar number being browsed. 0 means not browsed yet, so Up and Down start from the stored
+    ''' number and Update leaves the stored number unchanged.
+    ''' </summary>
+    Dim i As Integer = 0
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub FrmBasicInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        OpenDatabase()
+        ' The caller must fill TxtName before the form loads. Single quotes are doubled so a name
+        ' containing an apostrophe stays inside the SQL literal.
+        InfoSQL = "select * from PlayerInfo where (球员姓名= '" & TxtName.Text.Replace("'", "''") & " ')"
+        InfoRec = InfoDb.OpenRecordset(InfoSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
+        ' Fields are read by position: 1 sex, 3 avatar number, 4 team, 5 mobile, 6 phone, 7
+        ' traits. Any sex value other than 男 shows as female.
+        If InfoRec.Fields(1).Value.ToString = "男" Then
+            RbtMale.Checked = True
+        Else
+            RbtFemale.Checked = True
+        End If
+        RbtFemale.Enabled = False
+        RbtMale.Enabled = False
+        TxtName.Enabled = False
+        TxtTeam.Enabled = False
+        TxtPhone.Enabled = False
+        TxtCell.Enabled = False
+        TxtSpecial.Enabled = False
+
+        TxtTeam.Text = InfoRec.Fields(4).Value.ToString
+        TxtCell.Text = InfoRec.Fields(5).Value.ToString
+        TxtPhone.Text = InfoRec.Fields(6).Value.ToString
+        TxtSpecial.Text = InfoRec.Fields(7).Value.ToString
+        ImagPath = Application.StartupPath & "\face\" & InfoRec.Fields(3).Value.ToString & ".bmp"
+        Dim flowerimg As Bitmap
+        flowerimg = Bitmap.FromFile(ImagPath)
+        PbFace.Image = flowerimg
+        Me.Text = "这是" & TxtName.Text & "的信息"
+    End Sub
+
+    Private Sub BtEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtEdit.Click
+        BtUpdate.Enabled = True
+        RbtFemale.Enabled = True
+        RbtMale.Enabled = True
+        ' The name stays locked because Update finds the row again by it.
+        TxtName.Enabled = False
+        TxtSpecial.Enabled = True
+        TxtPhone.Enabled = True
+        TxtCell.Enabled = True
+        TxtTeam.Enabled = True
+        BtUp.Enabled = True
+        BtDown.Enabled = True
+    End Sub
+
+    Private Sub BtDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDelete.Click
+
+        ' Style 1 gives OK and Cancel, and 1 is the OK result. The form is disposed either way.
+        If MsgBox("确定删除信息吗?", 1, "信息框") = 1 Then
+            InfoRec.Delete()
+            Updateflag = True
+        End If
+        Me.Dispose()
+    End Sub
+
+    Private Sub BtUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtUpdate.Click
+        InfoSQL = "select * from PlayerInfo where (球员姓名= '" & TxtName.Text.Replace("'", "''") & " ')"
+        InfoRec = InfoDb.OpenRecordset(InfoSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
+        InfoRec.Edit()
+        If RbtMale.Checked = True Then
+            InfoRec.Fields(1).Value = "男"
+        Else
+            InfoRec.Fields(1).Value = "女"
+        End If
+        If i <> 0 Then
+            InfoRec.Fields(3).Value = i.ToString
+        End If
+        InfoRec.Fields(7).Value = TxtSpecial.Text
+        InfoRec.Fields(6).Value = TxtPhone.Text
+        InfoRec.Fields(5).Value = TxtCell.Text
+        InfoRec.Fields(4).Value = TxtTeam.Text
+        InfoRec.Update()
+
+
+        RbtFemale.Enabled = False
+        RbtMale.Enabled = False
+        TxtName.Enabled = False
+        TxtSpecial.Enabled = False
+        TxtPhone.Enabled = False
+        TxtCell.Enabled = False
+        TxtTeam.Enabled = False
+        BtUp.Enabled = False
+        BtDown.Enabled = False
+        Updateflag = True
+        BtUpdate.Enabled = False
+    End Sub
+
+    Private Sub BtClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtClose.Click
+        Me.Dispose()
+    End Sub
+
+    Private Sub BtUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtUp.Click
+        If i = 0 Then
+            ' Avatars are face\1.bmp to face\13.bmp. For example, a stored 5 shows 6.bmp on the
+            ' first Up click.
+            i = Int(InfoRec.Fields(3).Value)
+        End If
+        i = i + 1
+
+        If i > 13 Then
+            BtUp.Enabled = False
+
+        Else
+
+            BtDown.Enabled = True
+            ImagPath = Application.StartupPath & "\face\" & i.ToString & ".bmp"
+            Dim flowerimg As Bitmap
+            flowerimg = Bitmap.FromFile(ImagPath)
+            PbFace.Image = flowerimg
+        End If
+
+
+    End Sub
+
+    Private Sub BtDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDown.Click
+        If i = 0 Then
+            i = Int(InfoRec.Fields(3).Value)
+        End If
+        i = i - 1
+        If i < 1 Then
+
+            BtDown.Enabled = False
+        Else
+
+            BtUp.Enabled = True
+
+            ImagPath = Application.StartupPath & "\face\" & i.ToString & ".bmp"
+            Dim flowerimg As Bitmap
+            flowerimg = Bitmap.FromFile(ImagPath)
+            PbFace.Image = flowerimg
+
+        End If
+
+    End Sub
+End Class
