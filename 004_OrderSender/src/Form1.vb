@@ -32,7 +32,7 @@ Partial Public Class Form1
         Get
             ' The folder must already exist; each save replaces this one file, keeping only the
             ' latest order.
-            Return "C:\Order\Order.xml"
+            Return "/Order/Order.xml"
         End Get
     End Property
 
