@@ -25,7 +25,6 @@ Module modMinorParsing
                 ExtractToken()
                 If OutputString = "+" Or OutputString = "-" Or OutputString = "*" Or OutputString = "/" Or OutputString = "EOS" Or OutputString = ")" Or OutputString = "=" Then
                     PostToken = X
-                    ExtractToken()
                 Else
                     Select Case OutputString
                         ' A repeated factorial such as 3!! is rejected.
