@@ -149,13 +149,14 @@ Public Class FrmModifyClassInfo
     End Sub
 
     ''' <summary>
-    ''' Fill adds into the existing table in ds rather than replacing it, and resets rownumber to 0
+    ''' The table in ds is emptied and filled anew, and rownumber is reset to 0
     ''' with myrow on the first row. Errors are only shown in a message, so callers carry on
     ''' afterwards.
     ''' </summary>
     Function ExecuteSQL(ByVal SQL As String, ByVal table As String)
         Try
             ADOcmd = New OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
+            ds.Clear()
             ADOcmd.Fill(ds, table)
             mytable = ds.Tables(0)
             rownumber = 0

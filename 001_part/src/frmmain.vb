@@ -42,6 +42,11 @@ Public Class FrmMain
         frmAddResult.Show()
     End Sub
 
+    Private Sub MenuModifyResultInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuModifyResultInfo.Click
+        Dim frmModifyResultInfo As New FrmModifyResultInfo()
+        frmModifyResultInfo.Show()
+    End Sub
+
     Private Sub MenuAddUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuAddUser.Click
         '-----------------------------------------------------
         'FileName   ：MenuAddUser_Click()

@@ -1,0 +1,201 @@
+Imports System.IO
+Imports Mono.Data.Sqlite
+Imports 学生信息管理系统
+
+Public Class PartTests
+
+    ' Each test starts from /student.mdb made afresh from the schema that ships with the part.
+    Public Sub New()
+        File.Delete("/student.mdb")
+        Using connection As New SqliteConnection("Data Source=/student.mdb")
+            connection.Open()
+            Using command As New SqliteCommand(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "student.sql")), connection)
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Query(ByVal sql As String) As String
+        Using connection As New SqliteConnection("Data Source=/student.mdb")
+            connection.Open()
+            Using command As New SqliteCommand(sql, connection)
+                Return Convert.ToString(command.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    ' Clicks the button, answers OK to each message box it opens, and returns their texts.
+    Private Shared Function Click(ByVal button As Button) As String()
+        Dim texts As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If f.Modal Then
+                                           texts.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                                           f.DialogResult = DialogResult.OK
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        button.PerformClick()
+        timer.Stop()
+        Return texts.ToArray()
+    End Function
+
+    <Fact>
+    Public Sub MainWindowMenusOpenTheirScreensAndArrangeWindows()
+        Using main As New FrmMain
+            main.Show()
+            Assert.Equal("学生成绩信息管理系统", main.Text)
+            Dim screens As New Dictionary(Of MenuItem, Type) From {
+                {main.MenuAddUser, GetType(FrmAddUser)}, {main.MenuModifyUserPassword, GetType(FrmModifyUserPassword)},
+                {main.MenuAddClassno, GetType(FrmAddClassInfo)}, {main.MenuModifyClassno, GetType(FrmModifyClassInfo)},
+                {main.MenuAddResultInfo, GetType(FrmAddResult)}, {main.MenuModifyResultInfo, GetType(FrmModifyResultInfo)},
+                {main.MenuSearchResultInfo, GetType(FrmInquireResult)}}
+            For Each screen In screens
+                screen.Key.PerformClick()
+                Dim opened As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                Assert.IsType(screen.Value, opened)
+                opened.Dispose()
+            Next
+            For Each item In {main.MenuCascade, main.MenuHorizontal, main.MenuVertical, main.MenuIcon}
+                item.PerformClick()
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddUserSavesANewAdministratorAndRefusesAnEmptyOrTakenName()
+        For Each entry In {({"u1", "添加管理员成功！"}), ({"  ", "请输入用户名！"}), ({"u1", "该用户已存在！"})}
+            Using form As New FrmAddUser
+                form.Show()
+                form.TxtUserName.Text = entry(0)
+                form.TxtUserPassword.Text = "p1"
+                Assert.Equal({entry(1)}, Click(form.BtOK))
+            End Using
+        Next
+        Assert.Equal("p1", Query("SELECT 密码 FROM userID WHERE 用户名 = 'u1'"))
+        Assert.Equal("2", Query("SELECT COUNT(*) FROM userID"))
+    End Sub
+
+    <Fact>
+    Public Sub ModifyPasswordNeedsAKnownUserAndTheOldPassword()
+        For Each entry In {({"nobody", "admin", "没有该用户"}), ({"admin", "wrong", Nothing}), ({"admin", "admin", "密码修改成功！"})}
+            Using form As New FrmModifyUserPassword
+                form.Show()
+                form.TxtUserName.Text = entry(0)
+                form.TxtUserPassword.Text = entry(1)
+                form.TxtNewPassword.Text = "secret"
+                Assert.Equal(entry(2), Click(form.Button2).LastOrDefault())
+            End Using
+        Next
+        Assert.Equal("secret", Query("SELECT 密码 FROM userID WHERE 用户名 = 'admin'"))
+    End Sub
+
+    <Fact>
+    Public Sub AddClassSavesItOnceAndRefusesARepeatedClassNumber()
+        For Each message In {"添加班级信息成功！", "学号重复，请重新输入！"}
+            Using form As New FrmAddClassInfo
+                form.Show()
+                form.TxtClassno.Text = "301"
+                form.ComboGrade.Text = "初三"
+                form.TxtInspector.Text = "孙老师"
+                form.TxtClassroom.Text = "303"
+                Assert.Equal({message}, Click(form.BtOK))
+            End Using
+        Next
+        Assert.Equal("初三|孙老师|303", Query("SELECT 年级 || '|' || 班主任 || '|' || 教室 FROM Class_Info WHERE 班号 = '301'"))
+    End Sub
+
+    <Fact>
+    Public Sub ModifyClassBrowsesUpdatesWithItsChecksAndDeletes()
+        Using form As New FrmModifyClassInfo
+            form.Show()
+            Assert.Equal("101", form.TxtClassno.Text)
+            form.BtNext.PerformClick()
+            form.BtNext.PerformClick()
+            Assert.Equal("201", form.TxtClassno.Text)
+            Assert.False(form.BtNext.Enabled)
+            form.BtPrev.PerformClick()
+            Assert.Equal("101", form.TxtClassno.Text)
+            form.BtLast.PerformClick()
+            Assert.Equal("钱老师", form.TxtInspector.Text)
+            form.BtFirst.PerformClick()
+            form.BtModify.PerformClick()
+            Assert.True(form.TxtInspector.Enabled)
+            form.BtCancel.PerformClick()
+            Assert.False(form.TxtInspector.Enabled)
+            form.BtModify.PerformClick()
+            form.TxtInspector.Text = " "
+            Assert.Equal({"请选择班号！"}, Click(form.BtUpdate))
+            form.TxtInspector.Text = "周老师"
+            form.TxtClassroom.Text = "abc"
+            Assert.Equal({"请输入数字！"}, Click(form.BtUpdate))
+            form.TxtClassroom.Text = "305"
+            Assert.Equal({"修改班级信息成功！"}, Click(form.BtUpdate))
+            Assert.Equal(2, form.mytable.Rows.Count)
+            Assert.Equal("周老师|305", Query("SELECT 班主任 || '|' || 教室 FROM Class_Info WHERE 班号 = '101'"))
+            form.BtNext.PerformClick()
+            Assert.Equal("201", form.TxtClassno.Text)
+            Assert.Equal({"确定要删除改记录吗？"}, Click(form.BtDelete))
+            Assert.Equal("101", Query("SELECT group_concat(班号) FROM Class_Info"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddResultSavesAValidResultAndRefusesABadScoreOrDate()
+        For Each entry In {({"2024-03-01", "abc", "请输入分数"}), ({"not a date", "88", "考试日期！"}), ({"2024-03-01", "88", "添加成绩信息成功！"})}
+            Using form As New FrmAddResult
+                form.Show()
+                form.TxtDate.Text = entry(0)
+                form.TxtSID.Text = "1002"
+                form.TxtCourseno.Text = "2"
+                form.TxtResult.Text = entry(1)
+                Assert.Equal({entry(2)}, Click(form.BtOK))
+            End Using
+        Next
+        Assert.Equal("1002|2|88.0|2024-03-01 00:00:00", Query("SELECT 学号 || '|' || 课程编号 || '|' || 分数 || '|' || 考试时间 FROM result_Info WHERE 编号 = 5"))
+        Assert.Equal("5", Query("SELECT COUNT(*) FROM result_Info"))
+    End Sub
+
+    <Fact>
+    Public Sub ModifyResultBrowsesUpdatesWithItsChecksAndDeletes()
+        Using form As New FrmModifyResultInfo
+            form.Show()
+            Assert.Equal("85", form.Txtresult.Text)
+            form.BtNext.PerformClick()
+            Assert.Equal("92.5", form.Txtresult.Text)
+            form.BtModify.PerformClick()
+            form.Txtresult.Text = "abc"
+            Assert.Equal({"请输入分数"}, Click(form.BtUpdate))
+            form.Txtresult.Text = "95"
+            form.Txtdate.Text = "2024-02-30"
+            Assert.Equal({"考试日期！"}, Click(form.BtUpdate))
+            form.Txtdate.Text = "2024-02-01"
+            Assert.Equal({"修改课程信息成功！"}, Click(form.BtUpdate))
+            Assert.Equal("95.0|2024-02-01 00:00:00", Query("SELECT 分数 || '|' || 考试时间 FROM result_Info WHERE 编号 = 2"))
+            form.BtLast.PerformClick()
+            Assert.Equal("1003", form.TxtSID.Text)
+            Assert.Equal({"确定要删除改记录吗？"}, Click(form.BtDelete))
+            Assert.Equal("0", Query("SELECT COUNT(*) FROM result_Info WHERE 学号 = 1003"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InquireResultJoinsTheStudentsNameForAStudentNumber()
+        Using form As New FrmInquireResult
+            form.Show()
+            form.TxtSearchValue.Text = "1001"
+            Assert.Empty(Click(form.BtInquire))
+            Dim results As DataView = form.DgstInfo.DataSource
+            Assert.Equal(2, results.Count)
+            Assert.Equal("张三", results(0)("姓名"))
+            Assert.Equal(92.5, results(1)("分数"))
+            form.TxtSearchValue.Text = "9999"
+            Assert.Single(Click(form.BtInquire))
+            Assert.Equal(0, CType(form.DgstInfo.DataSource, DataView).Count)
+        End Using
+    End Sub
+
+End Class
