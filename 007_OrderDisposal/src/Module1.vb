@@ -36,7 +36,7 @@ Module Module1
 End Module
 
    Public Class OrderDisposal
-       Public Const WatchFolder As String = "C:\Order"
+       Public Const WatchFolder As String = "/Order"
 
        Private watcher As FileSystemWatcher
 
@@ -82,7 +82,7 @@ End Module
        Public Function SendEmail() As Object
            ' Every change to any .xml file mails the address in Order.xml, not the address in the
            ' changed file.
-           Dim userEmail As String = GetEmailAddress("c:\Order\Order.xml")
+           Dim userEmail As String = GetEmailAddress("/Order/Order.xml")
 
            Try
                Web.Mail.SmtpMail.Send("orders@shop.example", userEmail, "你的订单已经收到", "订单已经收到")
@@ -123,7 +123,7 @@ End Module
        End Sub
 
        Public Sub SavetoDatabase()
-           Dim newOrder As Order = CType(ReadOrder("C:\Order\Order.xml", GetType(Order)), Order)
+           Dim newOrder As Order = CType(ReadOrder("/Order/Order.xml", GetType(Order)), Order)
 
            Dim ds As DataSet = New DataSet()
 
