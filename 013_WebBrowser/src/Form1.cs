@@ -760,7 +760,7 @@ namespace WebBrowser
             // 
             // HelpProvider1
             // 
-            this.HelpProvider1.HelpNamespace = "E:\\VB.Net\\VB代码\\WebBrowser\\WebBrowser\\bin\\WebBrowserhelp.chm";
+            this.HelpProvider1.HelpNamespace = "/VB.Net/VB代码/WebBrowser/WebBrowser/bin/WebBrowserhelp.chm";
             // 
             // Form1
             // 
@@ -959,6 +959,9 @@ namespace WebBrowser
         {
             // URLstr keeps the last address sent with the Go button. It is assigned only here.
             URLstr = ComboBox1.Text;
+            // The address joins the box's list, from which it can be chosen again.
+            if (!ComboBox1.Items.Contains(URLstr))
+                ComboBox1.Items.Add(URLstr);
             object missing = Type.Missing;
             // Type.Missing fills the optional COM arguments (flags, target frame, post data,
             // headers), so the control uses its defaults for each.
