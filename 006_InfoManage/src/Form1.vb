@@ -15,12 +15,13 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         OpenDatabase()
-        ' The form starts collapsed, and Timer1 unrolls it when the cursor comes near.
-        Me.Height = 0
+        ' The form starts collapsed, and Timer1 unrolls it when the cursor comes near. Collapsed keeps one
+        ' pixel of client area: under Mono a form set to height 0 paints its list with no room and fails.
+        Me.ClientSize = New Size(Me.ClientSize.Width, 1)
         Dim i As Integer = 0
         While InfoRec.EOF = False
             Dim imagfile As String
-            imagfile = Application.StartupPath & "\face\" & InfoRec.Fields(3).Value.ToString & ".bmp"
+            imagfile = Application.StartupPath & "/face/" & InfoRec.Fields(3).Value.ToString & ".bmp"
             Dim bmp As Bitmap = CType(Image.FromFile(imagfile), Bitmap)
             ' The image's index in ImageList1 equals i, the item's position, so images and items
             ' must be added in the same order.
@@ -35,7 +36,15 @@ Public Class Form1
     End Sub
 
 
+    ' Mono's ListView activates an item on a right click too, the click that opens the context menu.
+    Private rightClick As Boolean
+
+    Private Sub LvInfo_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles LvInfo.MouseDown
+        rightClick = (e.Button = MouseButtons.Right)
+    End Sub
+
     Private Sub LvInfo_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles LvInfo.ItemActivate
+        If rightClick Then Exit Sub
         Dim bas As New FrmBasicInfo
         bas.TxtName.Text = LvInfo.SelectedItems(0).Text
         bas.Show()
@@ -57,7 +66,7 @@ Public Class Form1
         ElseIf CurrentX >= 0 And CurrentX <= Me.Width And CurrentY <= Me.Height And CurrentY >= 0 Then
             Me.Height = 400
         Else
-            Me.Height = 0
+            Me.ClientSize = New Size(Me.ClientSize.Width, 1)
         End If
 
         ' Updateflag is set after a delete. The list is then rebuilt on the next tick.
@@ -70,7 +79,7 @@ Public Class Form1
             InfoRec = InfoDb.OpenRecordset(InfoSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
             LvInfo.View = View.List
             While InfoRec.EOF = False
-                ImagPath = Application.StartupPath & "\face\" & InfoRec.Fields(3).Value.ToString & ".bmp"
+                ImagPath = Application.StartupPath & "/face/" & InfoRec.Fields(3).Value.ToString & ".bmp"
                 Dim bmp As Bitmap = CType(Image.FromFile(ImagPath), Bitmap)
                 ImageList1.Images.Add(bmp)
                 lvitem = New ListViewItem(InfoRec.Fields(0).Value.ToString, i)

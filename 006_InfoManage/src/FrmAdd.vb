@@ -60,7 +60,7 @@ Public Class FrmAdd
             Me.i = 85
         Else
             Me.BtDown.Enabled = True
-            ImagPath = Application.StartupPath & "\face\" & Me.i.ToString & ".bmp"
+            ImagPath = Application.StartupPath & "/face/" & Me.i.ToString & ".bmp"
             Dim bitMap As Bitmap = CType(System.Drawing.Image.FromFile(ImagPath), Bitmap)
             Me.PbFace.Image = bitMap
         End If
@@ -73,7 +73,7 @@ Public Class FrmAdd
             Me.i = 1
         Else
             Me.BtUp.Enabled = True
-            ImagPath = Application.StartupPath & "\face\" & Me.i.ToString & ".bmp"
+            ImagPath = Application.StartupPath & "/face/" & Me.i.ToString & ".bmp"
             Dim bitMap As Bitmap = CType(System.Drawing.Image.FromFile(ImagPath), Bitmap)
             Me.PbFace.Image = bitMap
         End If

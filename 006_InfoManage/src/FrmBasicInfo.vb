@@ -38,7 +38,7 @@ Public Class FrmBasicInfo
         TxtCell.Text = InfoRec.Fields(5).Value.ToString
         TxtPhone.Text = InfoRec.Fields(6).Value.ToString
         TxtSpecial.Text = InfoRec.Fields(7).Value.ToString
-        ImagPath = Application.StartupPath & "\face\" & InfoRec.Fields(3).Value.ToString & ".bmp"
+        ImagPath = Application.StartupPath & "/face/" & InfoRec.Fields(3).Value.ToString & ".bmp"
         Dim flowerimg As Bitmap
         flowerimg = Bitmap.FromFile(ImagPath)
         PbFace.Image = flowerimg
@@ -115,11 +115,12 @@ Public Class FrmBasicInfo
 
         If i > 13 Then
             BtUp.Enabled = False
+            i = 13
 
         Else
 
             BtDown.Enabled = True
-            ImagPath = Application.StartupPath & "\face\" & i.ToString & ".bmp"
+            ImagPath = Application.StartupPath & "/face/" & i.ToString & ".bmp"
             Dim flowerimg As Bitmap
             flowerimg = Bitmap.FromFile(ImagPath)
             PbFace.Image = flowerimg
@@ -136,11 +137,12 @@ Public Class FrmBasicInfo
         If i < 1 Then
 
             BtDown.Enabled = False
+            i = 1
         Else
 
             BtUp.Enabled = True
 
-            ImagPath = Application.StartupPath & "\face\" & i.ToString & ".bmp"
+            ImagPath = Application.StartupPath & "/face/" & i.ToString & ".bmp"
             Dim flowerimg As Bitmap
             flowerimg = Bitmap.FromFile(ImagPath)
             PbFace.Image = flowerimg
