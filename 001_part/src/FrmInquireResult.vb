@@ -16,6 +16,8 @@ Public Class FrmInquireResult
         InitializeComponent()
 
         '在 InitializeComponent() 调用之后添加任何初始化
+        ' Mono's DataGrid throws when it loses the focus while it has no data source.
+        DgstInfo.DataSource = ds
     End Sub
 
     Private Sub BtExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtExit.Click

@@ -186,6 +186,8 @@ Public Class PartTests
     Public Sub InquireResultJoinsTheStudentsNameForAStudentNumber()
         Using form As New FrmInquireResult
             form.Show()
+            form.DgstInfo.Focus()
+            form.TxtSearchValue.Focus()
             form.TxtSearchValue.Text = "1001"
             Assert.Empty(Click(form.BtInquire))
             Dim results As DataView = form.DgstInfo.DataSource
