@@ -7,6 +7,11 @@ Public Class FrmBasicInfo
     ''' </summary>
     Dim i As Integer = 0
 
+    ''' <summary>
+    ''' This player's record set. InfoRec is shared: another form or the list's rebuild replaces it.
+    ''' </summary>
+    Dim rec As DAO.Recordset
+
     Public Sub New()
         MyBase.New()
         InitializeComponent()
@@ -19,6 +24,7 @@ Public Class FrmBasicInfo
         ' containing an apostrophe stays inside the SQL literal.
         InfoSQL = "select * from PlayerInfo where (球员姓名= '" & TxtName.Text.Replace("'", "''") & " ')"
         InfoRec = InfoDb.OpenRecordset(InfoSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
+        rec = InfoRec
         ' Fields are read by position: 1 sex, 3 avatar number, 4 team, 5 mobile, 6 phone, 7
         ' traits. Any sex value other than 男 shows as female.
         If InfoRec.Fields(1).Value.ToString = "男" Then
@@ -63,7 +69,7 @@ Public Class FrmBasicInfo
 
         ' Style 1 gives OK and Cancel, and 1 is the OK result. The form is disposed either way.
         If MsgBox("确定删除信息吗?", 1, "信息框") = 1 Then
-            InfoRec.Delete()
+            rec.Delete()
             Updateflag = True
         End If
         Me.Dispose()
@@ -109,7 +115,7 @@ Public Class FrmBasicInfo
         If i = 0 Then
             ' Avatars are face\1.bmp to face\13.bmp. For example, a stored 5 shows 6.bmp on the
             ' first Up click.
-            i = Int(InfoRec.Fields(3).Value)
+            i = Int(rec.Fields(3).Value)
         End If
         i = i + 1
 
@@ -131,7 +137,7 @@ Public Class FrmBasicInfo
 
     Private Sub BtDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDown.Click
         If i = 0 Then
-            i = Int(InfoRec.Fields(3).Value)
+            i = Int(rec.Fields(3).Value)
         End If
         i = i - 1
         If i < 1 Then

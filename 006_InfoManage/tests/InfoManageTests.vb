@@ -66,6 +66,7 @@ Public Class InfoManageTests
     End Function
 
     Private Shared Function Activate(ByVal form As Form1, ByVal index As Integer) As FrmBasicInfo
+        form.LvInfo.SelectedItems.Clear()
         form.LvInfo.Items(index).Selected = True
         GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.LvInfo, {EventArgs.Empty})
         Return Application.OpenForms.OfType(Of FrmBasicInfo)().Last()
@@ -259,7 +260,7 @@ Public Class InfoManageTests
     End Sub
 
     <Fact>
-    Public Sub DeletingFromTheDetailsAsksFirst()
+    Public Sub DeletingFromTheDetailsAsksFirstAndDeletesThatPlayerAfterOthersAreOpened()
         Using form As New Form1
             form.Show()
             Dim details = Activate(form, 0)
@@ -267,8 +268,14 @@ Public Class InfoManageTests
             Assert.True(details.IsDisposed)
             Assert.NotNull(Player("张伟"))
             details = Activate(form, 0)
-            Assert.Equal("确定删除信息吗?", Answer(AddressOf details.BtDelete.PerformClick, DialogResult.OK))
+            details.BtEdit.PerformClick()
+            details.BtUpdate.PerformClick()
+            Pump()
+            Using other = Activate(form, 1)
+                Assert.Equal("确定删除信息吗?", Answer(AddressOf details.BtDelete.PerformClick, DialogResult.OK))
+            End Using
             Assert.Null(Player("张伟"))
+            Assert.NotNull(Player("李强"))
             Pump()
             Assert.Equal({"李强", "王芳"}, Listed(form))
         End Using
