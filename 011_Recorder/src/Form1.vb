@@ -278,11 +278,12 @@ Partial Public Class Form1
         Me.Text = m_File
         AxMediaPlayer1.FileName = m_File
         AxMediaPlayer1.DisplayMode = MediaPlayer.MPDisplayModeConstants.mpTime
-        ' If Play throws, the handler exits before the segment, track bar and timer are set up for
-        ' this file.
+        ' If Play throws, the handler stops the timer of a file opened before and exits before the
+        ' segment, track bar and timer are set up for this file.
         Try
             AxMediaPlayer1.Play()
         Catch
+            Timer1.Enabled = False
             MsgBox("对不起，不能播放此格式语音文件", , "PC复读机")
             Exit Sub
         End Try
@@ -380,13 +381,13 @@ Partial Public Class Form1
             e.Cancel = False
         End If
     End Sub
-    Private Sub RbtRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RbtRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RbtRight.Click
         AxMediaPlayer1.Balance = 1
     End Sub
-    Private Sub RbtLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RbtLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RbtLeft.Click
         AxMediaPlayer1.Balance = -1
     End Sub
-    Private Sub RbtBalance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RbtBalance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RbtBalance.Click
         AxMediaPlayer1.Balance = 0
     End Sub
 
