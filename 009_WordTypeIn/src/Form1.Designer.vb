@@ -325,7 +325,7 @@ Partial Public Class Form1
         'ToolBarButton3
         '
         Me.ToolBarButton3.ImageIndex = 2
-        Me.ToolBarButton3.Text = "暂停"
+        Me.ToolBarButton3.Text = "暂停(&P)"
         '
         'ToolBarButton4
         '
