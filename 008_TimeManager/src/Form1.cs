@@ -797,13 +797,10 @@ namespace TimeManager
             set
             {
                 if (_NumericUpDown2 != null)
-                {
-                }
-
+                    _NumericUpDown2.Click -= NumericUpDown2_Click;
                 _NumericUpDown2 = value;
                 if (_NumericUpDown2 != null)
-                {
-                }
+                    _NumericUpDown2.Click += NumericUpDown2_Click;
             }
         }
         private System.Windows.Forms.NumericUpDown _NumericUpDown2;
@@ -818,13 +815,10 @@ namespace TimeManager
             set
             {
                 if (_NumericUpDown1 != null)
-                {
-                }
-
+                    _NumericUpDown1.Click -= NumericUpDown1_Click;
                 _NumericUpDown1 = value;
                 if (_NumericUpDown1 != null)
-                {
-                }
+                    _NumericUpDown1.Click += NumericUpDown1_Click;
             }
         }
         private System.Windows.Forms.NumericUpDown _NumericUpDown1;
@@ -2147,7 +2141,7 @@ namespace TimeManager
             // Digit images are read as "<n>.bmp" from the application folder. If a file is
             // missing, Image.FromFile throws FileNotFoundException on this tick.
             DigitalFileName1 = i.ToString() + ".bmp";
-            a = (Bitmap)Image.FromFile(Application.StartupPath + "\\" + DigitalFileName1);
+            a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName1);
             // PictureBox1 is the rightmost box (x = 194), so i drives the fastest digit.
             PictureBox1.Image = a;
             i += 1;
@@ -2158,14 +2152,14 @@ namespace TimeManager
                 // j starts at 1 and is shown before it is incremented, so the first carry displays
                 // 1.bmp.
                 DigitalFileName2 = j.ToString() + ".bmp";
-                a = (Bitmap)Image.FromFile(Application.StartupPath + "\\" + DigitalFileName2);
+                a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName2);
                 PictureBox5.Image = a;
                 j += 1;
                 if (j == 10)
                 {
                     // The third digit sits in PictureBox3 (x = 56) and carries when j reaches 10.
                     DigitalFileName3 = k.ToString() + ".bmp";
-                    a = (Bitmap)Image.FromFile(Application.StartupPath + "\\" + DigitalFileName3);
+                    a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName3);
                     PictureBox3.Image = a;
                     k += 1;
                     if (k == 10)
@@ -2174,7 +2168,7 @@ namespace TimeManager
                         // PictureBox4 (x = 10), shows the new value.
                         l += 1;
                         DigitalFileName4 = l.ToString() + ".bmp";
-                        a = (Bitmap)Image.FromFile(Application.StartupPath + "\\" + DigitalFileName4);
+                        a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName4);
                         PictureBox4.Image = a;
                         if (l == 10)
                             l = 0;
@@ -2195,7 +2189,7 @@ namespace TimeManager
             // One bitmap instance is shared by all four boxes. PictureBox2 is not touched here or
             // in Timer3_Tick.
             DigitalFileName1 = "0.bmp";
-            a = (Bitmap)Image.FromFile(Application.StartupPath + "\\" + DigitalFileName1);
+            a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName1);
             PictureBox1.Image = a;
             PictureBox3.Image = a;
             PictureBox4.Image = a;

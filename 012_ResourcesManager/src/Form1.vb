@@ -28,6 +28,7 @@ Public Class Form1
     Dim MyDriver As String() = Nothing
     Dim i As Integer
     Dim myNode As TreeNode
+    Private Declare Function WinExec Lib "kernel32" (ByVal lpCmdLine As String, ByVal nCmdShow As Integer) As Integer
 #End Region
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -248,7 +249,7 @@ Public Class Form1
                     mySouce = CType("notepad """ + CType(litem.Tag, String) + """", String)
                     WinExec(mySouce, 1)
                 Case "doc"
-                    mySouce = CType("C:\Program Files\Microsoft Office\Office\winword """ + CType(litem.Tag, String) + """", String)
+                    mySouce = CType("/Program Files/Microsoft Office/Office/winword """ + CType(litem.Tag, String) + """", String)
                     WinExec(mySouce, 1)
                 Case Else
                     MsgBox("文件类型不对")

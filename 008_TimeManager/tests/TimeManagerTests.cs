@@ -1,0 +1,186 @@
+using System;
+using System.Drawing;
+using System.IO;
+using System.Reflection;
+using System.Windows.Forms;
+using TimeManager;
+using Xunit;
+
+public class TimeManagerTests
+{
+    // Raises a control's event the way Windows Forms does, through its protected On... method.
+    private static void Raise(object control, string method, EventArgs e)
+    {
+        Type type = control.GetType();
+        while (type.GetMethod(method, BindingFlags.NonPublic | BindingFlags.Instance, null, new[] { e.GetType() }, null) == null)
+            type = type.BaseType;
+        type.GetMethod(method, BindingFlags.NonPublic | BindingFlags.Instance, null, new[] { e.GetType() }, null).Invoke(control, new object[] { e });
+    }
+
+    // Closes the message box the form opens and keeps its text.
+    private static string ClickAndCloseMessage(Button button)
+    {
+        string text = null;
+        var timer = new Timer { Interval = 200 };
+        timer.Tick += (s, e) =>
+        {
+            foreach (Form f in Application.OpenForms)
+                if (f.Modal)
+                {
+                    text = (string)f.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(f);
+                    f.Close();
+                    timer.Stop();
+                    break;
+                }
+        };
+        timer.Start();
+        button.PerformClick();
+        return text;
+    }
+
+    // Arms the alarm for this minute with the chosen kind of date, lets Timer2 tick, and returns what the agent said.
+    private static string AlarmNow(Action<Form1> chooseDate)
+    {
+        if (DateTime.Now.Second >= 58)
+            System.Threading.Thread.Sleep(3000);
+        var said = new StringWriter();
+        TextWriter stdout = Console.Out;
+        Console.SetOut(said);
+        try
+        {
+            using (var form = new Form1())
+            {
+                form.Show();
+                form.TabControl1.SelectedTab = form.TabPage2;
+                chooseDate(form);
+                form.NumericUpDown1.Value = DateTime.Now.Hour;
+                form.NumericUpDown2.Value = DateTime.Now.Minute;
+                form.ComboAlarmTxt.Text = "wake up, it is test time";
+                Assert.Equal("闹铃已设定", ClickAndCloseMessage(form.BtOK));
+                Assert.True(form.Timer2.Enabled);
+                Raise(form.Timer2, "OnTick", EventArgs.Empty);
+                Assert.Equal(said.ToString() == "", form.Timer1.Enabled);
+            }
+        }
+        finally
+        {
+            Console.SetOut(stdout);
+        }
+        return said.ToString();
+    }
+
+    [Fact]
+    public void AlarmSpeaksTheTextAtTheSetTimeForNoDateTheDateAndTheWeekday()
+    {
+        Assert.StartsWith("BIRDIE: wake up, it is test time" + Environment.NewLine, AlarmNow(f => f.RBtNo.Checked = true));
+        Assert.Contains("BIRDIE: wake up", AlarmNow(f => f.RBtDate.Checked = true));
+        string today = (string)typeof(Form1).GetMethod("EngWeektoChina", BindingFlags.NonPublic | BindingFlags.Instance)
+            .Invoke(new Form1(), new object[] { DateTime.Now.DayOfWeek.ToString() });
+        Assert.Contains("BIRDIE: wake up", AlarmNow(f => { f.RBtWeek.Checked = true; f.ComboWeek.Text = today; }));
+    }
+
+    [Fact]
+    public void AlarmStaysSilentOnAnotherWeekdayOrDate()
+    {
+        string[] names = { "星期日", "星期一", "星期二", "星期三", "星期四", "星期五", "星期六" };
+        string tomorrow = names[((int)DateTime.Now.DayOfWeek + 1) % 7];
+        Assert.Equal("", AlarmNow(f => { f.RBtWeek.Checked = true; f.ComboWeek.Text = tomorrow; }));
+        Assert.Equal("", AlarmNow(f => { f.RBtDate.Checked = true; f.ComboDate.Text = DateTime.Now.AddDays(1).ToShortDateString(); }));
+    }
+
+    [Fact]
+    public void WeekdayNamesMapToTheirChineseNames()
+    {
+        MethodInfo map = typeof(Form1).GetMethod("EngWeektoChina", BindingFlags.NonPublic | BindingFlags.Instance);
+        using (var form = new Form1())
+        {
+            string[] english = { "Sunday", "Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday" };
+            string[] chinese = { "星期日", "星期一", "星期二", "星期三", "星期四", "星期五", "星期六" };
+            for (int d = 0; d < 7; d++)
+                Assert.Equal(chinese[d], map.Invoke(form, new object[] { english[d] }));
+            Assert.Null(map.Invoke(form, new object[] { "monday" }));
+        }
+    }
+
+    [Fact]
+    public void UpDownBoxesWrapAroundWhenClickedAtTheirEnds()
+    {
+        using (var form = new Form1())
+        {
+            form.Show();
+            form.NumericUpDown1.Value = 23;
+            Raise(form.NumericUpDown1, "OnClick", EventArgs.Empty);
+            Assert.Equal("0", form.NumericUpDown1.Text);
+            Raise(form.NumericUpDown1, "OnClick", EventArgs.Empty);
+            Assert.Equal("23", form.NumericUpDown1.Text);
+            form.NumericUpDown2.Value = 59;
+            Raise(form.NumericUpDown2, "OnClick", EventArgs.Empty);
+            Assert.Equal("0", form.NumericUpDown2.Text);
+            Raise(form.NumericUpDown2, "OnClick", EventArgs.Empty);
+            Assert.Equal("59", form.NumericUpDown2.Text);
+            form.NumericUpDown2.Value = 30;
+            Raise(form.NumericUpDown2, "OnClick", EventArgs.Empty);
+            Assert.Equal("30", form.NumericUpDown2.Text);
+        }
+    }
+
+    // True when the box shows the digit picture n.bmp from the program's folder.
+    private static bool Shows(PictureBox box, int n)
+    {
+        using (var digit = new Bitmap(Path.Combine(Application.StartupPath, n + ".bmp")))
+        {
+            var shown = (Bitmap)box.Image;
+            for (int x = 0; x < digit.Width; x++)
+                for (int y = 0; y < digit.Height; y++)
+                    if (shown.GetPixel(x, y).ToArgb() != digit.GetPixel(x, y).ToArgb())
+                        return false;
+            return true;
+        }
+    }
+
+    [Fact]
+    public void StopwatchCarriesThroughItsFourDigitsAndResets()
+    {
+        using (var form = new Form1())
+        {
+            form.Show();
+            form.TabControl1.SelectedTab = form.TabPage3;
+            form.BtStart.PerformClick();
+            Assert.True(form.Timer3.Enabled);
+            form.BtStop.PerformClick();
+            Assert.False(form.Timer3.Enabled);
+            for (int tick = 1; tick <= 810; tick++)
+            {
+                Raise(form.Timer3, "OnTick", EventArgs.Empty);
+                if (tick == 1) Assert.True(Shows(form.PictureBox1, 0));
+                if (tick == 10) Assert.True(Shows(form.PictureBox1, 9) && Shows(form.PictureBox5, 1));
+                if (tick == 20) Assert.True(Shows(form.PictureBox5, 2));
+                if (tick == 90) Assert.True(Shows(form.PictureBox5, 9) && Shows(form.PictureBox3, 1));
+                if (tick == 100) Assert.True(Shows(form.PictureBox5, 1));
+            }
+            Assert.True(Shows(form.PictureBox4, 1) && Shows(form.PictureBox3, 9));
+            form.BtReset.PerformClick();
+            Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox3, 0) && Shows(form.PictureBox4, 0) && Shows(form.PictureBox5, 0));
+            Raise(form.Timer3, "OnTick", EventArgs.Empty);
+            Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox5, 0));
+        }
+    }
+
+    [Fact]
+    public void EnterSpaceAndEscapeStartStopAndResetTheStopwatch()
+    {
+        using (var form = new Form1())
+        {
+            form.Show();
+            form.TabControl1.SelectedTab = form.TabPage3;
+            Raise(form, "OnKeyPress", new KeyPressEventArgs('\r'));
+            Assert.True(form.Timer3.Enabled);
+            Raise(form, "OnKeyPress", new KeyPressEventArgs(' '));
+            Assert.False(form.Timer3.Enabled);
+            Raise(form.Timer3, "OnTick", EventArgs.Empty);
+            Raise(form.Timer3, "OnTick", EventArgs.Empty);
+            Raise(form, "OnKeyPress", new KeyPressEventArgs('\x1b'));
+            Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox5, 0));
+        }
+    }
+}

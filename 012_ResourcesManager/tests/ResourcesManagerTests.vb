@@ -1,0 +1,162 @@
+Public Class ResourcesManagerTests
+    Implements IDisposable
+
+    ' A folder of my own: a subfolder and two files.
+    Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "rm" & Guid.NewGuid().ToString("N").Substring(0, 8))
+    Private ReadOnly form As New ResourcesManager.Form1
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(root, "sub"))
+        File.WriteAllText(Path.Combine(root, "a.txt"), "hello world")
+        File.WriteAllBytes(Path.Combine(root, "b.dat"), New Byte(2999) {})
+        form.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Dispose()
+        Directory.Delete(root, True)
+    End Sub
+
+    ' Expands the tree from My Computer through the drive down to the folder, as a user does, and selects it.
+    Private Function Reach(ByVal folder As String) As TreeNode
+        Dim node As TreeNode = form.TvResourcesManager.Nodes(0).Nodes(0)
+        node.Expand()
+        node = node.Nodes(0)
+        For Each name As String In folder.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
+            node.Expand()
+            node = node.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = name)
+        Next
+        form.TvResourcesManager.SelectedNode = node
+        Return node
+    End Function
+
+    Private Function Listed() As String
+        Return String.Join(";", form.LvResourcesManager.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(3).Select(Function(s) s.Text))))
+    End Function
+
+    Private Sub SelectOnly(ParamArray names As String())
+        For Each item As ListViewItem In form.LvResourcesManager.Items
+            item.Selected = names.Contains(item.Text)
+        Next
+    End Sub
+
+    ' Closes the message box the form opens and keeps its text.
+    Private Function ClickAndCloseMessage(ByVal item As MenuItem) As String
+        Dim text As String = Nothing
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If f.Modal Then
+                                           text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                           f.Close()
+                                           timer.Stop()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        item.PerformClick()
+        timer.Stop()
+        Return text
+    End Function
+
+    <Fact>
+    Public Sub SelectingAFolderReachedThroughTheDriveListsItsFoldersThenFiles()
+        Reach(root)
+        Assert.Equal("sub| |文件夹;a.txt|11|TXT 文件;b.dat|3000|DAT 文件", Listed())
+        Assert.Equal("/\" & String.Join("\", root.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)) & "\sub", form.LvResourcesManager.Items(0).Tag)
+    End Sub
+
+    <Fact>
+    Public Sub NewFolderAndTextDocumentAreMadeInTheSelectedFolderAndListed()
+        Reach(root)
+        form.MenuItem6.PerformClick()
+        form.MenuItem21.PerformClick()
+        Assert.True(Directory.Exists(Path.Combine(root, "新建文件夹")))
+        Assert.Equal(0, New FileInfo(Path.Combine(root, "新建文本文档.txt")).Length)
+        Assert.EndsWith(";新建文件夹| |文件夹;新建文本文档| |TXT 文件", Listed())
+    End Sub
+
+    <Fact>
+    Public Sub CopyAndPasteCopiesFilesAndFoldersAndPastingOntoAnExistingNameGivesTheMessage()
+        Dim folder As TreeNode = Reach(root)
+        Directory.CreateDirectory(Path.Combine(root, "c/d"))
+        form.TvResourcesManager.SelectedNode = Nothing
+        form.TvResourcesManager.SelectedNode = folder
+        SelectOnly("a.txt", "c")
+        form.MenuItem9.PerformClick()
+        form.TvResourcesManager.SelectedNode = folder.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "sub")
+        form.MenuItem11.PerformClick()
+        Assert.Equal("hello world", File.ReadAllText(Path.Combine(root, "sub/a.txt")))
+        Assert.True(File.Exists(Path.Combine(root, "a.txt")))
+        Assert.True(Directory.Exists(Path.Combine(root, "sub/c/d")) AndAlso Directory.Exists(Path.Combine(root, "c")))
+        Assert.StartsWith("请检查对象是否正确" & vbCr & "或者：", ClickAndCloseMessage(form.MenuItem11))
+    End Sub
+
+    <Fact>
+    Public Sub CutAndPasteMovesFilesAndFolders()
+        Dim folder As TreeNode = Reach(root)
+        SelectOnly("sub", "b.dat")
+        Directory.CreateDirectory(Path.Combine(root, "to"))
+        form.MenuItem10.PerformClick()
+        Assert.Equal("a.txt|11|TXT 文件", Listed())
+        Dim target As New TreeNode("to") With {.Tag = folder.Tag & "\to"}
+        folder.Nodes.Add(target)
+        form.TvResourcesManager.SelectedNode = target
+        form.MenuItem11.PerformClick()
+        Assert.Equal(3000, New FileInfo(Path.Combine(root, "to/b.dat")).Length)
+        Assert.True(Directory.Exists(Path.Combine(root, "to/sub")))
+        Assert.False(File.Exists(Path.Combine(root, "b.dat")) OrElse Directory.Exists(Path.Combine(root, "sub")))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesTheSelectedFilesAndFoldersAndAsksForASelectionFirst()
+        Reach(root)
+        Assert.Equal("请选择要删除的对象", ClickAndCloseMessage(form.MenuItem12))
+        SelectOnly("sub", "a.txt")
+        form.MenuItem12.PerformClick()
+        Assert.False(Directory.Exists(Path.Combine(root, "sub")) OrElse File.Exists(Path.Combine(root, "a.txt")))
+        Assert.Equal("b.dat|3000|DAT 文件", Listed())
+        Assert.Empty(form.TvResourcesManager.SelectedNode.Nodes)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingAnItemShowsItsSizeAndKindInTheStatusBar()
+        Reach(root)
+        Dim click As Reflection.MethodInfo = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        SelectOnly("b.dat")
+        click.Invoke(form.LvResourcesManager, {EventArgs.Empty})
+        Assert.Equal("大小：3K", form.StbResourcesManager.Panels(0).Text)
+        Assert.Equal("类型：文件", form.StbResourcesManager.Panels(1).Text)
+        SelectOnly("sub")
+        click.Invoke(form.LvResourcesManager, {EventArgs.Empty})
+        Assert.Equal("类型：文件夹", form.StbResourcesManager.Panels(1).Text)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningRunsProgramsAndTextFilesWithNotepadAndRefusesOtherTypes()
+        Reach(root)
+        Dim bin As String = Path.Combine(root, "bin")
+        Directory.CreateDirectory(bin)
+        File.WriteAllText(Path.Combine(bin, "notepad"), "#!/bin/sh" & vbLf & "echo ""$1"" > " & root & "/notepad.out" & vbLf)
+        File.WriteAllText(Path.Combine(root, "run.exe"), "#!/bin/sh" & vbLf & "echo ran > " & root & "/run.out" & vbLf)
+        File.WriteAllText(Path.Combine(root, "a.xyz"), "")
+        For Each script As String In {Path.Combine(bin, "notepad"), Path.Combine(root, "run.exe")}
+            Diagnostics.Process.Start("chmod", "+x " & script).WaitForExit()
+        Next
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        form.TvResourcesManager.SelectedNode = Nothing
+        Reach(root)
+        SelectOnly("run.exe", "a.txt")
+        form.MenuItem2.PerformClick()
+        SelectOnly("a.xyz")
+        Assert.Equal("文件类型不对", ClickAndCloseMessage(form.MenuItem2))
+        For wait As Integer = 1 To 50
+            If File.Exists(Path.Combine(root, "run.out")) AndAlso File.Exists(Path.Combine(root, "notepad.out")) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal("ran" & vbLf, File.ReadAllText(Path.Combine(root, "run.out")))
+        Assert.Equal("/" & String.Join("/", root.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)) & "/a.txt" & vbLf, File.ReadAllText(Path.Combine(root, "notepad.out")))
+    End Sub
+
+End Class
