@@ -1773,7 +1773,7 @@ namespace TimeManager
             Pen pHour = new Pen(Color.Gold, 3F);
             gh.DrawLine(pHour, aPt[0], aPt[1]);
             //绘制分针   
-            dblRadians = -0.1047 * (70 - (DateAndTime.Minute(DateAndTime.Now) + DateAndTime.Second(DateAndTime.Now) / 60.0));
+            dblRadians = -0.1047 * (75 - (DateAndTime.Minute(DateAndTime.Now) + DateAndTime.Second(DateAndTime.Now) / 60.0));
             PointF[] mPt = new PointF[2];
             mPt[0].X = aCenter.X;
             mPt[0].Y = aCenter.Y;
@@ -1782,7 +1782,7 @@ namespace TimeManager
             Pen pMinute = new Pen(Color.Red, 3F);
             gh.DrawLine(pMinute, mPt[0], mPt[1]);
             //模拟秒针，由于秒针每秒钟只走动一下，因此需平均划分60份，用于构造角度   
-            dblRadians = -0.5263 * checked(70 - DateAndTime.Second(DateAndTime.Now));
+            dblRadians = -0.5263 * checked(75 - DateAndTime.Second(DateAndTime.Now));
             PointF[] sPt = new PointF[2];
             sPt[0].X = aCenter.X;
             sPt[0].Y = aCenter.Y;
@@ -2167,11 +2167,11 @@ namespace TimeManager
                         // l is incremented before its image is loaded, so the leftmost box,
                         // PictureBox4 (x = 10), shows the new value.
                         l += 1;
+                        if (l == 10)
+                            l = 0;
                         DigitalFileName4 = l.ToString() + ".bmp";
                         a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName4);
                         PictureBox4.Image = a;
-                        if (l == 10)
-                            l = 0;
                         k = 0;
                     }
                     j = 1;

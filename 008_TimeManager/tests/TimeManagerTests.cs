@@ -41,8 +41,8 @@ public class TimeManagerTests
     // Arms the alarm for this minute with the chosen kind of date, lets Timer2 tick, and returns what the agent said.
     private static string AlarmNow(Action<Form1> chooseDate)
     {
-        if (DateTime.Now.Second >= 58)
-            System.Threading.Thread.Sleep(3000);
+        if (DateTime.Now.Second >= 55)
+            System.Threading.Thread.Sleep(6000);
         var said = new StringWriter();
         TextWriter stdout = Console.Out;
         Console.SetOut(said);
@@ -67,6 +67,27 @@ public class TimeManagerTests
             Console.SetOut(stdout);
         }
         return said.ToString();
+    }
+
+    [Fact]
+    public void StartShowsTheTrayIconAndTheClockFollowsTheTime()
+    {
+        using (var form = new Form1())
+        {
+            form.Show();
+            Application.DoEvents();
+            Assert.True(form.NotifyIcon1.Visible && form.NotifyIcon1.Icon != null);
+            Raise(form.Timer1, "OnTick", EventArgs.Empty);
+            DateTime now = DateTime.Now;
+            Assert.InRange((now - DateTime.Parse(form.Text)).TotalSeconds, 0, 2);
+            // The minute hand, 35 of the dial's 70 pixels long, covers the point 30 pixels out at its angle.
+            var shot = new Bitmap(form.Pbclock.Width, form.Pbclock.Height);
+            using (Graphics g = Graphics.FromImage(shot))
+                g.CopyFromScreen(form.Pbclock.PointToScreen(Point.Empty), Point.Empty, shot.Size);
+            double angle = (now.Minute + now.Second / 60.0) * Math.PI / 30 - Math.PI / 2;
+            Color hand = shot.GetPixel((int)Math.Round(100 + 30 * Math.Cos(angle)), (int)Math.Round(70 + 30 * Math.Sin(angle)));
+            Assert.NotEqual(Color.Blue.ToArgb(), hand.ToArgb());
+        }
     }
 
     [Fact]
@@ -149,7 +170,7 @@ public class TimeManagerTests
             Assert.True(form.Timer3.Enabled);
             form.BtStop.PerformClick();
             Assert.False(form.Timer3.Enabled);
-            for (int tick = 1; tick <= 810; tick++)
+            for (int tick = 1; tick <= 8910; tick++)
             {
                 Raise(form.Timer3, "OnTick", EventArgs.Empty);
                 if (tick == 1) Assert.True(Shows(form.PictureBox1, 0));
@@ -157,8 +178,10 @@ public class TimeManagerTests
                 if (tick == 20) Assert.True(Shows(form.PictureBox5, 2));
                 if (tick == 90) Assert.True(Shows(form.PictureBox5, 9) && Shows(form.PictureBox3, 1));
                 if (tick == 100) Assert.True(Shows(form.PictureBox5, 1));
+                if (tick == 810) Assert.True(Shows(form.PictureBox4, 1) && Shows(form.PictureBox3, 9));
             }
-            Assert.True(Shows(form.PictureBox4, 1) && Shows(form.PictureBox3, 9));
+            // The tenth carry of the leftmost digit wraps it to 0.
+            Assert.True(Shows(form.PictureBox4, 0) && Shows(form.PictureBox3, 9));
             form.BtReset.PerformClick();
             Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox3, 0) && Shows(form.PictureBox4, 0) && Shows(form.PictureBox5, 0));
             Raise(form.Timer3, "OnTick", EventArgs.Empty);

@@ -292,6 +292,7 @@ Public Class Form1
     End Sub
 
     Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
+        CutFlag = False
         Dim i As Integer = 0
         Dim iCount As Integer = LvResourcesManager.SelectedItems.Count
 

@@ -107,6 +107,13 @@ Public Class ResourcesManagerTests
         Assert.Equal(3000, New FileInfo(Path.Combine(root, "to/b.dat")).Length)
         Assert.True(Directory.Exists(Path.Combine(root, "to/sub")))
         Assert.False(File.Exists(Path.Combine(root, "b.dat")) OrElse Directory.Exists(Path.Combine(root, "sub")))
+        ' A copy after the cut copies again.
+        form.TvResourcesManager.SelectedNode = folder
+        SelectOnly("a.txt")
+        form.MenuItem9.PerformClick()
+        form.TvResourcesManager.SelectedNode = target
+        form.MenuItem11.PerformClick()
+        Assert.True(File.Exists(Path.Combine(root, "to/a.txt")) AndAlso File.Exists(Path.Combine(root, "a.txt")))
     End Sub
 
     <Fact>
