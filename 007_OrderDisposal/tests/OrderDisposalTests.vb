@@ -27,8 +27,9 @@ Public Class OrderDisposalTests
         End Using
     End Sub
 
-    ' The service may still be reading the order file for an earlier change, so a refused write
-    ' is tried again.
+    ' The service may still be reading the order file for an earlier change, or hold it from a read
+    ' that failed on the half-written file until its reader is finalized, so a refused write is
+    ' tried again.
     Private Shared Sub WriteOrder(ByVal email As String)
         Dim xml = "<?xml version=""1.0""?><Order xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance""><Dish>鱼香肉丝</Dish><DishCount>2</DishCount><Name>Alice</Name><Phone>123</Phone>" &
                   "<Email>" & email & "</Email><Cell>456</Cell><Address>1 Main St</Address><Movement>送餐</Movement><Special>少辣</Special></Order>"
@@ -37,6 +38,8 @@ Public Class OrderDisposalTests
                                                File.WriteAllText("/Order/Order.xml", xml)
                                                Return True
                                            Catch ex As IOException
+                                               GC.Collect()
+                                               GC.WaitForPendingFinalizers()
                                                Return False
                                            End Try
                                        End Function, 5000))
