@@ -140,6 +140,32 @@ Public Class Form1
         offlineForm.Show()
     End Sub
 
+    ' Where the next page of the editor's text starts; back to 0 once the last page is drawn.
+    Dim printPosition As Integer
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        printPosition = PrintTextPage(Me.RichTextBox1.Text, printPosition, Me.RichTextBox1.Font, e)
+        If Not e.HasMorePages Then printPosition = 0
+    End Sub
+
+    ''' <summary>
+    ''' Draws as many whole lines of text, from start on, as fit within the page margins, and
+    ''' returns where the next page starts. HasMorePages is set while text is left.
+    ''' It draws in points (the margins are in hundredths of an inch): Mono's PostScript printing
+    ''' draws text 100/72 times too large in the default unit, so lines would run off the page.
+    ''' </summary>
+    Friend Shared Function PrintTextPage(ByVal text As String, ByVal start As Integer, ByVal font As Font, ByVal e As System.Drawing.Printing.PrintPageEventArgs) As Integer
+        Dim chars As Integer, lines As Integer
+        Dim format As New StringFormat(StringFormatFlags.LineLimit)
+        Dim rest As String = text.Substring(start)
+        Dim area As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        e.Graphics.MeasureString(rest, font, area.Size, format, chars, lines)
+        e.Graphics.DrawString(rest.Substring(0, chars), font, Brushes.Black, area, format)
+        e.HasMorePages = start + chars < text.Length
+        Return start + chars
+    End Function
+
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         MessageBox.Show("打印机程序", "帮助", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

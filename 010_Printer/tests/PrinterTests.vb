@@ -1,0 +1,154 @@
+Imports System.IO
+Imports System.Reflection
+
+' The prints go to the cups-pdf printer that the README sets up as the default printer.
+Public Class PrinterTests
+
+    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+
+    ' While the action runs, answers each message box it opens with its default button and keeps
+    ' its text; the topmost other modal window goes to the handler, tick after tick until it closes.
+    ' Clicks are posted, so that a window they open is met by the next tick.
+    Private Function WithModal(ByVal action As Action, Optional ByVal handler As Action(Of Form) = Nothing) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim answered As New HashSet(Of Form)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(o) o.Modal AndAlso o.Visible)
+                                   Dim field = If(f Is Nothing, Nothing, f.GetType().GetField("msgbox_text", Flags))
+                                   If field Is Nothing AndAlso f IsNot Nothing Then
+                                       handler(f)
+                                   ElseIf field IsNot Nothing AndAlso answered.Add(f) Then
+                                       texts.Add(field.GetValue(f))
+                                       f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick))
+                                   End If
+                               End Sub
+        timer.Start()
+        action()
+        timer.Stop()
+        Return texts
+    End Function
+
+    ' Types the name into the file dialog and presses its open or save button, as a user does.
+    Private Function ChooseFile(ByVal dialog As FileDialog, ByVal name As String) As Action(Of Form)
+        dialog.InitialDirectory = folder
+        Return Sub(f)
+                   GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dialog).Text = name
+                   f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick))
+               End Sub
+    End Function
+
+    ' Where cups-pdf writes this user's prints: the Out line of its configuration.
+    Private Function PdfFolder() As String
+        Dim home = File.ReadLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
+        Dim out = File.ReadLines("/etc/cups/cups-pdf.conf").LastOrDefault(Function(l) l.StartsWith("Out "))
+        Return If(out Is Nothing, "/var/spool/cups-pdf/${USER}", out.Substring(4).Trim()).Replace("${HOME}", home).Replace("${USER}", Environment.UserName)
+    End Function
+
+    ' Waits for a new PDF holding the marker and returns its text (pages split by form feeds).
+    Private Function PrintedText(ByVal before As String(), ByVal marker As String) As String
+        Dim deadline = Now.AddSeconds(60)
+        Do While Now < deadline
+            Threading.Thread.Sleep(500)
+            If Not Directory.Exists(PdfFolder()) Then Continue Do
+            For Each pdf In Directory.GetFiles(PdfFolder(), "*.pdf").Except(before)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim text = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If text.Contains(marker) Then
+                    File.Delete(pdf)
+                    Return text
+                End If
+            Next
+        Loop
+        Throw New TimeoutException("no PDF with " & marker & " in " & PdfFolder())
+    End Function
+
+    Private Function Lines(ByVal printed As String) As String()
+        Return printed.Split({vbLf, ChrW(12)}, StringSplitOptions.None).Select(Function(l) l.Trim()).Where(Function(l) l <> "").ToArray()
+    End Function
+
+    Private Function PdfsNow() As String()
+        Return If(Directory.Exists(PdfFolder()), Directory.GetFiles(PdfFolder(), "*.pdf"), New String() {})
+    End Function
+
+    Private Function OpenThreeLines(ByVal form As Printer.Form1, ByVal marker As String) As String
+        Dim name = Path.Combine(folder, "three.txt")
+        File.WriteAllText(name, marker & " one" & vbLf & "two" & vbLf & "three" & vbLf)
+        Dim messages = WithModal(Sub() form.MenuItem2.PerformClick(), ChooseFile(form.OpenFileDialog1, name))
+        Assert.Equal({"文件读取完毕，已经读到文件末尾。"}, messages)
+        Return name
+    End Function
+
+    <Fact>
+    Public Sub OpenFillsTheEditorAndSaveWritesItsText()
+        Using form As New Printer.Form1
+            form.Show()
+            Dim name = OpenThreeLines(form, "Alpha")
+            Assert.Equal({"Alpha one", "two", "three"}, form.RichTextBox1.Lines.Take(3))
+            Assert.Equal(name, form.FileName)
+            form.RichTextBox1.Text = "saved text" & vbLf & "line two"
+            Dim saved = Path.Combine(folder, "saved.txt")
+            WithModal(Sub() form.MenuItem3.PerformClick(), ChooseFile(form.SaveFileDialog1, saved))
+            Assert.Equal(form.RichTextBox1.Text, File.ReadAllText(saved))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavingWithoutANameWarns()
+        Using form As New Printer.Form1
+            form.Show()
+            Dim messages = WithModal(Sub() form.MenuItem3.PerformClick(), Sub(f) f.BeginInvoke(New Action(AddressOf f.CancelButton.PerformClick)))
+            Assert.Equal({"请输入您要保存的文件名。"}, messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PreviewDrawsALongTextOnPagesUntilTheLastEndsIt()
+        Using form As New Printer.Form1
+            form.Show()
+            form.RichTextBox1.Text = String.Join(vbLf, Enumerable.Range(1, 300).Select(Function(i) "Line " & i))
+            Dim pages As New List(Of Boolean)
+            AddHandler form.PrintDocument1.PrintPage, Sub(s, e) pages.Add(e.HasMorePages)
+            For run = 1 To 2
+                pages.Clear()
+                WithModal(Sub() form.MenuItem7.PerformClick(), Sub(f) If pages.Count > 0 AndAlso Not pages.Last() Then f.Close())
+                Assert.InRange(pages.Count, 3, 20)
+                Assert.Equal(pages.Count - 1, pages.Where(Function(more) more).Count())
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintDocumentPutsTheEditorTextOnThePdfPrinter()
+        Using form As New Printer.Form1
+            form.Show()
+            OpenThreeLines(form, "Bravo")
+            form.RichTextBox1.AppendText(String.Join(vbLf, Enumerable.Range(1, 100).Select(Function(i) "Row " & i)))
+            Dim before = PdfsNow()
+            WithModal(Sub() form.MenuItem9.PerformClick(), Sub(f) f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick)))
+            Dim printed = PrintedText(before, "Bravo one")
+            Assert.Equal(2, printed.Split(ChrW(12)).Where(Function(p) p.Trim() <> "").Count())
+            Assert.Equal(form.RichTextBox1.Lines, Lines(printed))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OfflinePrintPrintsTheOpenedFileNotTheEditor()
+        Using form As New Printer.Form1
+            form.Show()
+            Dim name = OpenThreeLines(form, "Charlie")
+            form.RichTextBox1.Text = "edited"
+            form.MenuItem11.PerformClick()
+            Dim offline = Application.OpenForms.OfType(Of Printer.FrmOffline)().Single()
+            Assert.Equal(name, offline.TextBox1.Text)
+            Dim before = PdfsNow()
+            offline.Button1.PerformClick()
+            Assert.Equal({"Charlie one", "two", "three"}, Lines(PrintedText(before, "Charlie one")))
+            offline.Button2.PerformClick()
+            Assert.Empty(Application.OpenForms.OfType(Of Printer.FrmOffline)())
+        End Using
+    End Sub
+
+End Class
