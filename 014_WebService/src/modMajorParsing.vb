@@ -232,7 +232,7 @@ TError: TrapErrors(Err.Number)
                 ExtractToken()
                 Value = GetF()
                 If InError Then Exit Function
-                Value = System.Math.Atan(Value / System.Math.Sqrt(Value * Value - 1)) + (System.Math.Sign(Value) - 1) * (2 * System.Math.Atan(1))
+                Value = System.Math.Atan(System.Math.Sign(Value) / System.Math.Sqrt(Value * Value - 1))
                 ConvertToDegrees()
                 GetF = Value
             Case "icos"
@@ -248,14 +248,14 @@ TError: TrapErrors(Err.Number)
                 ExtractToken()
                 Value = GetF()
                 If InError Then Exit Function
-                Value = System.Math.Atan(Value) + 2 * System.Math.Atan(1)
+                Value = 2 * System.Math.Atan(1) - System.Math.Atan(Value)
                 ConvertToDegrees()
                 GetF = Value
             Case "isec"
                 ExtractToken()
                 Value = GetF()
                 If InError Then Exit Function
-                Value = System.Math.Atan(Value / System.Math.Sqrt(Value * Value - 1)) + System.Math.Sign(Value - 1) * (2 * System.Math.Atan(1))
+                Value = 2 * System.Math.Atan(1) - System.Math.Atan(System.Math.Sign(Value) / System.Math.Sqrt(Value * Value - 1))
                 ConvertToDegrees()
                 GetF = Value
             Case "isin"

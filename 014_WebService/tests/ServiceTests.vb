@@ -48,6 +48,13 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
+    Public Sub InverseCotangentSecantAndCosecantGiveTheirAngles()
+        Assert.Equal("45.00", Calculate("icot 1"))
+        Assert.Equal("60.00", Calculate("isec 2"))
+        Assert.Equal("30.00", Calculate("icsc 2"))
+    End Sub
+
+    <Fact>
     Public Sub AnsIsTheLastAnswerThatSucceeded()
         Calculate("6*7")
         Calculate("3!!")
