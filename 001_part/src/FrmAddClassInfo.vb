@@ -35,7 +35,7 @@ Partial Public Class FrmAddClassInfo
         ' An empty table skips the check and goes straight to adding.
         For i = 0 To mytable.Rows.Count - 1
             myrow = mytable.Rows(i)
-            If TxtClassno.Text = myrow.Item(0).ToString Then
+            If Trim(TxtClassno.Text) = myrow.Item(0).ToString Then
                 MsgBox("学号重复，请重新输入！", vbExclamation, "警告")
                 Exit Sub
             End If

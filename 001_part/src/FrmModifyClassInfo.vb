@@ -81,8 +81,9 @@ Public Class FrmModifyClassInfo
             mytable.Rows(rownumber).Delete()
             cmd = New OleDbCommandBuilder(ADOcmd)
             ADOcmd.Update(ds, "class_Info")
-            ' PerformClick does nothing while BtNext is disabled.
-            BtNext.PerformClick()
+            ' Shows the row that now stands at this place, or the new last row.
+            rownumber = Math.Min(rownumber, mytable.Rows.Count - 1)
+            ShowData()
         End If
     End Sub
 

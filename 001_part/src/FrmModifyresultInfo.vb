@@ -82,7 +82,8 @@ Public Class FrmModifyResultInfo
             ' that command to write the removed row.
             cmd = New OleDbCommandBuilder(ADOcmd)
             ADOcmd.Update(ds, "result_Info")
-            BtNext.PerformClick()
+            rownumber = Math.Min(rownumber, mytable.Rows.Count - 1)
+            ShowData()
 
 
         End If

@@ -29,21 +29,25 @@ Public Class FrmMain
     ''' </summary>
     Private Sub MenuAddClassno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuAddClassno.Click
         Dim frmAddClassInfo As New FrmAddClassInfo()
+        frmAddClassInfo.MdiParent = Me
         frmAddClassInfo.Show()
     End Sub
 
     Private Sub MenuModifyClassno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuModifyClassno.Click
         Dim frmModifyClassInfo As New FrmModifyClassInfo()
+        frmModifyClassInfo.MdiParent = Me
         frmModifyClassInfo.Show()
     End Sub
 
     Private Sub MenuAddResultInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuAddResultInfo.Click
         Dim frmAddResult As New FrmAddResult()
+        frmAddResult.MdiParent = Me
         frmAddResult.Show()
     End Sub
 
     Private Sub MenuModifyResultInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuModifyResultInfo.Click
         Dim frmModifyResultInfo As New FrmModifyResultInfo()
+        frmModifyResultInfo.MdiParent = Me
         frmModifyResultInfo.Show()
     End Sub
 
@@ -53,6 +57,7 @@ Public Class FrmMain
         'Description: 响应单击“添加管理员”，弹出“添加管理员”界面
         '-----------------------------------------------------
         Dim frmAddUser As New FrmAddUser()
+        frmAddUser.MdiParent = Me
         frmAddUser.Show()
     End Sub
 
@@ -62,12 +67,12 @@ Public Class FrmMain
         'Description: 响应单击“修改密码”，弹出“修改管理员密码”界面
         '-----------------------------------------------------
         Dim frmModifyUserPassword As New FrmModifyUserPassword()
+        frmModifyUserPassword.MdiParent = Me
         frmModifyUserPassword.Show()
     End Sub
 
     Private Sub MenuCascade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuCascade.Click
-        ' LayoutMdi arranges only forms whose MdiParent is this form; other windows are left where
-        ' they are.
+        ' LayoutMdi arranges the forms that the menus open as this form's MDI children.
         LayoutMdi(MdiLayout.Cascade)
     End Sub
 
@@ -85,6 +90,7 @@ Public Class FrmMain
 
     Private Sub MenuSearchResultInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSearchResultInfo.Click
         Dim frmResult As New FrmInquireResult()
+        frmResult.MdiParent = Me
         frmResult.Show()
     End Sub
 End Class

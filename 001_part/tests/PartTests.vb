@@ -53,13 +53,16 @@ Public Class PartTests
                 {main.MenuAddClassno, GetType(FrmAddClassInfo)}, {main.MenuModifyClassno, GetType(FrmModifyClassInfo)},
                 {main.MenuAddResultInfo, GetType(FrmAddResult)}, {main.MenuModifyResultInfo, GetType(FrmModifyResultInfo)},
                 {main.MenuSearchResultInfo, GetType(FrmInquireResult)}}
+            Dim opened As New List(Of Form)
             For Each screen In screens
                 screen.Key.PerformClick()
-                Dim opened As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                Assert.IsType(screen.Value, opened)
-                opened.Dispose()
+                opened.Add(Application.OpenForms(Application.OpenForms.Count - 1))
+                Assert.IsType(screen.Value, opened.Last())
+                opened.Last().Location = New System.Drawing.Point()
             Next
-            For Each item In {main.MenuCascade, main.MenuHorizontal, main.MenuVertical, main.MenuIcon}
+            main.MenuCascade.PerformClick()
+            Assert.NotEqual(1, opened.Select(Function(f) f.Location).Distinct().Count())
+            For Each item In {main.MenuHorizontal, main.MenuVertical, main.MenuIcon}
                 item.PerformClick()
             Next
         End Using
@@ -95,14 +98,14 @@ Public Class PartTests
 
     <Fact>
     Public Sub AddClassSavesItOnceAndRefusesARepeatedClassNumber()
-        For Each message In {"添加班级信息成功！", "学号重复，请重新输入！"}
+        For Each entry In {({"301", "添加班级信息成功！"}), ({" 301", "学号重复，请重新输入！"})}
             Using form As New FrmAddClassInfo
                 form.Show()
-                form.TxtClassno.Text = "301"
+                form.TxtClassno.Text = entry(0)
                 form.ComboGrade.Text = "初三"
                 form.TxtInspector.Text = "孙老师"
                 form.TxtClassroom.Text = "303"
-                Assert.Equal({message}, Click(form.BtOK))
+                Assert.Equal({entry(1)}, Click(form.BtOK))
             End Using
         Next
         Assert.Equal("初三|孙老师|303", Query("SELECT 年级 || '|' || 班主任 || '|' || 教室 FROM Class_Info WHERE 班号 = '301'"))
@@ -137,9 +140,11 @@ Public Class PartTests
             Assert.Equal(2, form.mytable.Rows.Count)
             Assert.Equal("周老师|305", Query("SELECT 班主任 || '|' || 教室 FROM Class_Info WHERE 班号 = '101'"))
             form.BtNext.PerformClick()
+            form.BtNext.PerformClick()
             Assert.Equal("201", form.TxtClassno.Text)
             Assert.Equal({"确定要删除改记录吗？"}, Click(form.BtDelete))
-            Assert.Equal("101", Query("SELECT group_concat(班号) FROM Class_Info"))
+            Assert.Equal({"修改班级信息成功！"}, Click(form.BtUpdate))
+            Assert.Equal("101|初一|周老师|305", Query("SELECT group_concat(班号 || '|' || 年级 || '|' || 班主任 || '|' || 教室) FROM Class_Info"))
         End Using
     End Sub
 
@@ -179,6 +184,8 @@ Public Class PartTests
             Assert.Equal("1003", form.TxtSID.Text)
             Assert.Equal({"确定要删除改记录吗？"}, Click(form.BtDelete))
             Assert.Equal("0", Query("SELECT COUNT(*) FROM result_Info WHERE 学号 = 1003"))
+            Click(form.BtDelete)
+            Assert.Equal("95", form.Txtresult.Text)
         End Using
     End Sub
 
