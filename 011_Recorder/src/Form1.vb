@@ -99,10 +99,7 @@ Partial Public Class Form1
         Else
             ToolTip1.Active = False
         End If
-        ' This only ever sets TopMost to True; unchecking the box does not clear it here.
-        If ChkTopMost.Checked Then
-            Me.TopMost = True
-        End If
+        Me.TopMost = ChkTopMost.Checked
     End Sub
     ''' <summary>
     ''' MouseDown is handled instead of Click so the right button can be told apart. Right resets
@@ -198,8 +195,6 @@ Partial Public Class Form1
         Dim FILENAME As String
         Dim sr As System.IO.StreamReader
         Dim mystr As String
-        ' Cleared before the dialog, so cancelling leaves the notes area empty.
-        RichTextBox1.Text = ""
         With OpenFileDialog1
             .Title = "打开听写记录"
             .CheckFileExists = True
@@ -213,6 +208,7 @@ Partial Public Class Form1
             End If
 
         End With
+        RichTextBox1.Text = ""
         sr = System.IO.File.OpenText(FILENAME)
         mystr = sr.ReadLine()
         Do Until mystr Is Nothing
@@ -330,11 +326,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MenuStart1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuStart1.Click
-        BtStart.PerformClick()
+        BtStart_MouseDown(BtStart, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 
     Private Sub MenuEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuEnd.Click
-        BtEnd.PerformClick()
+        BtEnd_MouseDown(BtEnd, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        Me.Close()
     End Sub
 
     Private Sub MenuPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPlay.Click

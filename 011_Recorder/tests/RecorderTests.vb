@@ -9,7 +9,7 @@ Public Class RecorderTests
         Directory.CreateDirectory(Folder)
     End Sub
 
-    ' Runs the action; each file dialog it opens gets the path typed into it, a message box is answered with reply and its text kept.
+    ' Runs the action; each file dialog it opens gets the path typed into it (no path: answered with reply), a message box is answered with reply and its text kept.
     Private Sub Answer(ByVal action As Action, Optional ByVal dialog As FileDialog = Nothing, Optional ByVal file As String = Nothing,
                        Optional ByVal reply As DialogResult = DialogResult.OK)
         Dim timer As New Timer With {.Interval = 100}
@@ -19,11 +19,11 @@ Public Class RecorderTests
                 For Each f As Form In Application.OpenForms
                     If Not f.Modal OrElse Not answered.Add(f) Then Continue For
                     Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    If text Is Nothing Then
+                    If text Is Nothing AndAlso file IsNot Nothing Then
                         GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog).Text = file
                         CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
                     Else
-                        Messages.Add(text.GetValue(f))
+                        If text IsNot Nothing Then Messages.Add(text.GetValue(f))
                         f.DialogResult = reply
                     End If
                     Exit For
@@ -148,6 +148,39 @@ Public Class RecorderTests
     End Sub
 
     <Fact>
+    Public Sub TheMenuItemsSetTheSegmentAtThePosition()
+        Using form = OpenedForm()
+            form.BtPause.PerformClick()
+            form.AxMediaPlayer1.CurrentPosition = 3
+            form.MenuStart1.PerformClick()
+            form.AxMediaPlayer1.CurrentPosition = 5
+            form.MenuEnd.PerformClick()
+            Assert.Equal({3.0F, 5.0F}, {form.StartPoint, form.EndPoint})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TopMostFollowsTheBoxAfterATick()
+        Using form = OpenedForm()
+            form.ChkTopMost.Checked = True
+            Pump(300)
+            Assert.True(form.TopMost)
+            form.ChkTopMost.Checked = False
+            Pump(300)
+            Assert.False(form.TopMost)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PlayBeforeAnyFileDoesNothing()
+        Using form As New Recorder.Form1
+            form.Show()
+            form.BtPlay.PerformClick()
+            Assert.Equal(0, form.AxMediaPlayer1.CurrentPosition)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheEqualButtonMovesTheSegmentByItsLengthUpToTheEnd()
         Using form = OpenedForm()
             form.BtPause.PerformClick()
@@ -179,6 +212,9 @@ Public Class RecorderTests
             form.Show()
             Answer(AddressOf form.BtSave.PerformClick)
             Assert.Equal({"当前听写区为空"}, Messages)
+            form.RichTextBox1.Text = "笔记"
+            Answer(AddressOf form.BtOpen.PerformClick, reply:=DialogResult.Cancel)
+            Assert.Equal("笔记", form.RichTextBox1.Text)
             Dim notes = Path.Combine(Folder, "notes.txt")
             File.WriteAllLines(notes, {"第一句", "second line"})
             Answer(AddressOf form.BtOpen.PerformClick, form.OpenFileDialog1, notes)
@@ -191,14 +227,15 @@ Public Class RecorderTests
     End Sub
 
     <Fact>
-    Public Sub ClosingAsksAndNoKeepsTheFormOpen()
+    Public Sub ClosingAndExitAskAndNoKeepsTheFormOpen()
         Dim form As New Recorder.Form1
         form.Show()
         Answer(AddressOf form.Close, reply:=DialogResult.No)
+        Answer(AddressOf form.MenuItem3.PerformClick, reply:=DialogResult.No)
         Assert.True(form.Visible)
-        Answer(AddressOf form.Close, reply:=DialogResult.Yes)
+        Answer(AddressOf form.MenuItem3.PerformClick, reply:=DialogResult.Yes)
         Assert.True(form.IsDisposed)
-        Assert.Equal({"确定要关闭本例程序吗？", "确定要关闭本例程序吗？"}, Messages)
+        Assert.Equal(Enumerable.Repeat("确定要关闭本例程序吗？", 3), Messages)
     End Sub
 
 End Class

@@ -78,6 +78,7 @@ Namespace Global.AxMediaPlayer
         End Property
 
         Public Sub Play()
+            If m_FileName = "" Then Exit Sub
             If m_Duration <= 0 Then Throw New InvalidDataException("No MP3 audio frame in " & m_FileName)
             If CurrentPosition >= m_Duration Then m_Position = 0
             m_Since = DateTime.Now
