@@ -125,8 +125,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Runs before a node expands. For My Computer it fills drive nodes with their root folders;
-    ''' for a folder node it adds each child's subfolders so the children show an expand button.
+    ''' Runs before a node expands. For My Computer it fills empty drive nodes with their root folders;
+    ''' for a folder node it adds the subfolders of each empty child so it shows an expand button, once.
     ''' </summary>
     Private Sub TvFolder_AfterExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TvResourcesManager.BeforeExpand
 
@@ -136,7 +136,7 @@ Public Class Form1
             For Each drv In drvs
                 ' Removable drives are not read, and IsReady keeps an empty CD drive from raising
                 ' an error on RootFolder.
-                If drv.DriveType <> Scripting.DriveTypeConst.Removable Then
+                If drv.DriveType <> Scripting.DriveTypeConst.Removable And TvResourcesManager.Nodes(0).Nodes(0).Nodes(intIndex).Nodes.Count = 0 Then
                     If drv.IsReady Then
                         fldrs = drv.RootFolder.SubFolders
                         Dim intSub As Integer = 0
@@ -162,7 +162,7 @@ Public Class Form1
                 ' Each child node's Tag must be a full path for GetFolder.
                 fldrs = fso.GetFolder(e.Node.Nodes(intCount).Tag).SubFolders
                 Dim intIndexs As Integer = 0
-                If fldrs.Count <> 0 Then
+                If fldrs.Count <> 0 And e.Node.Nodes(intCount).Nodes.Count = 0 Then
                     For Each fldr In fldrs
                         nd = New TreeNode(fldr.Name, 0, 2)
                         e.Node.Nodes(intCount).Nodes.Add(nd)
@@ -183,8 +183,9 @@ Public Class Form1
     ''' </summary>
     Private Sub TvwFile_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TvResourcesManager.AfterSelect
 
-        ' The desktop row adds the My Computer text without clearing the list and without a Tag.
+        ' The desktop row lists the My Computer text alone, without a Tag.
         If e.Node.Tag = "" Then
+            LvResourcesManager.Items.Clear()
             LvResourcesManager.Items.Add(e.Node.Nodes(0).Text, 5)
         End If
         If e.Node.Tag <> "" And e.Node.Tag <> "1" Then

@@ -17,18 +17,24 @@ Public Class ResourcesManagerTests
         Directory.Delete(root, True)
     End Sub
 
-    ' Expands the tree from My Computer through the drive down to the folder, as a user does, and selects it.
-    Private Function Reach(ByVal folder As String) As TreeNode
+    ' Expands the tree from My Computer through the drive down to the folder, as a user does, and selects it;
+    ' again, each level is expanded, collapsed and expanded once more.
+    Private Function Reach(ByVal folder As String, Optional ByVal again As Boolean = False) As TreeNode
         Dim node As TreeNode = form.TvResourcesManager.Nodes(0).Nodes(0)
-        node.Expand()
+        Open(node, again)
         node = node.Nodes(0)
         For Each name As String In folder.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
-            node.Expand()
+            Open(node, again)
             node = node.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = name)
         Next
         form.TvResourcesManager.SelectedNode = node
         Return node
     End Function
+
+    Private Sub Open(ByVal node As TreeNode, ByVal again As Boolean)
+        node.Expand()
+        If again Then node.Collapse() : node.Expand()
+    End Sub
 
     Private Function Listed() As String
         Return String.Join(";", form.LvResourcesManager.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(3).Select(Function(s) s.Text))))
@@ -65,6 +71,20 @@ Public Class ResourcesManagerTests
         Reach(root)
         Assert.Equal("sub| |文件夹;a.txt|11|TXT 文件;b.dat|3000|DAT 文件", Listed())
         Assert.Equal("/\" & String.Join("\", root.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)) & "\sub", form.LvResourcesManager.Items(0).Tag)
+    End Sub
+
+    <Fact>
+    Public Sub ANodeExpandedAgainListsEachChildFolderOnce()
+        Dim folder As TreeNode = Reach(root, True)
+        Assert.Equal(1, folder.Parent.Nodes.Cast(Of TreeNode)().Count(Function(n) n.Text = folder.Text))
+        Assert.Equal("sub", String.Join(";", folder.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text)))
+    End Sub
+
+    <Fact>
+    Public Sub SelectingTheDesktopAfterAFolderListsMyComputerAlone()
+        Reach(root)
+        form.TvResourcesManager.SelectedNode = form.TvResourcesManager.Nodes(0)
+        Assert.Equal("我的电脑", Listed())
     End Sub
 
     <Fact>
