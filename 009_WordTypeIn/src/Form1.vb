@@ -78,8 +78,8 @@ Partial Public Class Form1
                     sSource(i) = " "c      '每8个插入一个空格
                     lbSource(Int((i - 1) / 66 + 1)).Text = lbSource(Int((i - 1) / 66 + 1)).Text & " " '控件中显示的有空格
                 Else
-                    ' Rnd returns a value below 1, so the character codes run from 97 to 121.
-                    sSource(i) = Chr(Int(Rnd() * 25 + 97))
+                    ' Rnd returns a value below 1, so the character codes run from 97 to 122.
+                    sSource(i) = Chr(Int(Rnd() * 26 + 97))
                     lbSource(Int((i - 1) / 66 + 1)).Text = lbSource(Int((i - 1) / 66 + 1)).Text & sSource(i)
                 End If
             Next
@@ -174,6 +174,7 @@ Partial Public Class Form1
                     Timer1.Enabled = True
                     ToolBarButton3.Text = "暂停(&P)"
                 End If
+                Panel1.Focus()
             Case 3
                 Me.Close()
         End Select
@@ -198,17 +199,14 @@ Partial Public Class Form1
             lbStart.Text = "测试结束"
             lbStart.Visible = True
             ' Speed is characters per minute: 461 characters in 50 seconds gives Int(553.2) = 553.
-            ' The checks are not exclusive, so several messages can appear one after another.
+            ' The checks are exclusive, so only the best rating met is shown.
             If Int(60 * iNum / iSecond) >= 550 And Int(100 * iCorrect / iNum) >= 90 Then
                 MessageBox.Show("哇，真棒，您的打字速度和正确率都非常优秀哦。", "优秀", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            End If
-            If Int(60 * iNum / iSecond) >= 450 And Int(100 * iCorrect / iNum) >= 80 Then
+            ElseIf Int(60 * iNum / iSecond) >= 450 And Int(100 * iCorrect / iNum) >= 80 Then
                 MessageBox.Show("不错哦，继续努力，一定会成功。", "良", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            End If
-            If Int(60 * iNum / iSecond) >= 350 And Int(100 * iCorrect / iNum) >= 60 Then
+            ElseIf Int(60 * iNum / iSecond) >= 350 And Int(100 * iCorrect / iNum) >= 60 Then
                 MessageBox.Show("嗯，还不错，继续努力哦。", "及格", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            End If
-            If Int(60 * iNum / iSecond) <= 350 And Int(100 * iCorrect / iNum) <= 50 Then
+            ElseIf Int(60 * iNum / iSecond) <= 350 And Int(100 * iCorrect / iNum) <= 50 Then
                 MessageBox.Show("还要继续努力才行哦，加油吧。", "不及格", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         ElseIf lbStart.Visible Then    '用户应该按回车键开始

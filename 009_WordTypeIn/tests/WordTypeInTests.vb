@@ -41,7 +41,9 @@ Public Class WordTypeInTests
         GetType(Control).GetMethod("OnKeyPress", Flags).Invoke(form.Panel1, {New KeyPressEventArgs(key)})
     End Sub
 
+    ' A click on the toolbar takes the keyboard focus under Mono.
     Private Sub ClickToolBar(ByVal form As WordTypeIn.Form1, ByVal button As ToolBarButton)
+        form.ToolBar1.Focus()
         GetType(ToolBar).GetMethod("OnButtonClick", Flags).Invoke(form.ToolBar1, {New ToolBarButtonClickEventArgs(button)})
     End Sub
 
@@ -119,7 +121,7 @@ Public Class WordTypeInTests
     End Sub
 
     <Fact>
-    Public Sub ThePauseButtonStopsTheClockOnItsFirstPressAndRestartsIt()
+    Public Sub ThePauseButtonStopsTheClockOnItsFirstPressAndRestartsItAndTypedKeysCountAfterIt()
         Using form As New WordTypeIn.Form1
             form.Show()
             form.mRandom.PerformClick()
@@ -130,11 +132,14 @@ Public Class WordTypeInTests
             ClickToolBar(form, form.ToolBarButton3)
             Assert.True(form.Timer1.Enabled)
             Assert.Equal("暂停(&P)", form.ToolBarButton3.Text)
+            Assert.True(form.Panel1.Focused)
+            Press(form, "#"c)
+            Assert.Equal("#", form.Label2.Text)
         End Using
     End Sub
 
     <Fact>
-    Public Sub TheKeyAfter461CharactersEndsTheTestWithItsRatings()
+    Public Sub TheKeyAfter461CharactersEndsTheTestWithTheBestRatingOnly()
         Using form As New WordTypeIn.Form1
             form.Show()
             form.mRandom.PerformClick()
@@ -144,7 +149,7 @@ Public Class WordTypeInTests
                 Press(form, c)
             Next
             Dim ratings = WithModal(Sub() Press(form, "a"c), Sub(f) f.Close())
-            Assert.Equal({"哇，真棒，您的打字速度和正确率都非常优秀哦。", "不错哦，继续努力，一定会成功。", "嗯，还不错，继续努力哦。"}, ratings)
+            Assert.Equal({"哇，真棒，您的打字速度和正确率都非常优秀哦。"}, ratings)
             Assert.Equal("测试结束", form.lbStart.Text)
             Assert.True(form.lbStart.Visible)
             Assert.False(form.Timer1.Enabled)
