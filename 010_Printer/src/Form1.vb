@@ -94,11 +94,17 @@ Public Class Form1
         ' The job takes the opened path as its name. It is empty if no file was opened.
         Me.PrintDocument1.DocumentName = Me.FileName
         Me.PrintPreviewDialog1.Document = Me.PrintDocument1
+        ' Mono's preview draws through a status-dialog controller it finds on the document (a print
+        ' leaves one there), or else puts its own there and leaves it: so none is set for the preview,
+        ' and the document's own is put back after it.
+        Dim controller As System.Drawing.Printing.PrintController = Me.PrintDocument1.PrintController
+        Me.PrintDocument1.PrintController = Nothing
         Try
             Me.PrintPreviewDialog1.ShowDialog()
         Catch nError As Exception
             System.Windows.Forms.MessageBox.Show(nError.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        Me.PrintDocument1.PrintController = controller
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
@@ -144,22 +150,24 @@ Public Class Form1
     Dim printPosition As Integer
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        printPosition = PrintTextPage(Me.RichTextBox1.Text, printPosition, Me.RichTextBox1.Font, e)
+        printPosition = PrintTextPage(Me.RichTextBox1.Text, printPosition, Me.RichTextBox1.Font, e, Me.PrintDocument1.PrintController.IsPreview)
         If Not e.HasMorePages Then printPosition = 0
     End Sub
 
     ''' <summary>
     ''' Draws as many whole lines of text, from start on, as fit within the page margins, and
     ''' returns where the next page starts. HasMorePages is set while text is left.
-    ''' It draws in points (the margins are in hundredths of an inch): Mono's PostScript printing
-    ''' draws text 100/72 times too large in the default unit, so lines would run off the page.
+    ''' A print is drawn in points (the margins are in hundredths of an inch), a preview in the
+    ''' default unit: Mono lays text out in the device's own unit whatever the page unit, points on
+    ''' its PostScript printing and pixels on the preview's bitmap.
     ''' </summary>
-    Friend Shared Function PrintTextPage(ByVal text As String, ByVal start As Integer, ByVal font As Font, ByVal e As System.Drawing.Printing.PrintPageEventArgs) As Integer
+    Friend Shared Function PrintTextPage(ByVal text As String, ByVal start As Integer, ByVal font As Font, ByVal e As System.Drawing.Printing.PrintPageEventArgs, Optional ByVal preview As Boolean = False) As Integer
         Dim chars As Integer, lines As Integer
         Dim format As New StringFormat(StringFormatFlags.LineLimit)
         Dim rest As String = text.Substring(start)
-        Dim area As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
-        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim factor As Single = If(preview, 1, 0.72F)
+        Dim area As New RectangleF(e.MarginBounds.X * factor, e.MarginBounds.Y * factor, e.MarginBounds.Width * factor, e.MarginBounds.Height * factor)
+        If Not preview Then e.Graphics.PageUnit = GraphicsUnit.Point
         e.Graphics.MeasureString(rest, font, area.Size, format, chars, lines)
         e.Graphics.DrawString(rest.Substring(0, chars), font, Brushes.Black, area, format)
         e.HasMorePages = start + chars < text.Length

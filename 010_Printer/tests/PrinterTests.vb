@@ -104,19 +104,54 @@ Public Class PrinterTests
         End Using
     End Sub
 
+    ' Opens the preview and reads its pages before it closes: where each line of text starts
+    ' (its leftmost and topmost inked pixel), page after page.
+    Private Function PreviewedLines(ByVal form As Printer.Form1) As List(Of Drawing.Point)
+        Dim found As New List(Of Drawing.Point)
+        WithModal(Sub() form.MenuItem7.PerformClick(),
+                  Sub(f)
+                      Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Flags).GetValue(CType(f, PrintPreviewDialog).PrintPreviewControl)
+                      If pages Is Nothing Then Exit Sub
+                      For Each page As Drawing.Printing.PreviewPageInfo In pages
+                          Dim image As Drawing.Bitmap = page.Image, above = -1
+                          For y = 0 To image.Height - 1
+                              Dim row = y, x = Enumerable.Range(0, image.Width).Where(Function(i) image.GetPixel(i, row).R < 128).DefaultIfEmpty(-1).First()
+                              If x >= 0 AndAlso above < 0 Then found.Add(New Drawing.Point(x, y))
+                              above = x
+                          Next
+                      Next
+                      f.Close()
+                  End Sub)
+        Return found
+    End Function
+
+    ' Every line whole, from the first one, inside the margins.
+    Private Sub AssertPreviewShows(ByVal form As Printer.Form1)
+        Dim found = PreviewedLines(form)
+        Assert.Equal(form.RichTextBox1.Lines.Length, found.Count)
+        Assert.InRange(found.Min(Function(p) p.X), form.PrintDocument1.DefaultPageSettings.Margins.Left, 200)
+        Assert.InRange(found.Min(Function(p) p.Y), form.PrintDocument1.DefaultPageSettings.Margins.Top, 200)
+    End Sub
+
     <Fact>
-    Public Sub PreviewDrawsALongTextOnPagesUntilTheLastEndsIt()
+    Public Sub PreviewShowsALongTextWholeOnItsPages()
         Using form As New Printer.Form1
             form.Show()
             form.RichTextBox1.Text = String.Join(vbLf, Enumerable.Range(1, 300).Select(Function(i) "Line " & i))
-            Dim pages As New List(Of Boolean)
-            AddHandler form.PrintDocument1.PrintPage, Sub(s, e) pages.Add(e.HasMorePages)
-            For run = 1 To 2
-                pages.Clear()
-                WithModal(Sub() form.MenuItem7.PerformClick(), Sub(f) If pages.Count > 0 AndAlso Not pages.Last() Then f.Close())
-                Assert.InRange(pages.Count, 3, 20)
-                Assert.Equal(pages.Count - 1, pages.Where(Function(more) more).Count())
-            Next
+            AssertPreviewShows(form)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PreviewThenPrintThenPreview()
+        Using form As New Printer.Form1
+            form.Show()
+            form.RichTextBox1.Text = "Delta " & String.Join(vbLf, Enumerable.Range(1, 150))
+            AssertPreviewShows(form)
+            Dim before = PdfsNow()
+            WithModal(Sub() form.MenuItem9.PerformClick(), Sub(f) f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick)))
+            Assert.Equal(form.RichTextBox1.Lines, Lines(PrintedText(before, "Delta 1")))
+            AssertPreviewShows(form)
         End Using
     End Sub
 
