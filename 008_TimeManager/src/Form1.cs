@@ -52,11 +52,12 @@ namespace TimeManager
         //Form overrides dispose to clean up the component list.
         protected override void Dispose(bool disposing)
         {
-            // Managed components such as the three timers and the tray icon are disposed only on
-            // an explicit Dispose. They belong to the components container created in
-            // InitializeComponent.
+            // Managed components such as the three timers are disposed only on an explicit Dispose.
+            // They belong to the components container created in InitializeComponent; the tray icon
+            // is disposed here too, as Mono does not add it to that container.
             if (disposing)
             {
+                NotifyIcon1.Dispose();
                 if (components != null)
                 {
                     components.Dispose();
@@ -1973,7 +1974,7 @@ namespace TimeManager
         private void BtOK_Click(object sender, EventArgs e)
         {
             // The alarm is only checked once this is pressed. Timer2 uses the default interval and
-            // is never stopped by the code shown.
+            // stops itself once the alarm has spoken.
             Timer2.Enabled = true;
             Interaction.MsgBox("闹铃已设定");
         }
@@ -1992,9 +1993,7 @@ namespace TimeManager
                 if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0 & StringType.StrCmp(DateAndTime.Now.Date.ToShortDateString(), Strings.Trim(ComboDate.Text), false) == 0)
                 {
                     Alarm();
-                    // This stops Timer1, which freezes the window title and the clock hands.
-                    // Timer2 keeps running.
-                    Timer1.Enabled = false;
+                    Timer2.Enabled = false;
                 }
             }
             if (RBtWeek.Checked == true)
@@ -2005,7 +2004,7 @@ namespace TimeManager
                 if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0 & StringType.StrCmp(EngWeektoChina(DateTime.Now.Date.DayOfWeek.ToString()), Strings.Trim(ComboWeek.Text), false) == 0)
                 {
                     Alarm();
-                    Timer1.Enabled = false;
+                    Timer2.Enabled = false;
                 }
             }
             if (RBtNo.Checked == true)
@@ -2014,7 +2013,7 @@ namespace TimeManager
                 if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0)
                 {
                     Alarm();
-                    Timer1.Enabled = false;
+                    Timer2.Enabled = false;
                 }
             }
         }
@@ -2150,19 +2149,20 @@ namespace TimeManager
             if (i == 10)
             {
                 // j starts at 1 and is shown before it is incremented, so the first carry displays
-                // 1.bmp.
+                // 1.bmp. It wraps after 9, and comes back to 1 just after its 0 is shown.
                 DigitalFileName2 = j.ToString() + ".bmp";
                 a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName2);
                 PictureBox5.Image = a;
-                j += 1;
-                if (j == 10)
+                j = (j + 1) % 10;
+                if (j == 1)
                 {
-                    // The third digit sits in PictureBox3 (x = 56) and carries when j reaches 10.
+                    // The third digit sits in PictureBox3 (x = 56) and carries when j has shown 0;
+                    // k counts the same way.
                     DigitalFileName3 = k.ToString() + ".bmp";
                     a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName3);
                     PictureBox3.Image = a;
-                    k += 1;
-                    if (k == 10)
+                    k = (k + 1) % 10;
+                    if (k == 1)
                     {
                         // l is incremented before its image is loaded, so the leftmost box,
                         // PictureBox4 (x = 10), shows the new value.
@@ -2172,9 +2172,7 @@ namespace TimeManager
                         DigitalFileName4 = l.ToString() + ".bmp";
                         a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName4);
                         PictureBox4.Image = a;
-                        k = 0;
                     }
-                    j = 1;
                 }
                 i = 0;
             }
@@ -2194,7 +2192,7 @@ namespace TimeManager
             PictureBox3.Image = a;
             PictureBox4.Image = a;
             PictureBox5.Image = a;
-            Timer1.Enabled = false;
+            Timer3.Enabled = false;
             // These are the same start values the constructor sets, so a reset behaves like a
             // fresh start.
             i = 0;

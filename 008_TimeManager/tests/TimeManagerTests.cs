@@ -38,7 +38,7 @@ public class TimeManagerTests
         return text;
     }
 
-    // Arms the alarm for this minute with the chosen kind of date, lets Timer2 tick, and returns what the agent said.
+    // Arms the alarm for this minute with the chosen kind of date, lets Timer2 tick for half a second, and returns what the agent said.
     private static string AlarmNow(Action<Form1> chooseDate)
     {
         if (DateTime.Now.Second >= 55)
@@ -57,9 +57,11 @@ public class TimeManagerTests
                 form.NumericUpDown2.Value = DateTime.Now.Minute;
                 form.ComboAlarmTxt.Text = "wake up, it is test time";
                 Assert.Equal("闹铃已设定", ClickAndCloseMessage(form.BtOK));
-                Assert.True(form.Timer2.Enabled);
-                Raise(form.Timer2, "OnTick", EventArgs.Empty);
-                Assert.Equal(said.ToString() == "", form.Timer1.Enabled);
+                for (DateTime end = DateTime.Now.AddMilliseconds(500); DateTime.Now < end; )
+                    Application.DoEvents();
+                // The clock goes on; the alarm's own timer stops once it has spoken.
+                Assert.True(form.Timer1.Enabled);
+                Assert.Equal(said.ToString() == "", form.Timer2.Enabled);
             }
         }
         finally
@@ -93,7 +95,7 @@ public class TimeManagerTests
     [Fact]
     public void AlarmSpeaksTheTextAtTheSetTimeForNoDateTheDateAndTheWeekday()
     {
-        Assert.StartsWith("BIRDIE: wake up, it is test time" + Environment.NewLine, AlarmNow(f => f.RBtNo.Checked = true));
+        Assert.Equal("BIRDIE: wake up, it is test time" + Environment.NewLine, AlarmNow(f => f.RBtNo.Checked = true));
         Assert.Contains("BIRDIE: wake up", AlarmNow(f => f.RBtDate.Checked = true));
         string today = (string)typeof(Form1).GetMethod("EngWeektoChina", BindingFlags.NonPublic | BindingFlags.Instance)
             .Invoke(new Form1(), new object[] { DateTime.Now.DayOfWeek.ToString() });
@@ -170,19 +172,21 @@ public class TimeManagerTests
             Assert.True(form.Timer3.Enabled);
             form.BtStop.PerformClick();
             Assert.False(form.Timer3.Enabled);
-            for (int tick = 1; tick <= 8910; tick++)
+            for (int tick = 1; tick <= 10000; tick++)
             {
                 Raise(form.Timer3, "OnTick", EventArgs.Empty);
                 if (tick == 1) Assert.True(Shows(form.PictureBox1, 0));
                 if (tick == 10) Assert.True(Shows(form.PictureBox1, 9) && Shows(form.PictureBox5, 1));
-                if (tick == 20) Assert.True(Shows(form.PictureBox5, 2));
-                if (tick == 90) Assert.True(Shows(form.PictureBox5, 9) && Shows(form.PictureBox3, 1));
-                if (tick == 100) Assert.True(Shows(form.PictureBox5, 1));
-                if (tick == 810) Assert.True(Shows(form.PictureBox4, 1) && Shows(form.PictureBox3, 9));
+                // Each digit counts 0 to 9 and carries every ten: 1.00 after 100 ticks, 10.00 after 1000.
+                if (tick == 100) Assert.True(Shows(form.PictureBox3, 1) && Shows(form.PictureBox5, 0));
+                if (tick == 1000) Assert.True(Shows(form.PictureBox4, 1) && Shows(form.PictureBox3, 0) && Shows(form.PictureBox5, 0));
             }
             // The tenth carry of the leftmost digit wraps it to 0.
-            Assert.True(Shows(form.PictureBox4, 0) && Shows(form.PictureBox3, 9));
+            Assert.True(Shows(form.PictureBox4, 0) && Shows(form.PictureBox3, 0));
+            form.BtStart.PerformClick();
             form.BtReset.PerformClick();
+            // The reset stops the stopwatch and leaves the clock running.
+            Assert.True(form.Timer1.Enabled && !form.Timer3.Enabled);
             Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox3, 0) && Shows(form.PictureBox4, 0) && Shows(form.PictureBox5, 0));
             Raise(form.Timer3, "OnTick", EventArgs.Empty);
             Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox5, 0));
