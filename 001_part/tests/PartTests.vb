@@ -24,25 +24,6 @@ Public Class PartTests
         End Using
     End Function
 
-    ' Clicks the button, answers OK to each message box it opens, and returns their texts.
-    Private Shared Function Click(ByVal button As Button) As String()
-        Dim texts As New List(Of String)
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If f.Modal Then
-                                           texts.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-                                           f.DialogResult = DialogResult.OK
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        button.PerformClick()
-        timer.Stop()
-        Return texts.ToArray()
-    End Function
-
     <Fact>
     Public Sub MainWindowMenusOpenTheirScreensAndArrangeWindows()
         Using main As New FrmMain
@@ -75,7 +56,7 @@ Public Class PartTests
                 form.Show()
                 form.TxtUserName.Text = entry(0)
                 form.TxtUserPassword.Text = "p1"
-                Assert.Equal({entry(1)}, Click(form.BtOK))
+                Assert.Equal({entry(1)}, WithModal(AddressOf form.BtOK.PerformClick))
             End Using
         Next
         Assert.Equal("p1", Query("SELECT 密码 FROM userID WHERE 用户名 = 'u1'"))
@@ -90,7 +71,7 @@ Public Class PartTests
                 form.TxtUserName.Text = entry(0)
                 form.TxtUserPassword.Text = entry(1)
                 form.TxtNewPassword.Text = "secret"
-                Assert.Equal(entry(2), Click(form.Button2).LastOrDefault())
+                Assert.Equal(entry(2), WithModal(AddressOf form.Button2.PerformClick).LastOrDefault())
             End Using
         Next
         Assert.Equal("secret", Query("SELECT 密码 FROM userID WHERE 用户名 = 'admin'"))
@@ -105,7 +86,7 @@ Public Class PartTests
                 form.ComboGrade.Text = "初三"
                 form.TxtInspector.Text = "孙老师"
                 form.TxtClassroom.Text = "303"
-                Assert.Equal({entry(1)}, Click(form.BtOK))
+                Assert.Equal({entry(1)}, WithModal(AddressOf form.BtOK.PerformClick))
             End Using
         Next
         Assert.Equal("初三|孙老师|303", Query("SELECT 年级 || '|' || 班主任 || '|' || 教室 FROM Class_Info WHERE 班号 = '301'"))
@@ -131,19 +112,19 @@ Public Class PartTests
             Assert.False(form.TxtInspector.Enabled)
             form.BtModify.PerformClick()
             form.TxtInspector.Text = " "
-            Assert.Equal({"请选择班号！"}, Click(form.BtUpdate))
+            Assert.Equal({"请选择班号！"}, WithModal(AddressOf form.BtUpdate.PerformClick))
             form.TxtInspector.Text = "周老师"
             form.TxtClassroom.Text = "abc"
-            Assert.Equal({"请输入数字！"}, Click(form.BtUpdate))
+            Assert.Equal({"请输入数字！"}, WithModal(AddressOf form.BtUpdate.PerformClick))
             form.TxtClassroom.Text = "305"
-            Assert.Equal({"修改班级信息成功！"}, Click(form.BtUpdate))
+            Assert.Equal({"修改班级信息成功！"}, WithModal(AddressOf form.BtUpdate.PerformClick))
             Assert.Equal(2, form.mytable.Rows.Count)
             Assert.Equal("周老师|305", Query("SELECT 班主任 || '|' || 教室 FROM Class_Info WHERE 班号 = '101'"))
             form.BtNext.PerformClick()
             form.BtNext.PerformClick()
             Assert.Equal("201", form.TxtClassno.Text)
-            Assert.Equal({"确定要删除改记录吗？"}, Click(form.BtDelete))
-            Assert.Equal({"修改班级信息成功！"}, Click(form.BtUpdate))
+            Assert.Equal({"确定要删除改记录吗？"}, WithModal(AddressOf form.BtDelete.PerformClick))
+            Assert.Equal({"修改班级信息成功！"}, WithModal(AddressOf form.BtUpdate.PerformClick))
             Assert.Equal("101|初一|周老师|305", Query("SELECT group_concat(班号 || '|' || 年级 || '|' || 班主任 || '|' || 教室) FROM Class_Info"))
         End Using
     End Sub
@@ -157,7 +138,7 @@ Public Class PartTests
                 form.TxtSID.Text = "1002"
                 form.TxtCourseno.Text = "2"
                 form.TxtResult.Text = entry(1)
-                Assert.Equal({entry(2)}, Click(form.BtOK))
+                Assert.Equal({entry(2)}, WithModal(AddressOf form.BtOK.PerformClick))
             End Using
         Next
         Assert.Equal("1002|2|88.0|2024-03-01 00:00:00", Query("SELECT 学号 || '|' || 课程编号 || '|' || 分数 || '|' || 考试时间 FROM result_Info WHERE 编号 = 5"))
@@ -173,18 +154,18 @@ Public Class PartTests
             Assert.Equal("92.5", form.Txtresult.Text)
             form.BtModify.PerformClick()
             form.Txtresult.Text = "abc"
-            Assert.Equal({"请输入分数"}, Click(form.BtUpdate))
+            Assert.Equal({"请输入分数"}, WithModal(AddressOf form.BtUpdate.PerformClick))
             form.Txtresult.Text = "95"
             form.Txtdate.Text = "2024-02-30"
-            Assert.Equal({"考试日期！"}, Click(form.BtUpdate))
+            Assert.Equal({"考试日期！"}, WithModal(AddressOf form.BtUpdate.PerformClick))
             form.Txtdate.Text = "2024-02-01"
-            Assert.Equal({"修改课程信息成功！"}, Click(form.BtUpdate))
+            Assert.Equal({"修改课程信息成功！"}, WithModal(AddressOf form.BtUpdate.PerformClick))
             Assert.Equal("95.0|2024-02-01 00:00:00", Query("SELECT 分数 || '|' || 考试时间 FROM result_Info WHERE 编号 = 2"))
             form.BtLast.PerformClick()
             Assert.Equal("1003", form.TxtSID.Text)
-            Assert.Equal({"确定要删除改记录吗？"}, Click(form.BtDelete))
+            Assert.Equal({"确定要删除改记录吗？"}, WithModal(AddressOf form.BtDelete.PerformClick))
             Assert.Equal("0", Query("SELECT COUNT(*) FROM result_Info WHERE 学号 = 1003"))
-            Click(form.BtDelete)
+            WithModal(AddressOf form.BtDelete.PerformClick)
             Assert.Equal("95", form.Txtresult.Text)
         End Using
     End Sub
@@ -196,13 +177,13 @@ Public Class PartTests
             form.DgstInfo.Focus()
             form.TxtSearchValue.Focus()
             form.TxtSearchValue.Text = "1001"
-            Assert.Empty(Click(form.BtInquire))
+            Assert.Empty(WithModal(AddressOf form.BtInquire.PerformClick))
             Dim results As DataView = form.DgstInfo.DataSource
             Assert.Equal(2, results.Count)
             Assert.Equal("张三", results(0)("姓名"))
             Assert.Equal(92.5, results(1)("分数"))
             form.TxtSearchValue.Text = "9999"
-            Assert.Single(Click(form.BtInquire))
+            Assert.Single(WithModal(AddressOf form.BtInquire.PerformClick))
             Assert.Equal(0, CType(form.DgstInfo.DataSource, DataView).Count)
         End Using
     End Sub

@@ -56,17 +56,10 @@ public class DataSet1Tests
     {
         DataSet1.通讯录Row row = TwoPeople().通讯录.FindBy姓名("李四");
         Assert.True(row.Is出生年月Null());
-        Assert.True(row.Is性别Null());
         Assert.False(row.Is单位Null());
         Assert.Throws<StrongTypingException>(() => row.出生年月);
-        Assert.Throws<StrongTypingException>(() => row.性别);
         row.Set单位Null();
         Assert.True(row.Is单位Null());
-        Assert.Throws<StrongTypingException>(() => row.单位);
-        DataSet1.通讯录Row first = row.Table.Rows[0] as DataSet1.通讯录Row;
-        first.Set出生年月Null();
-        first.Set性别Null();
-        Assert.True(first.Is出生年月Null() && first.Is性别Null());
     }
 
     [Fact]

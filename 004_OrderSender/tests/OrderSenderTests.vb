@@ -2,25 +2,6 @@ Imports System.IO
 
 Public Class OrderSenderTests
 
-    ' Closes the message box the form opens and keeps its text.
-    Private Function ClickAndCloseMessage(ByVal button As Button) As String
-        Dim text As String = Nothing
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If f.Modal Then
-                                           text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                                           f.Close()
-                                           timer.Stop()
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        button.PerformClick()
-        Return text
-    End Function
-
     <Fact>
     Public Sub SendOrderSavesTheFormAndReplacesTheOrderBefore()
         Directory.CreateDirectory("/Order")
@@ -32,7 +13,7 @@ Public Class OrderSenderTests
                 form.txtEmail.Text = name & "@example.org"
                 form.txtAddress.Text = "1 Main St"
                 form.Show()
-                Assert.Equal("订单已提交/Order/Order.xml", ClickAndCloseMessage(form.BtSave))
+                Assert.Equal({"订单已提交/Order/Order.xml"}, WithModal(AddressOf form.BtSave.PerformClick))
             End Using
         Next
         Dim order = XDocument.Load("/Order/Order.xml").Root

@@ -13,9 +13,10 @@ Public Class InfoManageTests
         Updateflag = False
     End Sub
 
-    Private Function Query(ByVal sql As String) As List(Of Object())
+    Private Function Query(ByVal sql As String, Optional ByVal name As String = Nothing) As List(Of Object())
         Dim rows As New List(Of Object())
         Using connection As New SqliteConnection("Data Source=" & dbPath), command As New SqliteCommand(sql, connection)
+            If name IsNot Nothing Then command.Parameters.AddWithValue("@name", name)
             connection.Open()
             Using reader = command.ExecuteReader()
                 While reader.Read()
@@ -29,7 +30,7 @@ Public Class InfoManageTests
     End Function
 
     Private Function Player(ByVal name As String) As Object()
-        Return Query("select * from PlayerInfo where 球员姓名 = '" & name & "'").SingleOrDefault()
+        Return Query("select * from PlayerInfo where 球员姓名 = @name", name).SingleOrDefault()
     End Function
 
     Private Shared Function Listed(ByVal form As Form1) As String()
@@ -44,26 +45,6 @@ Public Class InfoManageTests
             Threading.Thread.Sleep(20)
         End While
     End Sub
-
-    ' Answers the modal dialog that the action opens and returns a message box's text.
-    Private Shared Function Answer(ByVal action As Action, ByVal result As DialogResult) As String
-        Dim text As String = Nothing
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If f.Modal Then
-                                           timer.Stop()
-                                           Dim field = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                           If field IsNot Nothing Then text = field.GetValue(f)
-                                           f.DialogResult = result
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        action()
-        Return text
-    End Function
 
     Private Shared Function Activate(ByVal form As Form1, ByVal index As Integer) As FrmBasicInfo
         form.LvInfo.SelectedItems.Clear()
@@ -103,10 +84,10 @@ Public Class InfoManageTests
         Using form As New Form1
             form.Show()
             form.ColorDialog1.Color = Color.Red
-            Answer(AddressOf form.MenuFontColor.PerformClick, DialogResult.OK)
+            WithModal(AddressOf form.MenuFontColor.PerformClick)
             Assert.Equal(Color.Red.ToArgb(), form.LvInfo.ForeColor.ToArgb())
             form.ColorDialog1.Color = Color.Blue
-            Answer(AddressOf form.MenuBackColor.PerformClick, DialogResult.OK)
+            WithModal(AddressOf form.MenuBackColor.PerformClick)
             Assert.Equal(Color.Blue.ToArgb(), form.LvInfo.BackColor.ToArgb())
         End Using
     End Sub
@@ -140,9 +121,9 @@ Public Class InfoManageTests
     Public Sub AddRefusesAnEmptyNameAndANameAlreadyThere()
         Using add As New FrmAdd
             add.Show()
-            Assert.Equal("球员姓名不能为空", Answer(AddressOf add.BtAdd.PerformClick, DialogResult.OK))
+            Assert.Equal({"球员姓名不能为空"}, WithModal(AddressOf add.BtAdd.PerformClick))
             add.TxtName.Text = "李强"
-            Assert.Equal("这个球员已存在了，请重新输入球员姓名。", Answer(AddressOf add.BtAdd.PerformClick, DialogResult.OK))
+            Assert.Equal({"这个球员已存在了，请重新输入球员姓名。"}, WithModal(AddressOf add.BtAdd.PerformClick))
             Assert.False(add.IsDisposed)
         End Using
         Assert.Equal(3, Query("select * from PlayerInfo").Count)
@@ -264,7 +245,7 @@ Public Class InfoManageTests
         Using form As New Form1
             form.Show()
             Dim details = Activate(form, 0)
-            Answer(AddressOf details.BtDelete.PerformClick, DialogResult.Cancel)
+            WithModal(AddressOf details.BtDelete.PerformClick, DialogResult.Cancel)
             Assert.True(details.IsDisposed)
             Assert.NotNull(Player("张伟"))
             details = Activate(form, 0)
@@ -272,7 +253,7 @@ Public Class InfoManageTests
             details.BtUpdate.PerformClick()
             Pump()
             Using other = Activate(form, 1)
-                Assert.Equal("确定删除信息吗?", Answer(AddressOf details.BtDelete.PerformClick, DialogResult.OK))
+                Assert.Equal({"确定删除信息吗?"}, WithModal(AddressOf details.BtDelete.PerformClick))
             End Using
             Assert.Null(Player("张伟"))
             Assert.NotNull(Player("李强"))
@@ -286,9 +267,9 @@ Public Class InfoManageTests
         Using form As New Form1
             form.Show()
             form.LvInfo.Items(1).Selected = True
-            Answer(AddressOf form.MenuDelete.PerformClick, DialogResult.Cancel)
+            WithModal(AddressOf form.MenuDelete.PerformClick, DialogResult.Cancel)
             Assert.NotNull(Player("李强"))
-            Answer(AddressOf form.MenuDelete.PerformClick, DialogResult.OK)
+            WithModal(AddressOf form.MenuDelete.PerformClick)
             Assert.Null(Player("李强"))
             Pump()
             Assert.Equal({"张伟", "王芳"}, Listed(form))

@@ -10,12 +10,13 @@ Public Class OrderDisposalTests
 
     ' What the service logs to the console during a test.
     Private ReadOnly output As New StringWriter
+    Private ReadOnly synced As TextWriter = TextWriter.Synchronized(output)
     Private ReadOnly console As TextWriter = System.Console.Out
 
     ' Each test starts from the order file as 004_OrderSender writes it and /Order/Order.mdb made
     ' afresh from the schema that ships with the part.
     Public Sub New()
-        System.Console.SetOut(TextWriter.Synchronized(output))
+        System.Console.SetOut(synced)
         Directory.CreateDirectory("/Order")
         WriteOrder("alice@example.org")
         File.Delete("/Order/Order.mdb")
@@ -50,7 +51,12 @@ Public Class OrderDisposalTests
     End Sub
 
     Private Function Logged(ByVal text As String) As Boolean
-        Return SpinWait.SpinUntil(Function() output.ToString().Contains(text), 20000)
+        ' Read under the writer's lock, as the service writes from its own threads.
+        Return SpinWait.SpinUntil(Function()
+                                      SyncLock synced
+                                          Return output.ToString().Contains(text)
+                                      End SyncLock
+                                  End Function, 20000)
     End Function
 
     <Fact>

@@ -5,36 +5,11 @@ Public Class WordTypeInTests
 
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    ' Runs the handler for each modal window the action opens, in order, and keeps each window's text.
-    Private Function WithModal(ByVal action As Action, ByVal handler As Action(Of Form)) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If f.Modal AndAlso f.Visible Then
-                                           Dim field = f.GetType().GetField("msgbox_text", Flags)
-                                           texts.Add(If(field Is Nothing, f.Text, field.GetValue(f)))
-                                           handler(f)
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        action()
-        timer.Stop()
-        Return texts
-    End Function
-
     ' Chooses the file in the open dialog the way a user does: its name typed, then the open button.
     ' The dialog starts in the file's own folder, which holds no pictures to make thumbnails of.
     Private Sub OpenFile(ByVal form As WordTypeIn.Form1, ByVal path As String)
         form.OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(path)
-        WithModal(Sub() form.mOpen.PerformClick(),
-                  Sub(f)
-                      Dim dialog As FileDialog = form.OpenFileDialog1
-                      GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dialog).Text = path
-                      CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(dialog), Button).PerformClick()
-                  End Sub)
+        WithModal(AddressOf form.mOpen.PerformClick, handler:=Sub(f) ChooseFile(form.OpenFileDialog1, path))
     End Sub
 
     Private Sub Press(ByVal form As WordTypeIn.Form1, ByVal key As Char)
@@ -148,7 +123,7 @@ Public Class WordTypeInTests
             For Each c In SourceText(form).Substring(0, 461)
                 Press(form, c)
             Next
-            Dim ratings = WithModal(Sub() Press(form, "a"c), Sub(f) f.Close())
+            Dim ratings = WithModal(Sub() Press(form, "a"c))
             Assert.Equal({"哇，真棒，您的打字速度和正确率都非常优秀哦。"}, ratings)
             Assert.Equal("测试结束", form.lbStart.Text)
             Assert.True(form.lbStart.Visible)
@@ -166,7 +141,7 @@ Public Class WordTypeInTests
                 Press(form, "#"c)
             Next
             GetType(WordTypeIn.Form1).GetField("iSecond", Flags).SetValue(form, 100)
-            Assert.Equal({"还要继续努力才行哦，加油吧。"}, WithModal(Sub() Press(form, "a"c), Sub(f) f.Close()))
+            Assert.Equal({"还要继续努力才行哦，加油吧。"}, WithModal(Sub() Press(form, "a"c)))
         End Using
     End Sub
 

@@ -7,37 +7,10 @@ Public Class PrinterTests
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
 
-    ' While the action runs, answers each message box it opens with its default button and keeps
-    ' its text; the topmost other modal window goes to the handler, tick after tick until it closes.
-    ' Clicks are posted, so that a window they open is met by the next tick.
-    Private Function WithModal(ByVal action As Action, Optional ByVal handler As Action(Of Form) = Nothing) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim answered As New HashSet(Of Form)
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(o) o.Modal AndAlso o.Visible)
-                                   Dim field = If(f Is Nothing, Nothing, f.GetType().GetField("msgbox_text", Flags))
-                                   If field Is Nothing AndAlso f IsNot Nothing Then
-                                       handler(f)
-                                   ElseIf field IsNot Nothing AndAlso answered.Add(f) Then
-                                       texts.Add(field.GetValue(f))
-                                       f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick))
-                                   End If
-                               End Sub
-        timer.Start()
-        action()
-        timer.Stop()
-        Return texts
-    End Function
-
-    ' Types the name into the file dialog and presses its open or save button, as a user does.
-    Private Function ChooseFile(ByVal dialog As FileDialog, ByVal name As String) As Action(Of Form)
-        dialog.InitialDirectory = folder
-        Return Sub(f)
-                   GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dialog).Text = name
-                   f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick))
-               End Sub
-    End Function
+    ' Presses the print dialog's print button; the click is posted, so that a window it opens is met by the next tick.
+    Private Sub Accept(ByVal f As Form)
+        f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick))
+    End Sub
 
     ' Where cups-pdf writes this user's prints: the Out line of its configuration.
     Private Function PdfFolder() As String
@@ -76,7 +49,8 @@ Public Class PrinterTests
     Private Function OpenThreeLines(ByVal form As Printer.Form1, ByVal marker As String) As String
         Dim name = Path.Combine(folder, "three.txt")
         File.WriteAllText(name, marker & " one" & vbLf & "two" & vbLf & "three" & vbLf)
-        Dim messages = WithModal(Sub() form.MenuItem2.PerformClick(), ChooseFile(form.OpenFileDialog1, name))
+        form.OpenFileDialog1.InitialDirectory = folder
+        Dim messages = WithModal(AddressOf form.MenuItem2.PerformClick, handler:=Sub(f) ChooseFile(form.OpenFileDialog1, name))
         Assert.Equal({"文件读取完毕，已经读到文件末尾。"}, messages)
         Return name
     End Function
@@ -90,7 +64,8 @@ Public Class PrinterTests
             Assert.Equal(name, form.FileName)
             form.RichTextBox1.Text = "saved text" & vbLf & "line two"
             Dim saved = Path.Combine(folder, "saved.txt")
-            WithModal(Sub() form.MenuItem3.PerformClick(), ChooseFile(form.SaveFileDialog1, saved))
+            form.SaveFileDialog1.InitialDirectory = folder
+            WithModal(AddressOf form.MenuItem3.PerformClick, handler:=Sub(f) ChooseFile(form.SaveFileDialog1, saved))
             Assert.Equal(form.RichTextBox1.Text, File.ReadAllText(saved))
         End Using
     End Sub
@@ -99,7 +74,7 @@ Public Class PrinterTests
     Public Sub SavingWithoutANameWarns()
         Using form As New Printer.Form1
             form.Show()
-            Dim messages = WithModal(Sub() form.MenuItem3.PerformClick(), Sub(f) f.BeginInvoke(New Action(AddressOf f.CancelButton.PerformClick)))
+            Dim messages = WithModal(AddressOf form.MenuItem3.PerformClick, DialogResult.Cancel)
             Assert.Equal({"请输入您要保存的文件名。"}, messages)
         End Using
     End Sub
@@ -108,8 +83,8 @@ Public Class PrinterTests
     ' (its leftmost and topmost inked pixel), page after page.
     Private Function PreviewedLines(ByVal form As Printer.Form1) As List(Of Drawing.Point)
         Dim found As New List(Of Drawing.Point)
-        WithModal(Sub() form.MenuItem7.PerformClick(),
-                  Sub(f)
+        WithModal(AddressOf form.MenuItem7.PerformClick,
+                  handler:=Sub(f)
                       Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Flags).GetValue(CType(f, PrintPreviewDialog).PrintPreviewControl)
                       If pages Is Nothing Then Exit Sub
                       For Each page As Drawing.Printing.PreviewPageInfo In pages
@@ -149,7 +124,7 @@ Public Class PrinterTests
             form.RichTextBox1.Text = "Delta " & String.Join(vbLf, Enumerable.Range(1, 150))
             AssertPreviewShows(form)
             Dim before = PdfsNow()
-            WithModal(Sub() form.MenuItem9.PerformClick(), Sub(f) f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick)))
+            WithModal(AddressOf form.MenuItem9.PerformClick, handler:=AddressOf Accept)
             Assert.Equal(form.RichTextBox1.Lines, Lines(PrintedText(before, "Delta 1")))
             AssertPreviewShows(form)
         End Using
@@ -162,7 +137,7 @@ Public Class PrinterTests
             OpenThreeLines(form, "Bravo")
             form.RichTextBox1.AppendText(String.Join(vbLf, Enumerable.Range(1, 100).Select(Function(i) "Row " & i)))
             Dim before = PdfsNow()
-            WithModal(Sub() form.MenuItem9.PerformClick(), Sub(f) f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick)))
+            WithModal(AddressOf form.MenuItem9.PerformClick, handler:=AddressOf Accept)
             Dim printed = PrintedText(before, "Bravo one")
             Assert.Equal(2, printed.Split(ChrW(12)).Where(Function(p) p.Trim() <> "").Count())
             Assert.Equal(form.RichTextBox1.Lines, Lines(printed))

@@ -12,26 +12,7 @@ Public Class RecorderTests
     ' Runs the action; each file dialog it opens gets the path typed into it (no path: answered with reply), a message box is answered with reply and its text kept.
     Private Sub Answer(ByVal action As Action, Optional ByVal dialog As FileDialog = Nothing, Optional ByVal file As String = Nothing,
                        Optional ByVal reply As DialogResult = DialogResult.OK)
-        Dim timer As New Timer With {.Interval = 100}
-        Dim answered As New HashSet(Of Form)
-        AddHandler timer.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms
-                    If Not f.Modal OrElse Not answered.Add(f) Then Continue For
-                    Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    If text Is Nothing AndAlso file IsNot Nothing Then
-                        GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog).Text = file
-                        CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
-                    Else
-                        If text IsNot Nothing Then Messages.Add(text.GetValue(f))
-                        f.DialogResult = reply
-                    End If
-                    Exit For
-                Next
-            End Sub
-        timer.Start()
-        action()
-        timer.Dispose()
+        Messages.AddRange(WithModal(action, reply, If(file Is Nothing, Nothing, New Action(Of Form)(Sub(f) ChooseFile(dialog, file)))))
     End Sub
 
     ' Lets the form's timer run for a while.

@@ -46,26 +46,6 @@ Public Class ResourcesManagerTests
         Next
     End Sub
 
-    ' Closes the message box the form opens and keeps its text.
-    Private Function ClickAndCloseMessage(ByVal item As MenuItem) As String
-        Dim text As String = Nothing
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If f.Modal Then
-                                           text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                                           f.Close()
-                                           timer.Stop()
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        item.PerformClick()
-        timer.Stop()
-        Return text
-    End Function
-
     <Fact>
     Public Sub SelectingAFolderReachedThroughTheDriveListsItsFoldersThenFiles()
         Reach(root)
@@ -110,7 +90,7 @@ Public Class ResourcesManagerTests
         Assert.Equal("hello world", File.ReadAllText(Path.Combine(root, "sub/a.txt")))
         Assert.True(File.Exists(Path.Combine(root, "a.txt")))
         Assert.True(Directory.Exists(Path.Combine(root, "sub/c/d")) AndAlso Directory.Exists(Path.Combine(root, "c")))
-        Assert.StartsWith("请检查对象是否正确" & vbCr & "或者：", ClickAndCloseMessage(form.MenuItem11))
+        Assert.StartsWith("请检查对象是否正确" & vbCr & "或者：", WithModal(AddressOf form.MenuItem11.PerformClick).Single())
     End Sub
 
     <Fact>
@@ -139,7 +119,7 @@ Public Class ResourcesManagerTests
     <Fact>
     Public Sub DeleteRemovesTheSelectedFilesAndFoldersAndAsksForASelectionFirst()
         Reach(root)
-        Assert.Equal("请选择要删除的对象", ClickAndCloseMessage(form.MenuItem12))
+        Assert.Equal("请选择要删除的对象", WithModal(AddressOf form.MenuItem12.PerformClick).Single())
         SelectOnly("sub", "a.txt")
         form.MenuItem12.PerformClick()
         Assert.False(Directory.Exists(Path.Combine(root, "sub")) OrElse File.Exists(Path.Combine(root, "a.txt")))
@@ -177,7 +157,7 @@ Public Class ResourcesManagerTests
         SelectOnly("run.exe", "a.txt")
         form.MenuItem2.PerformClick()
         SelectOnly("a.xyz")
-        Assert.Equal("文件类型不对", ClickAndCloseMessage(form.MenuItem2))
+        Assert.Equal("文件类型不对", WithModal(AddressOf form.MenuItem2.PerformClick).Single())
         For wait As Integer = 1 To 50
             If File.Exists(Path.Combine(root, "run.out")) AndAlso File.Exists(Path.Combine(root, "notepad.out")) Then Exit For
             Threading.Thread.Sleep(100)

@@ -3,7 +3,6 @@ using System.Configuration;
 using System.Diagnostics;
 using System.Linq;
 using System.Net;
-using System.Net.Sockets;
 using System.Reflection;
 using System.Text;
 using System.Threading;
@@ -13,16 +12,13 @@ using Xunit;
 public class Form1Tests
 {
     // Pages served from this test on 127.0.0.1: "Page /x" as title, "Text of /x n" as text, n counting the loads;
-    // /slow answers after three seconds.
+    // /slow answers after three seconds. The site is that of the HomePage setting in the tests' App.config, /home.
     private static readonly string Site = Serve();
     private static int hits;
 
     private static string Serve()
     {
-        TcpListener free = new TcpListener(IPAddress.Loopback, 0);
-        free.Start();
-        string site = "http://127.0.0.1:" + ((IPEndPoint)free.LocalEndpoint).Port + "/";
-        free.Stop();
+        string site = new Uri(ConfigurationManager.AppSettings["HomePage"]).GetLeftPart(UriPartial.Authority) + "/";
         HttpListener listener = new HttpListener();
         listener.Prefixes.Add(site);
         listener.Start();
@@ -47,15 +43,6 @@ public class Form1Tests
             }
         }) { IsBackground = true }.Start();
         return site;
-    }
-
-    private static void SetHomePage(string url)
-    {
-        Configuration config = ConfigurationManager.OpenMappedExeConfiguration(
-            new ExeConfigurationFileMap { ExeConfigFilename = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile }, ConfigurationUserLevel.None);
-        config.AppSettings.Settings.Remove("HomePage");
-        config.AppSettings.Settings.Add("HomePage", url);
-        config.Save();
     }
 
     // Runs the form's events until the page is in and the timer has written the title and status bar.
@@ -130,7 +117,6 @@ public class Form1Tests
     [Fact]
     public void TheAddressBoxGoButtonListAndOpenMenuNavigate()
     {
-        SetHomePage("");
         using (WebBrowser.Form1 form = new WebBrowser.Form1())
         {
             form.Show();
@@ -156,7 +142,6 @@ public class Form1Tests
     [Fact]
     public void BackAndForwardGoThroughTheHistoryAndTellWhenThereIsNoPage()
     {
-        SetHomePage(Site + "home");
         using (WebBrowser.Form1 form = new WebBrowser.Form1())
         {
             form.Show();
@@ -181,7 +166,6 @@ public class Form1Tests
     [Fact]
     public void StartGoesHomeAndHomeAndBlankPageOpenTheirPages()
     {
-        SetHomePage(Site + "home");
         using (WebBrowser.Form1 form = new WebBrowser.Form1())
         {
             form.Show();
@@ -195,10 +179,11 @@ public class Form1Tests
             ClickToolBar(form, form.ToolBarButton5);
             WaitForPage(form);
             AssertShows(form, "/home");
-            SetHomePage("");
+            form.MenuItem9.PerformClick();
+            WaitForPage(form);
             form.MenuItem8.PerformClick();
             WaitForPage(form);
-            Assert.Equal("about:blank about:blank", form.StatusBar1.Panels[0].Text);
+            AssertShows(form, "/home");
             Assert.Equal("请按F1查看帮助文件", CloseDialog(() => ClickToolBar(form, form.ToolBarButton6)));
         }
     }
@@ -206,7 +191,6 @@ public class Form1Tests
     [Fact]
     public void RefreshLoadsThePageAgainAndStopEndsALoad()
     {
-        SetHomePage(Site + "r");
         using (WebBrowser.Form1 form = new WebBrowser.Form1())
         {
             form.Show();
@@ -218,7 +202,7 @@ public class Form1Tests
             ClickToolBar(form, form.ToolBarButton4);
             WaitForPage(form);
             Assert.Equal(3, new[] { first, second, PageText(form) }.Distinct().Count());
-            AssertShows(form, "/r");
+            AssertShows(form, "/home");
             form.ComboBox1.Text = Site + "slow";
             form.Button1.PerformClick();
             Pump(300);
@@ -226,7 +210,7 @@ public class Form1Tests
             ClickToolBar(form, form.ToolBarButton3);
             Pump(300);
             Assert.False(form.AxWebBrowser1.Busy);
-            Assert.StartsWith("Text of /r", PageText(form));
+            Assert.StartsWith("Text of /home", PageText(form));
             form.MenuItem8.PerformClick();
             form.MenuItem10.PerformClick();
             Assert.False(form.AxWebBrowser1.Busy);

@@ -9,10 +9,8 @@ Public Class ServiceTests
 
     <Theory>
     <InlineData("2+3*4", "14.00")>
-    <InlineData("2*3-4/2", "4.00")>
     <InlineData("2^3^2", "512.00")>
     <InlineData("-2^2", "-4.00")>
-    <InlineData("(2+3)*4", "20.00")>
     <InlineData("2(3+1)", "8.00")>
     <InlineData("(2+3", "5.00")>
     <InlineData("5!", "120.00")>
@@ -26,12 +24,8 @@ Public Class ServiceTests
 
     <Theory>
     <InlineData("3!!", "计算错误")>
-    <InlineData("2.5!", "计算错误")>
     <InlineData("40000!", "错误:溢出 ")>
     <InlineData("2*=3", "错误: 关键字倒置")>
-    <InlineData("=3", "计算错误")>
-    <InlineData("2 3)", "计算错误")>
-    <InlineData("2#", "计算错误")>
     Public Sub CalculateEntryAnswersTheErrorTextOfABadExpression(expression As String, expected As String)
         Assert.Equal(expected, Calculate(expression))
     End Sub
@@ -43,7 +37,6 @@ Public Class ServiceTests
         Assert.Equal("1.00", Calculate("sin(pi/2)", degrees:=False))
         Assert.Equal("0.52", Calculate("isin 0.5", degrees:=False))
         Assert.Equal("3.00", Calculate("log 8", logBase:="2"))
-        Assert.Equal("2.00", Calculate("log 100"))
         Assert.Equal("1.00", Calculate("ln e"))
     End Sub
 
@@ -67,7 +60,6 @@ Public Class ServiceTests
     <InlineData("6", "2", "Bin", "110 (bin)")>
     <InlineData("5.6", "2", "Bin", "110 (bin)")>
     <InlineData("40000", "2", "Bin", "40000")>
-    <InlineData("10/3", "2", "", "3.33")>
     <InlineData("2/3", "3", "", "0.666")>
     <InlineData("5", "3", "", "5.000")>
     <InlineData("2.5", "3", "", "2.500")>

@@ -1,7 +1,8 @@
 ' Stand-in for the Windows Media Player ActiveX control (AxMediaPlayer.AxMediaPlayer) and its
 ' MediaPlayer.MPDisplayModeConstants, which this machine lacks. It derives from Control, as Mono's AxHost
 ' cannot be shown. There is no sound device: it plays nothing aloud, and its position runs with the clock
-' while playing. The duration is worked out from the first MPEG audio frame header's bit rate and the file size.
+' while playing. The duration is worked out from the first MP3 (MPEG audio layer III) frame header's bit
+' rate and the file size.
 Namespace Global.MediaPlayer
     Public Enum MPDisplayModeConstants
         mpTime = 0
@@ -13,15 +14,9 @@ Namespace Global.AxMediaPlayer
         Inherits Control
         Implements System.ComponentModel.ISupportInitialize
 
-        ' Kilobits per second by bit rate index, for MPEG-1 and for MPEG-2/2.5, by layer (I, II, III).
-        Private Shared ReadOnly Mpeg1Rates As Integer(,) = {
-            {0, 32, 64, 96, 128, 160, 192, 224, 256, 288, 320, 352, 384, 416, 448},
-            {0, 32, 48, 56, 64, 80, 96, 112, 128, 160, 192, 224, 256, 320, 384},
-            {0, 32, 40, 48, 56, 64, 80, 96, 112, 128, 160, 192, 224, 256, 320}}
-        Private Shared ReadOnly Mpeg2Rates As Integer(,) = {
-            {0, 32, 48, 56, 64, 80, 96, 112, 128, 144, 160, 176, 192, 224, 256},
-            {0, 8, 16, 24, 32, 40, 48, 56, 64, 80, 96, 112, 128, 144, 160},
-            {0, 8, 16, 24, 32, 40, 48, 56, 64, 80, 96, 112, 128, 144, 160}}
+        ' Kilobits per second of layer III (an .mp3) by bit rate index, for MPEG-1 and for MPEG-2/2.5.
+        Private Shared ReadOnly Mpeg1Rates As Integer() = {0, 32, 40, 48, 56, 64, 80, 96, 112, 128, 160, 192, 224, 256, 320}
+        Private Shared ReadOnly Mpeg2Rates As Integer() = {0, 8, 16, 24, 32, 40, 48, 56, 64, 80, 96, 112, 128, 144, 160}
 
         Private m_FileName As String = ""
         Private m_Duration As Double
@@ -95,7 +90,7 @@ Namespace Global.AxMediaPlayer
             m_Position = 0
         End Sub
 
-        ' Skips an ID3v2 tag, finds the first valid MPEG audio frame header and divides the audio bytes by its bit rate.
+        ' Skips an ID3v2 tag, finds the first valid MP3 frame header and divides the audio bytes by its bit rate.
         Private Shared Function ReadDuration(ByVal path As String) As Double
             Dim data As Byte() = File.ReadAllBytes(path)
             Dim start As Integer = 0
@@ -105,11 +100,11 @@ Namespace Global.AxMediaPlayer
             For i As Integer = start To data.Length - 4
                 If data(i) <> &HFF OrElse (data(i + 1) And &HE0) <> &HE0 Then Continue For
                 Dim version As Integer = (data(i + 1) >> 3) And 3  ' 3: MPEG-1, 2: MPEG-2, 0: MPEG-2.5
-                Dim layer As Integer = (data(i + 1) >> 1) And 3    ' 3: layer I, 2: II, 1: III
+                Dim layer As Integer = (data(i + 1) >> 1) And 3    ' 1: layer III
                 Dim rateIndex As Integer = data(i + 2) >> 4
                 Dim sampleIndex As Integer = (data(i + 2) >> 2) And 3
-                If version = 1 OrElse layer = 0 OrElse rateIndex = 0 OrElse rateIndex = 15 OrElse sampleIndex = 3 Then Continue For
-                Dim kbps As Integer = If(version = 3, Mpeg1Rates(3 - layer, rateIndex), Mpeg2Rates(3 - layer, rateIndex))
+                If version = 1 OrElse layer <> 1 OrElse rateIndex = 0 OrElse rateIndex = 15 OrElse sampleIndex = 3 Then Continue For
+                Dim kbps As Integer = If(version = 3, Mpeg1Rates(rateIndex), Mpeg2Rates(rateIndex))
                 Return (data.Length - i) * 8.0 / (kbps * 1000.0)
             Next
             Return 0

@@ -5,7 +5,6 @@
 Namespace Global.Scripting
 
     Public Enum DriveTypeConst
-        UnknownType = 0
         Removable = 1
         Fixed = 2
         Remote = 3

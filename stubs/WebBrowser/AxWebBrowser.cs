@@ -2,7 +2,7 @@
 // machine lacks. It derives from Control, as Mono's AxHost cannot be shown. It is no renderer: it fetches the
 // address with the framework (http, https, file, about:blank) and shows the page's text in a read-only box,
 // with no layout, pictures or scripts. LocationName is the page's <title>. The home page is the "HomePage"
-// setting (appSettings) in the program's .config, read at each GoHome; about:blank when unset or empty.
+// setting (appSettings) in the program's .config; about:blank when unset or empty.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -70,14 +70,12 @@ namespace AxSHDocVw
             Open(URL);
         }
 
-        /// <summary>Opens the HomePage setting, read from the .config at each call, so a changed file is seen at once.</summary>
+        /// <summary>Opens the HomePage setting.</summary>
         public void GoHome()
         {
-            Configuration config = ConfigurationManager.OpenMappedExeConfiguration(
-                new ExeConfigurationFileMap { ExeConfigFilename = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile }, ConfigurationUserLevel.None);
-            KeyValueConfigurationElement home = config.AppSettings.Settings["HomePage"];
+            string home = ConfigurationManager.AppSettings["HomePage"];
             object missing = Type.Missing;
-            Navigate(home == null || home.Value == "" ? "about:blank" : home.Value, ref missing, ref missing, ref missing, ref missing);
+            Navigate(string.IsNullOrEmpty(home) ? "about:blank" : home, ref missing, ref missing, ref missing, ref missing);
         }
 
         public void GoBack()

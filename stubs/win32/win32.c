@@ -29,7 +29,7 @@ int CreateEllipticRgn(int x1, int y1, int x2, int y2)
     return ++region_count;
 }
 
-/* Sets the window's shape to the ellipse of hRgn (0 gives back the whole window). */
+/* Sets the window's shape to the ellipse of hRgn. */
 int SetWindowRgn(int hwnd, int hRgn, int bRedraw)
 {
     static void *display;
@@ -62,23 +62,19 @@ int SetWindowRgn(int hwnd, int hRgn, int bRedraw)
         if (!display)
             return 0;
     }
-    if (hRgn == 0) {
-        XShapeCombineMask(display, (unsigned)hwnd, 0 /* ShapeBounding */, 0, 0, 0, 0 /* ShapeSet */);
-    } else {
-        if (hRgn < 0 || hRgn > region_count)
-            return 0;
-        Rgn r = regions[hRgn - 1];
-        unsigned w = r.right - r.left, h = r.bottom - r.top;
-        unsigned long mask = XCreatePixmap(display, (unsigned)hwnd, w, h, 1);
-        void *gc = XCreateGC(display, mask, 0, NULL);
-        XSetForeground(display, gc, 0);
-        XFillRectangle(display, mask, gc, 0, 0, w, h);
-        XSetForeground(display, gc, 1);
-        XFillArc(display, mask, gc, 0, 0, w, h, 0, 360 * 64);
-        XShapeCombineMask(display, (unsigned)hwnd, 0, r.left, r.top, mask, 0);
-        XFreeGC(display, gc);
-        XFreePixmap(display, mask);
-    }
+    if (hRgn <= 0 || hRgn > region_count)
+        return 0;
+    Rgn r = regions[hRgn - 1];
+    unsigned w = r.right - r.left, h = r.bottom - r.top;
+    unsigned long mask = XCreatePixmap(display, (unsigned)hwnd, w, h, 1);
+    void *gc = XCreateGC(display, mask, 0, NULL);
+    XSetForeground(display, gc, 0);
+    XFillRectangle(display, mask, gc, 0, 0, w, h);
+    XSetForeground(display, gc, 1);
+    XFillArc(display, mask, gc, 0, 0, w, h, 0, 360 * 64);
+    XShapeCombineMask(display, (unsigned)hwnd, 0 /* ShapeBounding */, r.left, r.top, mask, 0 /* ShapeSet */);
+    XFreeGC(display, gc);
+    XFreePixmap(display, mask);
     XFlush(display);
     return 1;
 }
