@@ -73,8 +73,8 @@ Public Class Form1
             .CheckPathExists = False
             .CreatePrompt = True
             .Filter = "所有文件(*.*)|*.*"
-            .ShowDialog()
-            Me.sFileName = .FileName
+            ' A cancelled dialog leaves no name, so the last saved file is not written again.
+            Me.sFileName = If(.ShowDialog() = DialogResult.OK, .FileName, "")
         End With
         If Me.sFileName = "" Then
             MessageBox.Show("请输入您要保存的文件名。", "错误信息", MessageBoxButtons.OK, MessageBoxIcon.Warning)

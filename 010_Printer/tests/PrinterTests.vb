@@ -70,12 +70,20 @@ Public Class PrinterTests
         End Using
     End Sub
 
+    ' A cancelled save dialog writes nothing, also after an earlier save.
     <Fact>
     Public Sub SavingWithoutANameWarns()
         Using form As New Printer.Form1
             form.Show()
             Dim messages = WithModal(AddressOf form.MenuItem3.PerformClick, DialogResult.Cancel)
             Assert.Equal({"请输入您要保存的文件名。"}, messages)
+            form.RichTextBox1.Text = "first"
+            Dim saved = Path.Combine(folder, "first.txt")
+            WithModal(AddressOf form.MenuItem3.PerformClick, handler:=Sub(f) ChooseFile(form.SaveFileDialog1, saved))
+            form.RichTextBox1.Text = "second"
+            messages = WithModal(AddressOf form.MenuItem3.PerformClick, DialogResult.Cancel)
+            Assert.Equal({"请输入您要保存的文件名。"}, messages)
+            Assert.Equal("first", File.ReadAllText(saved))
         End Using
     End Sub
 
