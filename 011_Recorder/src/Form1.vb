@@ -114,29 +114,33 @@ Partial Public Class Form1
 
     Private Sub BtStartUP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtStartUP.Click
         StartPoint -= 1
+        BtStartDown.Enabled = True
         If StartPoint <= 0 Then
-            BtStartDown.Enabled = False
+            StartPoint = 0 : BtStartUP.Enabled = False
         End If
     End Sub
 
     Private Sub BtStartDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtStartDown.Click
         StartPoint += 1
+        BtStartUP.Enabled = True
         If StartPoint >= AxMediaPlayer1.Duration Then
-            BtStartUP.Enabled = False
+            StartPoint = AxMediaPlayer1.Duration : BtStartDown.Enabled = False
         End If
     End Sub
 
     Private Sub BtEndDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtEndDown.Click
         EndPoint += 1
+        BtEndUp.Enabled = True
         If EndPoint >= AxMediaPlayer1.Duration Then
-            BtEndUp.Enabled = False
+            EndPoint = AxMediaPlayer1.Duration : BtEndDown.Enabled = False
         End If
     End Sub
 
     Private Sub BtEndUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtEndUp.Click
         EndPoint -= 1
+        BtEndDown.Enabled = True
         If EndPoint <= 0 Then
-            BtStartDown.Enabled = False
+            EndPoint = 0 : BtEndUp.Enabled = False
         End If
     End Sub
 

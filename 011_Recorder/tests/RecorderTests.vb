@@ -103,7 +103,7 @@ Public Class RecorderTests
     End Sub
 
     <Fact>
-    Public Sub TheSegmentRepeatsInLoopAndStopsAtItsEndInNormal()
+    Public Sub TheSegmentRepeatsInLoopAndStopsAtItsEndInNormalAndItsStartStopsAtZero()
         Using form = OpenedForm()
             Dim player = form.AxMediaPlayer1
             form.BtPause.PerformClick()
@@ -125,6 +125,11 @@ Public Class RecorderTests
             Press(form.BtStart, MouseButtons.Right)
             Press(form.BtEnd, MouseButtons.Right)
             Assert.Equal({0.0F, 10.0F}, {form.StartPoint, form.EndPoint})
+            form.BtStartUP.PerformClick()
+            Assert.Equal(0, form.StartPoint)
+            Assert.False(form.BtStartUP.Enabled)
+            form.BtStartDown.PerformClick()
+            Assert.True(form.BtStartUP.Enabled)
         End Using
     End Sub
 
