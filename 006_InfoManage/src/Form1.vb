@@ -98,6 +98,7 @@ Public Class Form1
     End Sub
 
     Private Sub MenuEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuEdit.Click
+        If LvInfo.SelectedItems.Count = 0 Then Exit Sub
         Dim edit As New FrmBasicInfo
         edit.BtEdit.Visible = False
         edit.BtUpdate.Enabled = True
@@ -106,10 +107,11 @@ Public Class Form1
     End Sub
 
     Private Sub MenuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuDelete.Click
+        If LvInfo.SelectedItems.Count = 0 Then Exit Sub
         Dim delname As Object
         delname = LvInfo.SelectedItems(0).Text
         ' Single quotes are doubled so a name containing one stays inside the SQL literal.
-        InfoSQL = "select * from PlayerInfo where (球员姓名= '" & Replace(CStr(delname), "'", "''") & " ')"
+        InfoSQL = "select * from PlayerInfo where (球员姓名= '" & Replace(CStr(delname), "'", "''") & "')"
         InfoRec = InfoDb.OpenRecordset(InfoSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If MsgBox("确定删除信息吗?", MsgBoxStyle.OkCancel, "信息框") = MsgBoxResult.Ok Then
             ' Only the record the recordset is positioned on is deleted.
@@ -120,15 +122,17 @@ Public Class Form1
 
     Private Sub MenuFontColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuFontColor.Click
         With ColorDialog1
-            .ShowDialog()
-            LvInfo.ForeColor = .Color
+            If .ShowDialog() = DialogResult.OK Then
+                LvInfo.ForeColor = .Color
+            End If
         End With
     End Sub
 
     Private Sub MenuBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuBackColor.Click
         With ColorDialog1
-            .ShowDialog()
-            LvInfo.BackColor = .Color
+            If .ShowDialog() = DialogResult.OK Then
+                LvInfo.BackColor = .Color
+            End If
         End With
     End Sub
 

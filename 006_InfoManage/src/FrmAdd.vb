@@ -15,7 +15,7 @@ Public Class FrmAdd
         Call OpenDatabase()
         ' Doubling single quotes keeps a name containing an apostrophe from ending the SQL string
         ' literal.
-        InfoSQL = "select * from PlayerInfo where (球员姓名= '" + Replace(TxtName.Text, "'", "''") + " ')"
+        InfoSQL = "select * from PlayerInfo where (球员姓名= '" + Replace(TxtName.Text, "'", "''") + "')"
         InfoRec = InfoDb.OpenRecordset(InfoSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If (InfoRec.EOF = True) Then
             InfoRec.AddNew()
@@ -62,6 +62,7 @@ Public Class FrmAdd
             Me.BtDown.Enabled = True
             ImagPath = Application.StartupPath & "/face/" & Me.i.ToString & ".bmp"
             Dim bitMap As Bitmap = CType(System.Drawing.Image.FromFile(ImagPath), Bitmap)
+            If Me.PbFace.Image IsNot Nothing Then Me.PbFace.Image.Dispose()
             Me.PbFace.Image = bitMap
         End If
     End Sub
@@ -75,6 +76,7 @@ Public Class FrmAdd
             Me.BtUp.Enabled = True
             ImagPath = Application.StartupPath & "/face/" & Me.i.ToString & ".bmp"
             Dim bitMap As Bitmap = CType(System.Drawing.Image.FromFile(ImagPath), Bitmap)
+            If Me.PbFace.Image IsNot Nothing Then Me.PbFace.Image.Dispose()
             Me.PbFace.Image = bitMap
         End If
     End Sub

@@ -22,7 +22,7 @@ Public Class FrmBasicInfo
         OpenDatabase()
         ' The caller must fill TxtName before the form loads. Single quotes are doubled so a name
         ' containing an apostrophe stays inside the SQL literal.
-        InfoSQL = "select * from PlayerInfo where (球员姓名= '" & TxtName.Text.Replace("'", "''") & " ')"
+        InfoSQL = "select * from PlayerInfo where (球员姓名= '" & TxtName.Text.Replace("'", "''") & "')"
         InfoRec = InfoDb.OpenRecordset(InfoSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
         rec = InfoRec
         ' Fields are read by position: 1 sex, 3 avatar number, 4 team, 5 mobile, 6 phone, 7
@@ -76,7 +76,7 @@ Public Class FrmBasicInfo
     End Sub
 
     Private Sub BtUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtUpdate.Click
-        InfoSQL = "select * from PlayerInfo where (球员姓名= '" & TxtName.Text.Replace("'", "''") & " ')"
+        InfoSQL = "select * from PlayerInfo where (球员姓名= '" & TxtName.Text.Replace("'", "''") & "')"
         InfoRec = InfoDb.OpenRecordset(InfoSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
         InfoRec.Edit()
         If RbtMale.Checked = True Then
@@ -113,15 +113,15 @@ Public Class FrmBasicInfo
 
     Private Sub BtUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtUp.Click
         If i = 0 Then
-            ' Avatars are face\1.bmp to face\13.bmp. For example, a stored 5 shows 6.bmp on the
+            ' Avatars are face\1.bmp to face\85.bmp. For example, a stored 5 shows 6.bmp on the
             ' first Up click.
             i = Int(rec.Fields(3).Value)
         End If
         i = i + 1
 
-        If i > 13 Then
+        If i > 85 Then
             BtUp.Enabled = False
-            i = 13
+            i = 85
 
         Else
 
@@ -129,6 +129,7 @@ Public Class FrmBasicInfo
             ImagPath = Application.StartupPath & "/face/" & i.ToString & ".bmp"
             Dim flowerimg As Bitmap
             flowerimg = Bitmap.FromFile(ImagPath)
+            PbFace.Image.Dispose()
             PbFace.Image = flowerimg
         End If
 
@@ -151,6 +152,7 @@ Public Class FrmBasicInfo
             ImagPath = Application.StartupPath & "/face/" & i.ToString & ".bmp"
             Dim flowerimg As Bitmap
             flowerimg = Bitmap.FromFile(ImagPath)
+            PbFace.Image.Dispose()
             PbFace.Image = flowerimg
 
         End If

@@ -1,8 +1,7 @@
 -- Players database of 006_InfoManage: made into Info.mdb beside the program at build (sqlite3 Info.mdb < Info.sql).
--- The forms read the fields by position; 位置 (2) is read by none. The name is compared with a trailing
--- space by the program's SQL, so it is declared COLLATE RTRIM.
+-- The forms read the fields by position; 位置 (2) is read by none.
 CREATE TABLE PlayerInfo (
-  球员姓名 TEXT COLLATE RTRIM,
+  球员姓名 TEXT,
   性别 TEXT,
   位置 TEXT,
   头像 INTEGER DEFAULT 1,

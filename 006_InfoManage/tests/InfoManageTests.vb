@@ -145,7 +145,7 @@ Public Class InfoManageTests
     End Sub
 
     <Fact>
-    Public Sub FacesStopAt85WhenAddingAnd13InTheDetails()
+    Public Sub FacesStopAt85WhenAddingAndInTheDetails()
         Using add As New FrmAdd
             add.Show()
             For n = 1 To 86
@@ -160,14 +160,14 @@ Public Class InfoManageTests
             form.Show()
             Dim details = Activate(form, 2)
             details.BtEdit.PerformClick()
-            For n = 1 To 9
+            For n = 1 To 81
                 details.BtUp.PerformClick()
             Next
             Assert.False(details.BtUp.Enabled)
             details.BtUpdate.PerformClick()
-            Assert.Equal(13L, Player("王芳")(3))
+            Assert.Equal(85L, Player("王芳")(3))
             details.BtEdit.PerformClick()
-            For n = 1 To 13
+            For n = 1 To 85
                 details.BtDown.PerformClick()
             Next
             Assert.False(details.BtDown.Enabled)
@@ -260,6 +260,18 @@ Public Class InfoManageTests
             Pump()
             Assert.Equal({"李强", "王芳"}, Listed(form))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditAndDeleteWithNoPlayerSelectedDoNothing()
+        Using form As New Form1
+            form.Show()
+            Dim open = Application.OpenForms.Count
+            form.MenuEdit.PerformClick()
+            form.MenuDelete.PerformClick()
+            Assert.Equal(open, Application.OpenForms.Count)
+        End Using
+        Assert.Equal(3, Query("select * from PlayerInfo").Count)
     End Sub
 
     <Fact>
