@@ -302,6 +302,10 @@ TError: TrapErrors(Err.Number)
                     TrapErrors(-10)
                     Exit Function
                 End If
+            Case Else
+                ' The end of the input or a token that cannot start a factor, as in 2+ or (2*).
+                TrapErrors(0)
+                Exit Function
         End Select
         Exit Function
 TError: TrapErrors(Err.Number)

@@ -26,6 +26,7 @@ Public Class ServiceTests
     <InlineData("3!!", "计算错误")>
     <InlineData("40000!", "错误:溢出 ")>
     <InlineData("2*=3", "错误: 关键字倒置")>
+    <InlineData("2+", "计算错误")>
     Public Sub CalculateEntryAnswersTheErrorTextOfABadExpression(expression As String, expected As String)
         Assert.Equal(expected, Calculate(expression))
     End Sub
@@ -60,6 +61,10 @@ Public Class ServiceTests
     <InlineData("6", "2", "Bin", "110 (bin)")>
     <InlineData("5.6", "2", "Bin", "110 (bin)")>
     <InlineData("40000", "2", "Bin", "40000")>
+    <InlineData("-6", "2", "Bin", "-6")>
+    <InlineData("3000000000", "2", "Hex", "错误:溢出 ")>
+    <InlineData("3000000000", "2", "Oct", "错误:溢出 ")>
+    <InlineData("2^70", "2", "", "1.18059162071741E+21")>
     <InlineData("2/3", "3", "", "0.666")>
     <InlineData("5", "3", "", "5.000")>
     <InlineData("2.5", "3", "", "2.500")>
@@ -87,6 +92,14 @@ Public Class ServiceTests
         Assert.Equal("4", service.Statistics("7,1,5,3").Mid)
         Assert.Equal("5", service.Statistics("5").Mid)
         Assert.Null(service.Statistics("1,x,3").Xmean)
+    End Sub
+
+    <Fact>
+    Public Sub CallsAtTheSameTimeEachGetTheirOwnAnswer()
+        Dim sum = String.Join("+", Enumerable.Repeat("1", 300))
+        Dim answers(399) As String
+        Threading.Tasks.Parallel.For(0, 400, Sub(i) answers(i) = If(i Mod 2 = 0, Calculate(sum), New WebService.Service1().Statistics("1,2,3,4").SumX))
+        Assert.Equal(Enumerable.Range(0, 400).Select(Function(i) If(i Mod 2 = 0, "300.00", "10")), answers)
     End Sub
 
     ' Through the host started by 014_WebService/host/service.sh start.
