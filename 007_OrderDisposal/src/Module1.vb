@@ -60,31 +60,33 @@ End Module
            Dim nodetype As XmlNodeType
            Dim isEmail As Boolean = False
 
-           reader.MoveToContent()
-           Do While reader.Read
-               nodetype = reader.NodeType
+           Try
+               reader.MoveToContent()
+               Do While reader.Read
+                   nodetype = reader.NodeType
 
-               If nodetype = XmlNodeType.Element Then
-                   ' The flag is reset at each element start, so only text directly inside the
-                   ' first Email element is returned.
-                   isEmail = (reader.Name = "Email")
-               ElseIf nodetype = XmlNodeType.Text AndAlso isEmail Then
-                   Dim userEmail As String = reader.Value
-                   reader.Close()
-                   Return userEmail
-               End If
-           Loop
-           ' With no Email text, the function returns Nothing.
-           reader.Close()
+                   If nodetype = XmlNodeType.Element Then
+                       ' The flag is reset at each element start, so only text directly inside the
+                       ' first Email element is returned.
+                       isEmail = (reader.Name = "Email")
+                   ElseIf nodetype = XmlNodeType.Text AndAlso isEmail Then
+                       Dim userEmail As String = reader.Value
+                       reader.Close()
+                       Return userEmail
+                   End If
+               Loop
+               ' With no Email text, the function returns Nothing.
+           Finally
+               reader.Close()
+           End Try
 
        End Function
 
        Public Function SendEmail() As Object
            ' Every change to any .xml file mails the address in Order.xml, not the address in the
            ' changed file.
-           Dim userEmail As String = GetEmailAddress("/Order/Order.xml")
-
            Try
+               Dim userEmail As String = GetEmailAddress("/Order/Order.xml")
                Web.Mail.SmtpMail.Send("orders@shop.example", userEmail, "你的订单已经收到", "订单已经收到")
                Log("回复客户订单到：  '" + userEmail + "'")
            Catch ex As Exception
@@ -166,9 +168,12 @@ End Module
            End If
 
            Dim orderStream As FileStream = New FileStream(filename, FileMode.Open)
-           Dim myOrder As Object = ReadOrder(orderStream, newType)
-           orderStream.Close()
-           Return myOrder
+           Try
+               Dim myOrder As Object = ReadOrder(orderStream, newType)
+               Return myOrder
+           Finally
+               orderStream.Close()
+           End Try
        End Function
 
        Public Shared Function ReadOrder(ByVal xmlStream As Stream, ByVal newType As Type) As Object

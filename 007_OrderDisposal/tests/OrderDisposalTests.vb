@@ -28,9 +28,8 @@ Public Class OrderDisposalTests
         End Using
     End Sub
 
-    ' The service may still be reading the order file for an earlier change, or hold it from a read
-    ' that failed on the half-written file until its reader is finalized, so a refused write is
-    ' tried again.
+    ' The service may still be reading the order file for an earlier change, so a refused write
+    ' is tried again.
     Private Shared Sub WriteOrder(ByVal email As String)
         Dim xml = "<?xml version=""1.0""?><Order xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance""><Dish>鱼香肉丝</Dish><DishCount>2</DishCount><Name>Alice</Name><Phone>123</Phone>" &
                   "<Email>" & email & "</Email><Cell>456</Cell><Address>1 Main St</Address><Movement>送餐</Movement><Special>少辣</Special></Order>"
@@ -39,8 +38,6 @@ Public Class OrderDisposalTests
                                                File.WriteAllText("/Order/Order.xml", xml)
                                                Return True
                                            Catch ex As IOException
-                                               GC.Collect()
-                                               GC.WaitForPendingFinalizers()
                                                Return False
                                            End Try
                                        End Function, 5000))
@@ -103,6 +100,18 @@ Public Class OrderDisposalTests
         WriteOrder("bob@example.org")
         Assert.True(Logged("回复客户订单到：  'bob@example.org'"), output.ToString())
         Assert.True(Logged("完成处理 '/Order/Order.xml'"))
+
+        ' A change seen while the writing program still holds the file open is reported, and the
+        ' order is still processed to its end.
+        SyncLock synced
+            output.GetStringBuilder().Clear()
+        End SyncLock
+        Using writer As New FileStream("/Order/Order.xml", FileMode.Create)
+            writer.WriteByte(60)
+            writer.Flush()
+            Assert.True(Logged("An exception occured"))
+            Assert.True(Logged("完成处理 '/Order/Order.xml'"))
+        End Using
         service.Shutdown()
         listener.Stop()
         Assert.Contains("处理订单 '/Order/Order.xml'", output.ToString())
