@@ -38,6 +38,7 @@ namespace TimeManager
         }
 
         private bool flag;
+        private bool BirdieLoaded;
         private System.Drawing.Bitmap a;
         private int i;
         private int j;
@@ -1427,6 +1428,7 @@ namespace TimeManager
             // 
             this.ComboWeek.ItemHeight = 12;
             this.ComboWeek.Items.AddRange(new object[] {
+            "星期一",
             "星期二",
             "星期三",
             "星期四",
@@ -1741,6 +1743,7 @@ namespace TimeManager
                 //绘制表格, 绘制一个坐标图象并绘制之   
                 g.DrawLine(pBlack, aInner, aOuter);
             }
+            pBlack.Dispose();
         }
 
         private void Timer1_Tick(object sender, EventArgs e)
@@ -1764,7 +1767,7 @@ namespace TimeManager
             Pbclock.Refresh();
             //模拟时针,象自然界中一般，时针、分针要分开做，因为时针会随分钟的增多而变化
             //分针也会随着秒的变化而变化
-            dblRadians = -0.5263 * (15 - (DateAndTime.Hour(DateAndTime.Now) + DateAndTime.Minute(DateAndTime.Now) / 60.0));
+            dblRadians = -0.5236 * (15 - (DateAndTime.Hour(DateAndTime.Now) + DateAndTime.Minute(DateAndTime.Now) / 60.0));
             PointF[] aPt = new PointF[2];
             aPt[0].X = aCenter.X;
             aPt[0].Y = aCenter.Y;
@@ -1783,7 +1786,7 @@ namespace TimeManager
             Pen pMinute = new Pen(Color.Red, 3F);
             gh.DrawLine(pMinute, mPt[0], mPt[1]);
             //模拟秒针，由于秒针每秒钟只走动一下，因此需平均划分60份，用于构造角度   
-            dblRadians = -0.5263 * checked(75 - DateAndTime.Second(DateAndTime.Now));
+            dblRadians = -0.5236 * checked(75 - DateAndTime.Second(DateAndTime.Now));
             PointF[] sPt = new PointF[2];
             sPt[0].X = aCenter.X;
             sPt[0].Y = aCenter.Y;
@@ -1794,6 +1797,9 @@ namespace TimeManager
 
             gh.DrawLine(pSecond, sPt[0], sPt[1]);
             //释放图形对象占有的所有内存
+            pHour.Dispose();
+            pMinute.Dispose();
+            pSecond.Dispose();
             gh.Dispose();
         }
 
@@ -1974,7 +1980,8 @@ namespace TimeManager
         private void BtOK_Click(object sender, EventArgs e)
         {
             // The alarm is only checked once this is pressed. Timer2 uses the default interval and
-            // stops itself once the alarm has spoken.
+            // waits out the minute once the alarm has spoken, so it speaks once and again on the
+            // next day or week.
             Timer2.Enabled = true;
             Interaction.MsgBox("闹铃已设定");
         }
@@ -1985,6 +1992,8 @@ namespace TimeManager
         /// </summary>
         private void Timer2_Tick(object sender, EventArgs e)
         {
+            // Back to the default interval after the minute-long wait that follows an alarm.
+            Timer2.Interval = 100;
             if (RBtDate.Checked == true)
             {
                 // The single & evaluates all three comparisons every time. The date test only
@@ -1993,7 +2002,7 @@ namespace TimeManager
                 if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0 & StringType.StrCmp(DateAndTime.Now.Date.ToShortDateString(), Strings.Trim(ComboDate.Text), false) == 0)
                 {
                     Alarm();
-                    Timer2.Enabled = false;
+                    Timer2.Interval = 60000;
                 }
             }
             if (RBtWeek.Checked == true)
@@ -2004,7 +2013,7 @@ namespace TimeManager
                 if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0 & StringType.StrCmp(EngWeektoChina(DateTime.Now.Date.DayOfWeek.ToString()), Strings.Trim(ComboWeek.Text), false) == 0)
                 {
                     Alarm();
-                    Timer2.Enabled = false;
+                    Timer2.Interval = 60000;
                 }
             }
             if (RBtNo.Checked == true)
@@ -2013,19 +2022,21 @@ namespace TimeManager
                 if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0)
                 {
                     Alarm();
-                    Timer2.Enabled = false;
+                    Timer2.Interval = 60000;
                 }
             }
         }
 
         /// <summary>
-        /// The character is loaded again on every call, and the .ACS file is resolved by the Agent
-        /// control at run time.
+        /// The character is loaded on the first call only, as the Agent control refuses a character
+        /// ID already loaded, and the .ACS file is resolved by the Agent control at run time.
         /// </summary>
         private void Alarm()
         {
             //用AxAgent控件说话
-            AxAgent1.Characters.Load("BIRDIE", "BIRDIE.ACS");
+            if (!BirdieLoaded)
+                AxAgent1.Characters.Load("BIRDIE", "BIRDIE.ACS");
+            BirdieLoaded = true;
             AgentObjects.IAgentCtlCharacterEx _Agent = AxAgent1.Characters["BIRDIE"];
             // 1033 is the Windows locale ID for US English, so speech uses the English engine.
             _Agent.LanguageID = 1033;
@@ -2139,9 +2150,10 @@ namespace TimeManager
         {
             // Digit images are read as "<n>.bmp" from the application folder. If a file is
             // missing, Image.FromFile throws FileNotFoundException on this tick.
-            DigitalFileName1 = i.ToString() + ".bmp";
+            DigitalFileName1 = ((i + 1) % 10).ToString() + ".bmp";
             a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName1);
-            // PictureBox1 is the rightmost box (x = 194), so i drives the fastest digit.
+            // PictureBox1 is the rightmost box (x = 194), so i drives the fastest digit. It shows
+            // the count this tick reaches, so the tenth tick shows 0 there as the carry shows 1.
             PictureBox1.Image = a;
             i += 1;
             // When i reaches 10, the next digit, in PictureBox5 (x = 148), advances and i resets

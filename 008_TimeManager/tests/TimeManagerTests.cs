@@ -38,7 +38,8 @@ public class TimeManagerTests
         return text;
     }
 
-    // Arms the alarm for this minute with the chosen kind of date, lets Timer2 tick for half a second, and returns what the agent said.
+    // Arms the alarm for this minute with the chosen kind of date, lets Timer2 tick for half a second, then once more as on
+    // the next day, and returns what the agent said.
     private static string AlarmNow(Action<Form1> chooseDate)
     {
         if (DateTime.Now.Second >= 55)
@@ -59,9 +60,9 @@ public class TimeManagerTests
                 Assert.Equal("闹铃已设定", ClickAndCloseMessage(form.BtOK));
                 for (DateTime end = DateTime.Now.AddMilliseconds(500); DateTime.Now < end; )
                     Application.DoEvents();
-                // The clock goes on; the alarm's own timer stops once it has spoken.
-                Assert.True(form.Timer1.Enabled);
-                Assert.Equal(said.ToString() == "", form.Timer2.Enabled);
+                // The clock goes on, and so does the alarm's own timer, for the next day.
+                Assert.True(form.Timer1.Enabled && form.Timer2.Enabled);
+                Raise(form.Timer2, "OnTick", EventArgs.Empty);
             }
         }
         finally
@@ -79,8 +80,12 @@ public class TimeManagerTests
             form.Show();
             Application.DoEvents();
             Assert.True(form.NotifyIcon1.Visible && form.NotifyIcon1.Icon != null);
-            Raise(form.Timer1, "OnTick", EventArgs.Empty);
-            DateTime now = DateTime.Now;
+            DateTime now;
+            do
+            {
+                now = DateTime.Now;
+                Raise(form.Timer1, "OnTick", EventArgs.Empty);
+            } while (DateTime.Now.Second != now.Second);
             Assert.InRange((now - DateTime.Parse(form.Text)).TotalSeconds, 0, 2);
             // The minute hand, 35 of the dial's 70 pixels long, covers the point 30 pixels out at its angle.
             var shot = new Bitmap(form.Pbclock.Width, form.Pbclock.Height);
@@ -89,13 +94,19 @@ public class TimeManagerTests
             double angle = (now.Minute + now.Second / 60.0) * Math.PI / 30 - Math.PI / 2;
             Color hand = shot.GetPixel((int)Math.Round(100 + 30 * Math.Cos(angle)), (int)Math.Round(70 + 30 * Math.Sin(angle)));
             Assert.NotEqual(Color.Blue.ToArgb(), hand.ToArgb());
+            // So does the second hand, 49 pixels long, 40 pixels out.
+            angle = now.Second * Math.PI / 30 - Math.PI / 2;
+            hand = shot.GetPixel((int)Math.Round(100 + 40 * Math.Cos(angle)), (int)Math.Round(70 + 40 * Math.Sin(angle)));
+            Assert.NotEqual(Color.Blue.ToArgb(), hand.ToArgb());
         }
     }
 
     [Fact]
     public void AlarmSpeaksTheTextAtTheSetTimeForNoDateTheDateAndTheWeekday()
     {
-        Assert.Equal("BIRDIE: wake up, it is test time" + Environment.NewLine, AlarmNow(f => f.RBtNo.Checked = true));
+        // Once in the half second, once more on the next day's tick.
+        string line = "BIRDIE: wake up, it is test time" + Environment.NewLine;
+        Assert.Equal(line + line, AlarmNow(f => f.RBtNo.Checked = true));
         Assert.Contains("BIRDIE: wake up", AlarmNow(f => f.RBtDate.Checked = true));
         string today = (string)typeof(Form1).GetMethod("EngWeektoChina", BindingFlags.NonPublic | BindingFlags.Instance)
             .Invoke(new Form1(), new object[] { DateTime.Now.DayOfWeek.ToString() });
@@ -175,8 +186,8 @@ public class TimeManagerTests
             for (int tick = 1; tick <= 10000; tick++)
             {
                 Raise(form.Timer3, "OnTick", EventArgs.Empty);
-                if (tick == 1) Assert.True(Shows(form.PictureBox1, 0));
-                if (tick == 10) Assert.True(Shows(form.PictureBox1, 9) && Shows(form.PictureBox5, 1));
+                if (tick == 1) Assert.True(Shows(form.PictureBox1, 1));
+                if (tick == 10) Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox5, 1));
                 // Each digit counts 0 to 9 and carries every ten: 1.00 after 100 ticks, 10.00 after 1000.
                 if (tick == 100) Assert.True(Shows(form.PictureBox3, 1) && Shows(form.PictureBox5, 0));
                 if (tick == 1000) Assert.True(Shows(form.PictureBox4, 1) && Shows(form.PictureBox3, 0) && Shows(form.PictureBox5, 0));
@@ -189,7 +200,7 @@ public class TimeManagerTests
             Assert.True(form.Timer1.Enabled && !form.Timer3.Enabled);
             Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox3, 0) && Shows(form.PictureBox4, 0) && Shows(form.PictureBox5, 0));
             Raise(form.Timer3, "OnTick", EventArgs.Empty);
-            Assert.True(Shows(form.PictureBox1, 0) && Shows(form.PictureBox5, 0));
+            Assert.True(Shows(form.PictureBox1, 1) && Shows(form.PictureBox5, 0));
         }
     }
 

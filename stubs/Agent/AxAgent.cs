@@ -67,8 +67,11 @@ namespace AxAgentObjects
         }
 
         // The character's file (an .acs) holds its art and animations, which this stand-in does not play.
+        // As with the control, a character ID already loaded cannot be loaded again.
         public void Load(string CharacterID, object LoadKey)
         {
+            if (loaded.ContainsKey(CharacterID))
+                throw new System.Runtime.InteropServices.COMException("The character ID " + CharacterID + " is already in use.");
             loaded[CharacterID] = new Character(owner, CharacterID);
         }
 
