@@ -195,18 +195,19 @@ Partial Public Class Form1
     Private Sub Panel1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Panel1.KeyPress
         ' The key pressed after 461 characters ends the test and is not recorded.
         If iNum = 7 * 66 - 1 Then  '练习结束
+            If lbStart.Visible Then Exit Sub    ' the rating is shown once; later keys do nothing
             Timer1.Enabled = False
             lbStart.Text = "测试结束"
             lbStart.Visible = True
             ' Speed is characters per minute: 461 characters in 50 seconds gives Int(553.2) = 553.
-            ' The checks are exclusive, so only the best rating met is shown.
+            ' The checks are exclusive, so only the best rating met is shown, and 不及格 when none is met.
             If Int(60 * iNum / iSecond) >= 550 And Int(100 * iCorrect / iNum) >= 90 Then
                 MessageBox.Show("哇，真棒，您的打字速度和正确率都非常优秀哦。", "优秀", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf Int(60 * iNum / iSecond) >= 450 And Int(100 * iCorrect / iNum) >= 80 Then
                 MessageBox.Show("不错哦，继续努力，一定会成功。", "良", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf Int(60 * iNum / iSecond) >= 350 And Int(100 * iCorrect / iNum) >= 60 Then
                 MessageBox.Show("嗯，还不错，继续努力哦。", "及格", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ElseIf Int(60 * iNum / iSecond) <= 350 And Int(100 * iCorrect / iNum) <= 50 Then
+            Else
                 MessageBox.Show("还要继续努力才行哦，加油吧。", "不及格", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         ElseIf lbStart.Visible Then    '用户应该按回车键开始
@@ -235,7 +236,7 @@ Partial Public Class Form1
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         iSecond += 1
-        lbPerformance.Text = "共用了" & iSecond & "秒，速度" & Int(60 * iNum / iSecond) & "字/分，正确率：" & iCorrect & "/" & iNum & "=" & Int(100 * iCorrect / iNum) & "%"
+        lbPerformance.Text = "共用了" & iSecond & "秒，速度" & Int(60 * iNum / iSecond) & "字/分，正确率：" & iCorrect & "/" & iNum & "=" & Int(100 * iCorrect / Math.Max(iNum, 1)) & "%"
     End Sub
     '弹出关于窗体
     Private Sub mAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mAbout.Click
