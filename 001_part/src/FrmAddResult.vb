@@ -33,7 +33,7 @@ Public Class FrmAddResult
             TxtResult.Focus()
         Else
             SearchSQL = "select * from result_Info "
-            Call ExecuteSQL(SearchSQL, tablename)
+            If Not ExecuteSQL(SearchSQL, tablename) Then Exit Sub
             newrow = mytable.NewRow()
 
 
@@ -71,8 +71,11 @@ Public Class FrmAddResult
             If mytable.Rows.Count > rownumber Then
                 myrow = mytable.Rows(rownumber)
             End If
+            Return True
         Catch
+            ' The error is shown, and False keeps the caller from adding the row.
             MsgBox(Err.Description)
+            Return False
         End Try
     End Function
 

@@ -33,7 +33,7 @@ Public Class FrmAddUser
         End If
         Dim newrow As DataRow = mytable.NewRow()
         newrow(0) = Trim(TxtUserName.Text)
-        newrow(1) = TxtUserPassword.Text
+        newrow(1) = HashPassword(TxtUserPassword.Text)
         mytable.Rows.Add(newrow)
         ' The builder derives the INSERT, with parameters, from the adapter's select.
         cmd = New OleDbCommandBuilder(ADOcmd)

@@ -31,6 +31,7 @@ Public Class FrmInquireResult
                                     " WHERE (student_Info.学号 = ?)"
             ExecuteSQL(SearchSQL, "student_Info", New String() {TxtSearchValue.Text})
             DgstInfo.DataSource = ds.Tables(0).DefaultView
+            If ds.Tables(0).Rows.Count = 0 Then MsgBox("不存在该记录！", vbOKOnly + vbExclamation, "警告")
         Catch
             MsgBox("不存在该记录！", vbOKOnly + vbExclamation, "警告")
         End Try
@@ -56,7 +57,7 @@ Public Class FrmInquireResult
             '下面设置当前行为数据表的第一行：
             rownumber = 0
             '下面定义一个数据行对象：
-            myrow = mytable.Rows(rownumber)
+            If mytable.Rows.Count > 0 Then myrow = mytable.Rows(rownumber)
         Catch
             MsgBox(Err.Description)
         End Try

@@ -32,12 +32,12 @@ Public Class FrmModifyClassInfo
 
         tablename = "class_Info"
         SearchSQL = "select * from class_Info "
-        ExecuteSQL(SearchSQL, tablename)
-        ShowData()
+        ' Without its table the screen has nothing to show and closes once it has opened.
+        If ExecuteSQL(SearchSQL, tablename) Then ShowData() Else BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub
     Private Sub ShowData()
-        ' rownumber must lie between 0 and Rows.Count - 1.
-        myrow = mytable.Rows(rownumber)
+        ' rownumber must lie between 0 and Rows.Count - 1; an empty table shows the empty boxes of a new row.
+        If mytable.Rows.Count = 0 Then myrow = mytable.NewRow() Else myrow = mytable.Rows(rownumber)
         TxtClassno.Text = myrow(0).ToString()
         ComboGrade.Text = myrow(1).ToString()
         TxtInspector.Text = myrow(2).ToString()
@@ -45,6 +45,7 @@ Public Class FrmModifyClassInfo
     End Sub
 
     Private Sub BtFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtFirst.Click
+        BtNext.Enabled = True
         rownumber = 0
         ShowData()
     End Sub
@@ -71,13 +72,15 @@ Public Class FrmModifyClassInfo
     End Sub
 
     Private Sub BtLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtLast.Click
+        BtPrev.Enabled = True
         rownumber = mytable.Rows.Count - 1
         Call ShowData()
     End Sub
 
     Private Sub BtDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDelete.Click
         ' 49 is 1 (OK and Cancel) plus 48 (warning icon). A result of 1 means OK was pressed.
-        If (MsgBox("确定要删除改记录吗？", 49, "警告") = 1) Then
+        ' An empty table has no record to delete.
+        If mytable.Rows.Count > 0 AndAlso (MsgBox("确定要删除改记录吗？", 49, "警告") = 1) Then
             mytable.Rows(rownumber).Delete()
             cmd = New OleDbCommandBuilder(ADOcmd)
             ADOcmd.Update(ds, "class_Info")
@@ -117,11 +120,11 @@ Public Class FrmModifyClassInfo
             Exit Sub
         End If
         ' ExecuteSQL resets rownumber to 0, so the position is saved and restored. If it is past
-        ' the end, myrow stays on the first row.
+        ' the end, myrow stays on the first row. A failed reload or an empty table writes nothing.
         Dim currentRow As Integer = rownumber
         SearchSQL = "select * from class_Info"
         tablename = "class_Info"
-        ExecuteSQL(SearchSQL, tablename)
+        If Not ExecuteSQL(SearchSQL, tablename) OrElse mytable.Rows.Count = 0 Then Exit Sub
         If currentRow < mytable.Rows.Count Then
             rownumber = currentRow
             myrow = mytable.Rows(rownumber)
@@ -151,8 +154,8 @@ Public Class FrmModifyClassInfo
 
     ''' <summary>
     ''' The table in ds is emptied and filled anew, and rownumber is reset to 0
-    ''' with myrow on the first row. Errors are only shown in a message, so callers carry on
-    ''' afterwards.
+    ''' with myrow on the first row, if any. It gives True; an error is shown in a message and
+    ''' gives False.
     ''' </summary>
     Function ExecuteSQL(ByVal SQL As String, ByVal table As String)
         Try
@@ -161,9 +164,11 @@ Public Class FrmModifyClassInfo
             ADOcmd.Fill(ds, table)
             mytable = ds.Tables(0)
             rownumber = 0
-            myrow = mytable.Rows(rownumber)
+            If mytable.Rows.Count > 0 Then myrow = mytable.Rows(rownumber)
+            Return True
         Catch e As Exception
             MsgBox(Err.Description)
+            Return False
         End Try
     End Function
 End Class

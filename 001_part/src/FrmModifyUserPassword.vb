@@ -24,9 +24,9 @@ Public Class FrmModifyUserPassword
         Dim table As String = "userID"
         SearchSQL = "SELECT 用户名, 密码 FROM userID WHERE (用户名 = ?) "
         Try
-            ExecuteSQL(SearchSQL, table, New String() {TxtUserName.Text & " "})
-            If myrow(1) = TxtUserPassword.Text Then
-                myrow(1) = TxtNewPassword.Text
+            If Not ExecuteSQL(SearchSQL, table, New String() {TxtUserName.Text & " "}) Then Exit Sub
+            If PasswordMatches(myrow(1), TxtUserPassword.Text) Then
+                myrow(1) = HashPassword(TxtNewPassword.Text)
                 mytable.GetChanges()
                 cmd = New OleDbCommandBuilder(ADOcmd)
                 ADOcmd.Update(ds, table) '更新数据源。
@@ -39,7 +39,8 @@ Public Class FrmModifyUserPassword
             End If
 
         Catch
-            MsgBox("没有该用户", vbOKOnly + vbExclamation, "警告")
+            ' Only an empty lookup means an unknown user; another failure shows its own text.
+            If mytable.Rows.Count > 0 Then MsgBox(Err.Description) Else MsgBox("没有该用户", vbOKOnly + vbExclamation, "警告")
         End Try
 
     End Sub
@@ -67,10 +68,11 @@ Public Class FrmModifyUserPassword
             '下面设置当前行为数据表的第一行：
             rownumber = 0
             '下面定义一个数据行对象：
-            myrow = mytable.Rows(rownumber)
+            myrow = If(mytable.Rows.Count > 0, mytable.Rows(rownumber), Nothing)
+            Return True
         Catch
             MsgBox(Err.Description)
-
+            Return False
         End Try
     End Function
 

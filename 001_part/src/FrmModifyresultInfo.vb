@@ -26,14 +26,15 @@ Public Class FrmModifyResultInfo
         TxtSID.Enabled = False
         Txtresult.Enabled = False
         SearchSQL = "select * from result_Info"
-        ExecuteSQL(SearchSQL, tablename)
-        ShowData()
+        ' Without its table the screen has nothing to show and closes once it has opened.
+        If ExecuteSQL(SearchSQL, tablename) Then ShowData() Else BeginInvoke(New MethodInvoker(AddressOf Close))
 
     End Sub
     Private Sub ShowData()
         ' Columns are read by position 1 to 4 from "select *", so the table's column order fixes
-        ' which field shows in which box. Column 0 is never shown.
-        myrow = mytable.Rows(rownumber)
+        ' which field shows in which box. Column 0 is never shown. An empty table shows the empty
+        ' boxes of a new row.
+        If mytable.Rows.Count = 0 Then myrow = mytable.NewRow() Else myrow = mytable.Rows(rownumber)
         Txtdate.Text = myrow.Item(1).ToString
         TxtSID.Text = myrow.Item(2).ToString
         TxtCourseno.Text = myrow.Item(3).ToString
@@ -42,6 +43,7 @@ Public Class FrmModifyResultInfo
     End Sub
 
     Private Sub BtFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtFirst.Click
+        BtNext.Enabled = True
         rownumber = 0
         ShowData()
     End Sub
@@ -70,13 +72,14 @@ Public Class FrmModifyResultInfo
     End Sub
 
     Private Sub BtLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtLast.Click
+        BtPrev.Enabled = True
         rownumber = mytable.Rows.Count - 1
         ShowData()
     End Sub
 
     Private Sub BtDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDelete.Click
-        ' Style 49 shows OK and Cancel, so only OK deletes.
-        If MsgBox("确定要删除改记录吗？", 49, "警告") = MsgBoxResult.Ok Then
+        ' Style 49 shows OK and Cancel, so only OK deletes. An empty table has no record to delete.
+        If mytable.Rows.Count > 0 AndAlso MsgBox("确定要删除改记录吗？", 49, "警告") = MsgBoxResult.Ok Then
             mytable.Rows(rownumber).Delete()
             ' The builder generates the DELETE command from the adapter's select. Update needs
             ' that command to write the removed row.
@@ -99,6 +102,8 @@ Public Class FrmModifyResultInfo
 
     Private Sub BtUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtUpdate.Click
         ' All four fields must pass before the row is written. The first failing field gets focus.
+        ' An empty table has no record to write.
+        If mytable.Rows.Count = 0 Then Exit Sub
         If Not IsNumeric(TxtCourseno.Text) Then
             MsgBox("请输入课程编号！", 48, "警告")
             TxtCourseno.Focus()
@@ -146,11 +151,12 @@ Public Class FrmModifyResultInfo
             ADOcmd.Fill(ds, table)
             mytable = ds.Tables(0)
             rownumber = 0
-            ' On an empty table, Rows(0) throws. The Catch shows that error in a message box.
-            myrow = mytable.Rows(rownumber)
-
+            ' Only a table with rows sets myrow. An error is shown in a message box and gives False.
+            If mytable.Rows.Count > 0 Then myrow = mytable.Rows(rownumber)
+            Return True
         Catch
             MsgBox(Err.Description)
+            Return False
         End Try
     End Function
 End Class

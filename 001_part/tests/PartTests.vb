@@ -59,13 +59,15 @@ Public Class PartTests
                 Assert.Equal({entry(1)}, WithModal(AddressOf form.BtOK.PerformClick))
             End Using
         Next
-        Assert.Equal("p1", Query("SELECT 密码 FROM userID WHERE 用户名 = 'u1'"))
+        Dim kept As String = Query("SELECT 密码 FROM userID WHERE 用户名 = 'u1'")
+        Assert.True(kept <> "p1" AndAlso PasswordMatches(kept, "p1"))
         Assert.Equal("2", Query("SELECT COUNT(*) FROM userID"))
     End Sub
 
     <Fact>
     Public Sub ModifyPasswordNeedsAKnownUserAndTheOldPassword()
-        For Each entry In {({"nobody", "admin", "没有该用户"}), ({"admin", "wrong", Nothing}), ({"admin", "admin", "密码修改成功！"})}
+        For Each entry In {({"nobody", "admin", "没有该用户"}), ({"admin", "wrong", Nothing}), ({"admin", "admin", "密码修改成功！"}),
+                           ({"admin", "secret", "密码修改成功！"})}
             Using form As New FrmModifyUserPassword
                 form.Show()
                 form.TxtUserName.Text = entry(0)
@@ -74,7 +76,8 @@ Public Class PartTests
                 Assert.Equal(entry(2), WithModal(AddressOf form.Button2.PerformClick).LastOrDefault())
             End Using
         Next
-        Assert.Equal("secret", Query("SELECT 密码 FROM userID WHERE 用户名 = 'admin'"))
+        Dim kept As String = Query("SELECT 密码 FROM userID WHERE 用户名 = 'admin'")
+        Assert.True(kept <> "secret" AndAlso PasswordMatches(kept, "secret"))
     End Sub
 
     <Fact>
@@ -168,6 +171,32 @@ Public Class PartTests
             WithModal(AddressOf form.BtDelete.PerformClick)
             Assert.Equal("95", form.Txtresult.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ModifyScreensBearAnEmptyTableAndAMissingDatabase()
+        ' An exception in a screen's Load reaches Application.ThreadException.
+        Dim failures As New List(Of Exception)
+        Dim failed As Threading.ThreadExceptionEventHandler = Sub(sender, e) failures.Add(e.Exception)
+        AddHandler Application.ThreadException, failed
+        Query("DELETE FROM result_Info WHERE 编号 > 1")
+        Using results As New FrmModifyResultInfo, empty As New FrmModifyResultInfo, classes As New FrmModifyClassInfo
+            results.Show()
+            Assert.Equal({"确定要删除改记录吗？"}, WithModal(AddressOf results.BtDelete.PerformClick))
+            Assert.Equal("", results.Txtresult.Text)
+            Assert.Empty(WithModal(AddressOf empty.Show))
+            Assert.Equal("", empty.TxtSID.Text)
+            classes.Show()
+            File.Delete("/student.mdb")
+            Assert.Single(WithModal(AddressOf classes.BtUpdate.PerformClick))
+            classes.BtLast.PerformClick()
+            Assert.Equal("", classes.TxtClassno.Text)
+        End Using
+        Using results As New FrmModifyResultInfo
+            Assert.Single(WithModal(AddressOf results.Show))
+        End Using
+        RemoveHandler Application.ThreadException, failed
+        Assert.Empty(failures)
     End Sub
 
     <Fact>
