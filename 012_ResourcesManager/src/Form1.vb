@@ -54,9 +54,9 @@ Public Class Form1
             TvResourcesManager.Left = 0
 
             Dim sglTheHeight As Single
-            ' Height runs from the toolbar top to the form bottom, less the status bar only while
-            ' it is visible.
-            sglTheHeight = Me.Height - TBResourcesManager.Top
+            ' Height runs from the toolbar bottom to the client area's bottom, less the status bar
+            ' only while it is visible.
+            sglTheHeight = Me.ClientSize.Height - TBResourcesManager.Bottom
             If StbResourcesManager.Visible = True Then
                 sglTheHeight -= StbResourcesManager.Height
             End If
@@ -69,7 +69,7 @@ Public Class Form1
             ' The list starts where the tree ends because the tree's Left is always 0.
             LvResourcesManager.Left = TvResourcesManager.Width
             LvResourcesManager.Height = TvResourcesManager.Height
-            LvResourcesManager.Width = Me.Width - TvResourcesManager.Width
+            LvResourcesManager.Width = Me.ClientSize.Width - TvResourcesManager.Width
         End If
     End Sub
     Private Sub ReadDir()
@@ -159,17 +159,21 @@ Public Class Form1
         If e.Node.Tag <> "" And e.Node.Tag <> "1" Then
             Dim intCount As Integer = 0
             For Each nd In e.Node.Nodes
-                ' Each child node's Tag must be a full path for GetFolder.
-                fldrs = fso.GetFolder(e.Node.Nodes(intCount).Tag).SubFolders
-                Dim intIndexs As Integer = 0
-                If fldrs.Count <> 0 And e.Node.Nodes(intCount).Nodes.Count = 0 Then
-                    For Each fldr In fldrs
-                        nd = New TreeNode(fldr.Name, 0, 2)
-                        e.Node.Nodes(intCount).Nodes.Add(nd)
-                        e.Node.Nodes(intCount).Nodes(intIndexs).Tag = e.Node.Nodes(intCount).Tag + "\" + fldr.Name
-                        intIndexs += 1
-                    Next
-                End If
+                ' Each child node's Tag must be a full path for GetFolder. A child that cannot be
+                ' read, such as a protected system folder, gets no subfolder nodes.
+                Try
+                    fldrs = fso.GetFolder(e.Node.Nodes(intCount).Tag).SubFolders
+                    Dim intIndexs As Integer = 0
+                    If fldrs.Count <> 0 And e.Node.Nodes(intCount).Nodes.Count = 0 Then
+                        For Each fldr In fldrs
+                            nd = New TreeNode(fldr.Name, 0, 2)
+                            e.Node.Nodes(intCount).Nodes.Add(nd)
+                            e.Node.Nodes(intCount).Nodes(intIndexs).Tag = e.Node.Nodes(intCount).Tag + "\" + fldr.Name
+                            intIndexs += 1
+                        Next
+                    End If
+                Catch
+                End Try
                 intCount += 1
 
             Next
@@ -190,9 +194,14 @@ Public Class Form1
         End If
         If e.Node.Tag <> "" And e.Node.Tag <> "1" Then
 
-            ' GetFolder runs before Clear, so a bad path raises before the current list is
-            ' emptied.
-            fldrs = fso.GetFolder(e.Node.Tag).SubFolders
+            ' GetFolder runs before Clear, so for a folder that cannot be read the message shows
+            ' and the current list stays.
+            Try
+                fldrs = fso.GetFolder(e.Node.Tag).SubFolders
+            Catch
+                MsgBox("无法访问" & e.Node.Text & vbLf & Err.Description, MsgBoxStyle.Exclamation, "提示")
+                Exit Sub
+            End Try
             LvResourcesManager.Items.Clear()
 
             fls = fso.GetFolder(e.Node.Tag).Files
@@ -260,8 +269,13 @@ Public Class Form1
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         ' The name is fixed, so a second call in the same folder makes CreateFolder raise because
-        ' the folder exists.
-        fldr = fso.CreateFolder(CType(TvResourcesManager.SelectedNode.Tag, String) + "\" + "新建文件夹")
+        ' the folder exists; the message says so and nothing is added.
+        Try
+            fldr = fso.CreateFolder(CType(TvResourcesManager.SelectedNode.Tag, String) + "\" + "新建文件夹")
+        Catch
+            MsgBox("请检查对象是否正确" + vbCr + "或者：" + Err.Description, MsgBoxStyle.OKOnly, Nothing)
+            Exit Sub
+        End Try
 
         nd = New TreeNode("新建文件夹", 0, 2)
         TvResourcesManager.SelectedNode.Nodes.Add(nd)
@@ -278,8 +292,14 @@ Public Class Form1
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
-        ' Overwrite is True, so an existing file of this name is replaced by an empty one.
-        fso.CreateTextFile(CType(TvResourcesManager.SelectedNode.Tag, String) + "\" + "新建文本文档.txt", True)
+        ' Overwrite is False, so an existing file of this name keeps its content and the message
+        ' says it exists. The new file's stream is closed at once.
+        Try
+            fso.CreateTextFile(CType(TvResourcesManager.SelectedNode.Tag, String) + "\" + "新建文本文档.txt", False).Close()
+        Catch
+            MsgBox("请检查对象是否正确" + vbCr + "或者：" + Err.Description, MsgBoxStyle.OKOnly, Nothing)
+            Exit Sub
+        End Try
         fl = fso.GetFile(CType(TvResourcesManager.SelectedNode.Tag, String) + "\" + "新建文本文档.txt")
         ' The shown text omits ".txt" but the Tag keeps it, and opening reads the extension from
         ' the Tag.
@@ -364,13 +384,15 @@ Public Class Form1
                 ' i advances with mypath, so SourcePath(i) is always mypath.
                 For Each mypath As String In SourcePath
                     Dim AddPath As String
-                    ' A path counts as a file when a dot follows its last backslash:
-                    ' "C:\Docs\a.txt" goes to CopyFile, "C:\Docs\Photos" to CopyFolder.
-                    If mypath.LastIndexOf(".") > 0 And mypath.LastIndexOf(".") > mypath.LastIndexOf("\") Then
+                    ' A path counts as a file unless it names a folder: "C:\Docs\a.txt" and
+                    ' "C:\Docs\README" go to CopyFile, "C:\Docs\v1.0" to CopyFolder.
+                    If Not fso.FolderExists(mypath) Then
                         ' The trailing backslash makes CopyFile copy into the folder under the
                         ' same name. False means an existing target raises, which ends the loop in
-                        ' the Catch.
-                        fso.CopyFile(SourcePath(i), DestinePath + "\", False)
+                        ' the Catch. A cut pasted into its own folder is not copied onto itself.
+                        If Not CutFlag OrElse Trim(SourcePath(i).Substring(0, SourcePath(i).LastIndexOf("\"))) <> Trim(DestinePath) Then
+                            fso.CopyFile(SourcePath(i), DestinePath + "\", False)
+                        End If
                         If CutFlag Then
 
                             ' When the parent folder equals the target, the source is kept. The
@@ -402,7 +424,9 @@ Public Class Form1
 
                     Else
                         ' Same rules as for files, using CopyFolder.
-                        fso.CopyFolder(SourcePath(i), DestinePath + "\", False)
+                        If Not CutFlag OrElse Trim(SourcePath(i).Substring(0, SourcePath(i).LastIndexOf("\"))) <> Trim(DestinePath) Then
+                            fso.CopyFolder(SourcePath(i), DestinePath + "\", False)
+                        End If
                         If CutFlag Then
                             If Trim(SourcePath(i).Substring(0, SourcePath(i).LastIndexOf("\"))) = Trim(DestinePath) Then
 
@@ -555,19 +579,25 @@ Public Class Form1
 
     Private Sub Status_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LvResourcesManager.Click
         ' A row without a Tag, like the desktop's My Computer row, has a Tag of Nothing, which VB
-        ' compares equal to "", so it is skipped.
-        If LvResourcesManager.SelectedItems(0).Tag = "" Or LvResourcesManager.SelectedItems.Count > 1 Then
+        ' compares equal to "", so it is skipped, as is a click that leaves no row selected.
+        If LvResourcesManager.SelectedItems.Count <> 1 OrElse LvResourcesManager.SelectedItems(0).Tag = "" Then
         Else
             Try
                 ' GetFolder raises for a file path, so the Catch treats the item as a file.
                 fldr = fso.GetFolder(CType(LvResourcesManager.SelectedItems(0).Tag, String))
                 ' 3,145,728 bytes / 1024 / 1024 gives 3 before formatting; in the Catch, 2048
                 ' bytes / 1024 gives 2 K.
-                StbResourcesManager.Panels.Item(0).Text = "大小：" & Format(fldr.Size / 1024 / 1024, "#####,##") & "M"
+                StbResourcesManager.Panels.Item(0).Text = "大小：" & Format(fldr.Size / 1024 / 1024, "#####,##0") & "M"
                 StbResourcesManager.Panels.Item(1).Text = "类型：文件夹"
             Catch
+                ' A folder whose size cannot be read, e.g. one holding a protected folder, shows no size.
+                If fso.FolderExists(CType(LvResourcesManager.SelectedItems(0).Tag, String)) Then
+                    StbResourcesManager.Panels.Item(0).Text = "大小："
+                    StbResourcesManager.Panels.Item(1).Text = "类型：文件夹"
+                    Exit Sub
+                End If
                 fl = fso.GetFile(CType(LvResourcesManager.SelectedItems(0).Tag, String))
-                StbResourcesManager.Panels.Item(0).Text = "大小：" & Format(fl.Size / 1024, "#####,##") & "K"
+                StbResourcesManager.Panels.Item(0).Text = "大小：" & Format(fl.Size / 1024, "#####,##0") & "K"
                 StbResourcesManager.Panels.Item(1).Text = "类型：文件"
             End Try
         End If
@@ -576,11 +606,11 @@ Public Class Form1
 #Region "返回类型"
     ''' <summary>
     ''' x is in the sender's coordinates. The tree's Left is 0 (who = 1), and the list adds its Left
-    ''' (who = 2) to convert to form coordinates. Values outside 0 to the form width are ignored.
+    ''' (who = 2) to convert to form coordinates. Values left of the form or past its width are ignored.
     ''' </summary>
     Private Sub MouseMove1(ByVal x As Single, ByVal who As Integer)
 
-        If x > 0 And x < Me.Width Then
+        If x > IIf(who = 2, -LvResourcesManager.Left, 0) And x < Me.Width Then
             If who = 1 Then
                 m_sngtvWidth = x
             ElseIf who = 2 Then

@@ -40,6 +40,11 @@ Public Class ResourcesManagerTests
         Return String.Join(";", form.LvResourcesManager.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(3).Select(Function(s) s.Text))))
     End Function
 
+    ' The process's effective user, so that a folder with no rights is closed to the test as to any user.
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function seteuid(ByVal uid As Integer) As Integer
+    End Function
+
     Private Sub SelectOnly(ParamArray names As String())
         For Each item As ListViewItem In form.LvResourcesManager.Items
             item.Selected = names.Contains(item.Text)
@@ -61,6 +66,32 @@ Public Class ResourcesManagerTests
     End Sub
 
     <Fact>
+    Public Sub TheListAndTreeFitBetweenToolbarAndStatusBar()
+        Assert.True(form.LvResourcesManager.Bottom <= form.StbResourcesManager.Top AndAlso form.LvResourcesManager.Right <= form.ClientSize.Width)
+        Assert.Equal(form.LvResourcesManager.Bottom, form.TvResourcesManager.Bottom)
+    End Sub
+
+    <Fact>
+    Public Sub AFolderTheUserMayNotReadIsShownButNotOpened()
+        Directory.CreateDirectory(Path.Combine(root, "locked/in"))
+        Diagnostics.Process.Start("chmod", "000 " & Path.Combine(root, "locked")).WaitForExit()
+        seteuid(65534)
+        Try
+            Dim folder As TreeNode = Reach(root)
+            folder.Expand()
+            Assert.Equal("locked;sub", String.Join(";", folder.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text)))
+            Assert.Empty(folder.Nodes(0).Nodes)
+            SelectOnly("locked")
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.LvResourcesManager, {EventArgs.Empty})
+            Assert.Equal("类型：文件夹", form.StbResourcesManager.Panels(1).Text)
+            Assert.StartsWith("无法访问locked", WithModal(Sub() form.TvResourcesManager.SelectedNode = folder.Nodes(0)).Single())
+            Assert.StartsWith("locked| |文件夹;sub", Listed())
+        Finally
+            seteuid(0)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SelectingTheDesktopAfterAFolderListsMyComputerAlone()
         Reach(root)
         form.TvResourcesManager.SelectedNode = form.TvResourcesManager.Nodes(0)
@@ -75,21 +106,29 @@ Public Class ResourcesManagerTests
         Assert.True(Directory.Exists(Path.Combine(root, "新建文件夹")))
         Assert.Equal(0, New FileInfo(Path.Combine(root, "新建文本文档.txt")).Length)
         Assert.EndsWith(";新建文件夹| |文件夹;新建文本文档| |TXT 文件", Listed())
+        ' Made again, both are kept as they are.
+        File.WriteAllText(Path.Combine(root, "新建文本文档.txt"), "kept")
+        Assert.StartsWith("请检查对象是否正确", WithModal(AddressOf form.MenuItem6.PerformClick).Single())
+        Assert.StartsWith("请检查对象是否正确", WithModal(AddressOf form.MenuItem21.PerformClick).Single())
+        Assert.Equal("kept", File.ReadAllText(Path.Combine(root, "新建文本文档.txt")))
     End Sub
 
     <Fact>
     Public Sub CopyAndPasteCopiesFilesAndFoldersAndPastingOntoAnExistingNameGivesTheMessage()
         Dim folder As TreeNode = Reach(root)
         Directory.CreateDirectory(Path.Combine(root, "c/d"))
+        Directory.CreateDirectory(Path.Combine(root, "v1.0"))
+        File.WriteAllText(Path.Combine(root, "README"), "")
         form.TvResourcesManager.SelectedNode = Nothing
         form.TvResourcesManager.SelectedNode = folder
-        SelectOnly("a.txt", "c")
+        SelectOnly("a.txt", "c", "v1.0", "README")
         form.MenuItem9.PerformClick()
         form.TvResourcesManager.SelectedNode = folder.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "sub")
-        form.MenuItem11.PerformClick()
+        Assert.Empty(WithModal(AddressOf form.MenuItem11.PerformClick))
         Assert.Equal("hello world", File.ReadAllText(Path.Combine(root, "sub/a.txt")))
         Assert.True(File.Exists(Path.Combine(root, "a.txt")))
         Assert.True(Directory.Exists(Path.Combine(root, "sub/c/d")) AndAlso Directory.Exists(Path.Combine(root, "c")))
+        Assert.True(Directory.Exists(Path.Combine(root, "sub/v1.0")) AndAlso File.Exists(Path.Combine(root, "sub/README")))
         Assert.StartsWith("请检查对象是否正确" & vbCr & "或者：", WithModal(AddressOf form.MenuItem11.PerformClick).Single())
     End Sub
 
@@ -136,6 +175,10 @@ Public Class ResourcesManagerTests
         Assert.Equal("大小：3K", form.StbResourcesManager.Panels(0).Text)
         Assert.Equal("类型：文件", form.StbResourcesManager.Panels(1).Text)
         SelectOnly("sub")
+        click.Invoke(form.LvResourcesManager, {EventArgs.Empty})
+        Assert.Equal("类型：文件夹", form.StbResourcesManager.Panels(1).Text)
+        ' A ctrl-click that leaves no row selected changes nothing.
+        SelectOnly()
         click.Invoke(form.LvResourcesManager, {EventArgs.Empty})
         Assert.Equal("类型：文件夹", form.StbResourcesManager.Panels(1).Text)
     End Sub

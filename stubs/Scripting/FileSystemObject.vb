@@ -35,6 +35,10 @@ Namespace Global.Scripting
             Return New Folder(New DirectoryInfo(LocalPath(FolderPath)))
         End Function
 
+        Public Function FolderExists(ByVal FolderSpec As String) As Boolean
+            Return Directory.Exists(LocalPath(FolderSpec))
+        End Function
+
         Public Function GetFile(ByVal FilePath As String) As File
             If Not IO.File.Exists(LocalPath(FilePath)) Then Throw New FileNotFoundException("File not found: " & FilePath)
             Return New File(New FileInfo(LocalPath(FilePath)))
@@ -42,13 +46,15 @@ Namespace Global.Scripting
 
         Public Function CreateFolder(ByVal Path As String) As Folder
             If Directory.Exists(LocalPath(Path)) OrElse IO.File.Exists(LocalPath(Path)) Then Throw New IOException("File already exists: " & Path)
+            If Not Directory.Exists(IO.Path.GetDirectoryName(IO.Path.GetFullPath(LocalPath(Path)))) Then Throw New DirectoryNotFoundException("Path not found: " & Path)
             Return New Folder(Directory.CreateDirectory(LocalPath(Path)))
         End Function
 
-        Public Sub CreateTextFile(ByVal FileName As String, ByVal Overwrite As Boolean)
+        ' The new empty file stays open for writing until its TextStream is closed.
+        Public Function CreateTextFile(ByVal FileName As String, ByVal Overwrite As Boolean) As TextStream
             If Not Overwrite AndAlso IO.File.Exists(LocalPath(FileName)) Then Throw New IOException("File already exists: " & FileName)
-            IO.File.WriteAllBytes(LocalPath(FileName), New Byte() {})
-        End Sub
+            Return New TextStream(New FileStream(LocalPath(FileName), FileMode.Create))
+        End Function
 
         ' A destination that ends in a separator is the folder to copy into, under the same name.
         Private Shared Function Target(ByVal Source As String, ByVal Destination As String) As String
@@ -92,6 +98,18 @@ Namespace Global.Scripting
         Public Sub DeleteFolder(ByVal FolderSpec As String, ByVal Force As Boolean)
             If Not Directory.Exists(LocalPath(FolderSpec)) Then Throw New DirectoryNotFoundException("Path not found: " & FolderSpec)
             Directory.Delete(LocalPath(FolderSpec), True)
+        End Sub
+    End Class
+
+    Public Class TextStream
+        Private ReadOnly m_Stream As FileStream
+
+        Friend Sub New(ByVal stream As FileStream)
+            m_Stream = stream
+        End Sub
+
+        Public Sub Close()
+            m_Stream.Close()
         End Sub
     End Class
 
