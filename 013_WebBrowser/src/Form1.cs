@@ -805,8 +805,7 @@ namespace WebBrowser
 				// ClearProjectError resets it afterwards. This way a later read of Err does not
 				// see a stale error.
 				ProjectData.SetProjectError(ex);
-				Exception err = ex;
-				Interaction.MsgBox(err.Message, MsgBoxStyle.OkOnly, null);
+				Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -822,8 +821,7 @@ namespace WebBrowser
                 AxWebBrowser1.Navigate(strPath, ref missing, ref missing, ref missing, ref missing);
 			} catch (Exception e1) {
 				ProjectData.SetProjectError(e1);
-				Exception err = e1;
-				Interaction.MsgBox(err.Message, MsgBoxStyle.OkOnly, null);
+				Interaction.MsgBox(e1.Message, MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -842,8 +840,7 @@ namespace WebBrowser
 				AxWebBrowser1.GoBack();
 			} catch (Exception ex) {
 				ProjectData.SetProjectError(ex);
-				Exception err = ex;
-				Interaction.MsgBox(err.Message, MsgBoxStyle.OkOnly, null);
+				Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -855,8 +852,7 @@ namespace WebBrowser
 				AxWebBrowser1.GoForward();
 			} catch (Exception ex) {
 				ProjectData.SetProjectError(ex);
-				Exception err = ex;
-				Interaction.MsgBox(err.Message, MsgBoxStyle.OkOnly, null);
+				Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -867,8 +863,7 @@ namespace WebBrowser
                 AxWebBrowser1.GoHome();
 			} catch (Exception ex) {
 				ProjectData.SetProjectError(ex);
-				Exception err = ex;
-				Interaction.MsgBox(err.Message, MsgBoxStyle.OkOnly, null);
+				Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -881,8 +876,7 @@ namespace WebBrowser
                 AxWebBrowser1.Navigate("about:blank", ref missing, ref missing, ref missing, ref missing);
 			} catch (Exception e1) {
 				ProjectData.SetProjectError(e1);
-				Exception err = e1;
-				Interaction.MsgBox(err.Message, MsgBoxStyle.OkOnly, null);
+				Interaction.MsgBox(e1.Message, MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -893,8 +887,7 @@ namespace WebBrowser
 				AxWebBrowser1.Stop();
 			} catch (Exception ex) {
 				ProjectData.SetProjectError(ex);
-				Exception err = ex;
-				Interaction.MsgBox(err.Message, MsgBoxStyle.OkOnly, null);
+				Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
 			}
 		}
@@ -907,8 +900,7 @@ namespace WebBrowser
 				AxWebBrowser1.CtlRefresh();
 			} catch (Exception ex) {
 				ProjectData.SetProjectError(ex);
-				Exception err = ex;
-				Interaction.MsgBox(err.Message, MsgBoxStyle.OkOnly, null);
+				Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
 				ProjectData.ClearProjectError();
 			}
 		}
