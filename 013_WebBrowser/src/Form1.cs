@@ -987,7 +987,7 @@ namespace WebBrowser
         {
             // Character 13 is the carriage return sent by Enter. Other keys go into the box as
             // usual, and e.Handled is left unset.
-            if (e.KeyChar == (char)13) {
+            if (e.KeyChar == '\r') {
                 object missing = Type.Missing;
                 AxWebBrowser1.Navigate(ComboBox1.Text, ref missing, ref missing, ref missing, ref missing);
             }
