@@ -1,13 +1,10 @@
-using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.InteropServices;
 
 namespace TimeManager
 {
     /// <summary>
-    /// Module members are reachable unqualified from VB-style callers; the class holds only Win32
-    /// declarations and is never instantiated.
+    /// The class holds only Win32 declarations and is never instantiated.
     /// </summary>
-    [StandardModule]
     internal sealed class Module1
     {
         #region Win32 API
