@@ -80,10 +80,9 @@ Public Class Form1
             MessageBox.Show("请输入您要保存的文件名。", "错误信息", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        Dim sline As String = Me.RichTextBox1.Text()
         ' CreateText replaces an existing file and writes UTF-8.
         Dim objWriter As System.IO.StreamWriter = System.IO.File.CreateText(Me.sFileName)
-        objWriter.Write(sline)
+        objWriter.Write(Me.RichTextBox1.Text)
         objWriter.Close()
     End Sub
 
