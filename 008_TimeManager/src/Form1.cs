@@ -1652,7 +1652,7 @@ namespace TimeManager
         private void Form1_Load(object sender, EventArgs e)
         {
 
-            long ReturnInt;
+            int ReturnInt;
             // The bounding box 30..170 by 0..140 gives an ellipse centred on (100, 70) with radius
             // 70. That is the same circle the dial and hands are drawn on.
             ReturnInt = Module1.CreateEllipticRgn(30, 0, 170, 140);
@@ -1660,7 +1660,7 @@ namespace TimeManager
             //The CreateEllipticRgn function creates an elliptic region.
             //The SetWindowRgn function includes a region in a window's operating space.
             //Only the areas of the window that are inside the region will be displayed.
-            Module1.SetWindowRgn(Pbclock.Handle.ToInt32(), checked((int)ReturnInt), true);
+            Module1.SetWindowRgn(Pbclock.Handle.ToInt32(), ReturnInt, true);
             Pbclock.Dock = DockStyle.Fill;
 
             //设置底色
