@@ -251,7 +251,7 @@ Partial Public Class Form1
         If flag = True Then
             x-=1
             lbPerformance.Location = New Point(x, y)
-            If Integer.Parse(lbPerformance.Left)<=0 Then
+            If lbPerformance.Left<=0 Then
                 flag = false
             End If
 
@@ -259,7 +259,7 @@ Partial Public Class Form1
 
             x+=1
             lbPerformance.Location = New Point(x, y)
-            If Integer.Parse(lbPerformance.Left)+Integer.Parse(lbPerformance.Width) >= Integer.Parse(Me.Width) Then
+            If lbPerformance.Left+lbPerformance.Width >= Me.Width Then
                 flag = true
             End If
 
