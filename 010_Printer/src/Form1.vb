@@ -126,7 +126,6 @@ Public Class Form1
             .AllowSelection = True
             .AllowSomePages = True
             .Document = Me.PrintDocument1
-            .Document = Me.PrintDocument1
             If .ShowDialog = DialogResult.OK Then
                 Try
                     Me.PrintDocument1.Print()
