@@ -1715,8 +1715,8 @@ namespace TimeManager
             gh.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias;
 
             //绘制表盘
-            Pen pBlack;
-            pBlack = new Pen(Color.Red, 3);
+            Pen pDial;
+            pDial = new Pen(Color.Red, 3);
             PointF aCenter = new PointF(), aInner = new PointF(), aOuter = new PointF();
             double dblRadians;
             //表半径
@@ -1741,9 +1741,9 @@ namespace TimeManager
                 aOuter.Y = (float)(dblRadius * System.Math.Sin(dblRadians) + aCenter.Y);
 
                 //绘制表格, 绘制一个坐标图象并绘制之   
-                g.DrawLine(pBlack, aInner, aOuter);
+                g.DrawLine(pDial, aInner, aOuter);
             }
-            pBlack.Dispose();
+            pDial.Dispose();
         }
 
         private void Timer1_Tick(object sender, EventArgs e)
