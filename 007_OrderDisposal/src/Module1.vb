@@ -23,15 +23,15 @@ Public Class Order
 
 Module Module1
 	Sub Main()
-		Dim fs As OrderDisposal = New OrderDisposal()
-		fs.Start()
+		Dim service As OrderDisposal = New OrderDisposal()
+		service.Start()
 
 		Console.WriteLine()
 		Console.WriteLine("按任意键关闭该程序")
 		' Events are handled on other threads while this waits for a key.
 		Console.Read()
 
-		fs.Shutdown()
+		service.Shutdown()
 	End Sub
 End Module
 
