@@ -1709,10 +1709,8 @@ namespace TimeManager
         {
             Graphics g;
             g = e.Graphics;
-            Graphics gh;
-            gh = e.Graphics;
             //设置图象平滑模式
-            gh.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias;
+            g.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias;
 
             //绘制表盘
             Pen pDial;
