@@ -15,7 +15,7 @@ Partial Public Class Form1
     Dim iNum As Integer, iCorrect As Integer
     Dim iSecond As Integer
     Dim x As Integer,y as Integer,k as integer
-    Dim flag As Boolean = True
+    Dim bMoveLeft As Boolean = True
 
     Public Sub New()
         MyBase.New()
@@ -245,14 +245,14 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Slides lbPerformance back and forth along the panel. flag = True means it is moving left.
+    ''' Slides lbPerformance back and forth along the panel. bMoveLeft = True means it is moving left.
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-        If flag = True Then
+        If bMoveLeft = True Then
             x-=1
             lbPerformance.Location = New Point(x, y)
             If lbPerformance.Left<=0 Then
-                flag = false
+                bMoveLeft = false
             End If
 
         Else
@@ -260,7 +260,7 @@ Partial Public Class Form1
             x+=1
             lbPerformance.Location = New Point(x, y)
             If lbPerformance.Left+lbPerformance.Width >= Me.Width Then
-                flag = true
+                bMoveLeft = true
             End If
 
         End If
