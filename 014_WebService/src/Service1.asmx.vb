@@ -59,7 +59,7 @@ Public Class Service1
             logbase = Val(InputLogBase)
             CurrentEntryIndex = 1
             InError = False
-            InputString_Renamed = InputExpression
+            InputText = InputExpression
             PrevEntry = InputExpression
             SetVariable = False
             ' Loads the first token so GetE starts with it in OutputString.
@@ -183,7 +183,7 @@ Public Class Service1
             ' Clears values from any earlier call, and the first number fills slot 0.
             ReDim MainArray(0)
             CurrentEntryIndex = 1
-            InputString_Renamed = InputString
+            InputText = InputString
             ExtractToken()
             If OutputString = "Number" Then
                 MainArray(0) = OutputValue
@@ -191,8 +191,8 @@ Public Class Service1
                 TrapErrors(Err.Number)
                 Exit Function
             End If
-            While CurrentEntryIndex < Len(InputString_Renamed)
-                If Not Mid(InputString_Renamed, CurrentEntryIndex, 1) = "," Then
+            While CurrentEntryIndex < Len(InputText)
+                If Not Mid(InputText, CurrentEntryIndex, 1) = "," Then
                     TrapErrors(Err.Number)
                     Exit Function
                 End If

@@ -6,7 +6,7 @@ Option Explicit On
 Module modDeclarations
     Public Const Pi As Double = 3.14159265358979
     Public logbase As String
-    Public Char_Renamed, OutputString, ValueString, InputString_Renamed, PrevEntry, ErrorMessage As String
+    Public CurrentChar, OutputString, ValueString, InputText, PrevEntry, ErrorMessage As String
     Public PrevAnswer, Value, OutputValue As Double
     Public AngleMode, InError, SetVariable, RadiusMode As Boolean
     Public CurrentEntryIndex, DecIndex As Short

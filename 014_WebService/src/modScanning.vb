@@ -12,69 +12,69 @@ Module modScanning
 		OutputString = ""
 		OutputValue = 0
 		ValueString = ""
-		If CurrentEntryIndex > Len(InputString_Renamed) Then
+		If CurrentEntryIndex > Len(InputText) Then
 			OutputString = "EOS"
 			Exit Sub
 		End If
 		
-		Char_Renamed = Mid(InputString_Renamed, CurrentEntryIndex, 1)
+		CurrentChar = Mid(InputText, CurrentEntryIndex, 1)
 		' Each space costs one recursive call.
-		If Char_Renamed = " " Then
+		If CurrentChar = " " Then
 			CurrentEntryIndex = CurrentEntryIndex + 1
 			ExtractToken()
 			Exit Sub
 		End If
 		
-		If Char_Renamed = "+" Or Char_Renamed = "-" Or Char_Renamed = "*" Or Char_Renamed = "/" Or Char_Renamed = "^" Or Char_Renamed = "(" Or Char_Renamed = ")" Or Char_Renamed = "!" Or Char_Renamed = "=" Then
+		If CurrentChar = "+" Or CurrentChar = "-" Or CurrentChar = "*" Or CurrentChar = "/" Or CurrentChar = "^" Or CurrentChar = "(" Or CurrentChar = ")" Or CurrentChar = "!" Or CurrentChar = "=" Then
 			CurrentEntryIndex = CurrentEntryIndex + 1
-			OutputString = Char_Renamed
+			OutputString = CurrentChar
 		Else
 			' The scan takes digits, then a run of dots, then digits. CDbl decides whether the
 			' collected text is a number.
-			If (Char_Renamed >= "0" And Char_Renamed <= "9") Or Char_Renamed = "." Then
-				While (Char_Renamed >= "0" And Char_Renamed <= "9")
-					ValueString = ValueString & Char_Renamed
+			If (CurrentChar >= "0" And CurrentChar <= "9") Or CurrentChar = "." Then
+				While (CurrentChar >= "0" And CurrentChar <= "9")
+					ValueString = ValueString & CurrentChar
 					CurrentEntryIndex = CurrentEntryIndex + 1
-					If CurrentEntryIndex <= Len(InputString_Renamed) Then
-						Char_Renamed = Mid(InputString_Renamed, CurrentEntryIndex, 1)
+					If CurrentEntryIndex <= Len(InputText) Then
+						CurrentChar = Mid(InputText, CurrentEntryIndex, 1)
 					Else
-						' An empty Char_Renamed ends the scanning loops at the end of input.
-						Char_Renamed = ""
+						' An empty CurrentChar ends the scanning loops at the end of input.
+						CurrentChar = ""
 					End If
 				End While
 				
-				While Char_Renamed = "."
-					ValueString = ValueString & Char_Renamed
+				While CurrentChar = "."
+					ValueString = ValueString & CurrentChar
 					CurrentEntryIndex = CurrentEntryIndex + 1
-					If CurrentEntryIndex <= Len(InputString_Renamed) Then
-						Char_Renamed = Mid(InputString_Renamed, CurrentEntryIndex, 1)
+					If CurrentEntryIndex <= Len(InputText) Then
+						CurrentChar = Mid(InputText, CurrentEntryIndex, 1)
 					Else
-						Char_Renamed = ""
+						CurrentChar = ""
 					End If
 				End While
 				
-				While (Char_Renamed >= "0" And Char_Renamed <= "9")
-					ValueString = ValueString & Char_Renamed
+				While (CurrentChar >= "0" And CurrentChar <= "9")
+					ValueString = ValueString & CurrentChar
 					CurrentEntryIndex = CurrentEntryIndex + 1
-					If CurrentEntryIndex <= Len(InputString_Renamed) Then
-						Char_Renamed = Mid(InputString_Renamed, CurrentEntryIndex, 1)
+					If CurrentEntryIndex <= Len(InputText) Then
+						CurrentChar = Mid(InputText, CurrentEntryIndex, 1)
 					Else
-						Char_Renamed = ""
+						CurrentChar = ""
 					End If
 				End While
 				OutputString = "Number"
 				OutputValue = CDbl(ValueString)
 			Else
 				' A lone "e" always becomes the constant, so "1e5" scans as 1, e, 5.
-				If (LCase(Char_Renamed) >= "a" And LCase(Char_Renamed) <= "z") Then
+				If (LCase(CurrentChar) >= "a" And LCase(CurrentChar) <= "z") Then
 					
-					While (LCase(Char_Renamed) >= "a" And LCase(Char_Renamed) <= "z")
-						ValueString = ValueString & Char_Renamed
+					While (LCase(CurrentChar) >= "a" And LCase(CurrentChar) <= "z")
+						ValueString = ValueString & CurrentChar
 						CurrentEntryIndex = CurrentEntryIndex + 1
-						If CurrentEntryIndex <= Len(InputString_Renamed) Then
-							Char_Renamed = Mid(InputString_Renamed, CurrentEntryIndex, 1)
+						If CurrentEntryIndex <= Len(InputText) Then
+							CurrentChar = Mid(InputText, CurrentEntryIndex, 1)
 						Else
-							Char_Renamed = ""
+							CurrentChar = ""
 						End If
 					End While
 					
