@@ -169,8 +169,7 @@ End Module
 
            Dim orderStream As FileStream = New FileStream(filename, FileMode.Open)
            Try
-               Dim myOrder As Object = ReadOrder(orderStream, newType)
-               Return myOrder
+               Return ReadOrder(orderStream, newType)
            Finally
                orderStream.Close()
            End Try
