@@ -1780,7 +1780,7 @@ namespace TimeManager
             mPt[0].X = aCenter.X;
             mPt[0].Y = aCenter.Y;
             mPt[1].X = (float)(aCenter.X + MINUTELENGTH * dblRadius * System.Math.Cos(dblRadians));
-            mPt[1].Y = (float)(70 + MINUTELENGTH * dblRadius * System.Math.Sin(dblRadians));
+            mPt[1].Y = (float)(aCenter.Y + MINUTELENGTH * dblRadius * System.Math.Sin(dblRadians));
             Pen pMinute = new Pen(Color.Red, 3F);
             gh.DrawLine(pMinute, mPt[0], mPt[1]);
             //模拟秒针，由于秒针每秒钟只走动一下，因此需平均划分60份，用于构造角度   
