@@ -2091,45 +2091,44 @@ namespace TimeManager
             string Weekday = null;
             switch (EngWeek)
             {
-                // StrCmp with false does a binary, case-sensitive compare, so only the exact enum
-                // spellings match.
-                case var @case when StringType.StrCmp(@case, "Monday", false) == 0:
+                // The labels compare case-sensitively, so only the exact enum spellings match.
+                case "Monday":
                     {
                         Weekday = "星期一";
                         break;
                     }
 
-                case var case1 when StringType.StrCmp(case1, "Friday", false) == 0:
+                case "Friday":
                     {
                         Weekday = "星期五";
                         break;
                     }
 
-                case var case2 when StringType.StrCmp(case2, "Tuesday", false) == 0:
+                case "Tuesday":
                     {
                         Weekday = "星期二";
                         break;
                     }
 
-                case var case3 when StringType.StrCmp(case3, "Wednesday", false) == 0:
+                case "Wednesday":
                     {
                         Weekday = "星期三";
                         break;
                     }
 
-                case var case4 when StringType.StrCmp(case4, "Thursday", false) == 0:
+                case "Thursday":
                     {
                         Weekday = "星期四";
                         break;
                     }
 
-                case var case5 when StringType.StrCmp(case5, "Saturday", false) == 0:
+                case "Saturday":
                     {
                         Weekday = "星期六";
                         break;
                     }
 
-                case var case6 when StringType.StrCmp(case6, "Sunday", false) == 0:
+                case "Sunday":
                     {
                         Weekday = "星期日";
                         break;
