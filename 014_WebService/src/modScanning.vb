@@ -81,9 +81,9 @@ Module modScanning
 					If LCase(ValueString) = "pi" Or LCase(ValueString) = "e" Then
 						OutputString = "Number"
 						If LCase(ValueString) = "pi" Then
-							' This literal is slightly below System.Math.PI, so results can differ
+							' Pi is slightly below System.Math.PI, so results can differ
 							' in the last digits.
-							OutputValue = 3.14159265358979
+							OutputValue = Pi
 						Else
 							OutputValue = System.Math.Exp(1)
 						End If
