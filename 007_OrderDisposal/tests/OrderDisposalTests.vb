@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
 Imports Mono.Data.Sqlite
-Imports Service = OrderDisposal.OrderDisposal
+Imports Disposal = OrderDisposal.OrderDisposal
 
 Public Class OrderDisposalTests
     Implements IDisposable
@@ -58,7 +58,7 @@ Public Class OrderDisposalTests
 
     <Fact>
     Public Sub StartSavesTheOrderIntoTbOrderAndWatchesTheFolder()
-        Dim service As New Service
+        Dim service As New Disposal
         service.Start()
         service.Shutdown()
         Assert.Contains("监控 '/Order'", output.ToString())
@@ -78,18 +78,18 @@ Public Class OrderDisposalTests
 
     <Fact>
     Public Sub ReadsTheEmailAddressAndTheOrderAndAnEmptyOrderForAMissingFile()
-        Dim service As New Service
+        Dim service As New Disposal
         Assert.Equal("alice@example.org", service.GetEmailAddress("/Order/Order.xml"))
-        Dim order As Global.OrderDisposal.Order = Service.ReadOrder("/Order/Order.xml", GetType(Global.OrderDisposal.Order))
+        Dim order As Global.OrderDisposal.Order = Disposal.ReadOrder("/Order/Order.xml", GetType(Global.OrderDisposal.Order))
         Assert.Equal("鱼香肉丝", order.Dish)
         Assert.Equal("少辣", order.Special)
-        Dim missing As Global.OrderDisposal.Order = Service.ReadOrder("/Order/none.xml", GetType(Global.OrderDisposal.Order))
+        Dim missing As Global.OrderDisposal.Order = Disposal.ReadOrder("/Order/none.xml", GetType(Global.OrderDisposal.Order))
         Assert.Null(missing.Email)
     End Sub
 
     <Fact>
     Public Sub AChangedOrderFileMailsTheCustomerAndAFailedSendIsLogged()
-        Dim service As New Service
+        Dim service As New Disposal
         service.SendEmail()
         Assert.Contains("An exception occured", output.ToString())
 
