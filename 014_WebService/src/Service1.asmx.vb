@@ -143,7 +143,7 @@ Public Class Service1
                         decimalpointlocn = InStr(1, result, ".")
                         ' Whole numbers are padded, so "5" with 3 places gives "5.000".
                         If decimalpointlocn = 0 Then
-                            If valueofDigitsrequired <> CDbl("0") Then
+                            If valueofDigitsrequired <> 0 Then
                                 result = result & "."
                                 For j = 1 To valueofDigitsrequired
                                     result = result & "0"
@@ -153,7 +153,7 @@ Public Class Service1
                             DecDigits = Len(result) - decimalpointlocn
                             If DecDigits > valueofDigitsrequired Then
                                 ' With 0 places the point is dropped too, so "3.7" gives "3".
-                                If valueofDigitsrequired = CDbl("0") Then decimalpointlocn = decimalpointlocn - 1
+                                If valueofDigitsrequired = 0 Then decimalpointlocn = decimalpointlocn - 1
                                 result = Mid(result, 1, decimalpointlocn + valueofDigitsrequired)
                             Else
                                 ' Short fractions are padded, so "2.5" with 3 places gives "2.500".
