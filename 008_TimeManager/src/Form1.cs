@@ -39,7 +39,7 @@ namespace TimeManager
 
         private bool flag;
         private bool BirdieLoaded;
-        private System.Drawing.Bitmap a;
+        private System.Drawing.Bitmap digitImage;
         private int i;
         private int j;
         private int k;
@@ -2148,10 +2148,10 @@ namespace TimeManager
             // Digit images are read as "<n>.bmp" from the application folder. If a file is
             // missing, Image.FromFile throws FileNotFoundException on this tick.
             DigitalFileName1 = ((i + 1) % 10).ToString() + ".bmp";
-            a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName1);
+            digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName1);
             // PictureBox1 is the rightmost box (x = 194), so i drives the fastest digit. It shows
             // the count this tick reaches, so the tenth tick shows 0 there as the carry shows 1.
-            PictureBox1.Image = a;
+            PictureBox1.Image = digitImage;
             i += 1;
             // When i reaches 10, the next digit, in PictureBox5 (x = 148), advances and i resets
             // to 0 below. For example, the tenth tick shows 1.bmp there.
@@ -2160,16 +2160,16 @@ namespace TimeManager
                 // j starts at 1 and is shown before it is incremented, so the first carry displays
                 // 1.bmp. It wraps after 9, and comes back to 1 just after its 0 is shown.
                 DigitalFileName2 = j.ToString() + ".bmp";
-                a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName2);
-                PictureBox5.Image = a;
+                digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName2);
+                PictureBox5.Image = digitImage;
                 j = (j + 1) % 10;
                 if (j == 1)
                 {
                     // The third digit sits in PictureBox3 (x = 56) and carries when j has shown 0;
                     // k counts the same way.
                     DigitalFileName3 = k.ToString() + ".bmp";
-                    a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName3);
-                    PictureBox3.Image = a;
+                    digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName3);
+                    PictureBox3.Image = digitImage;
                     k = (k + 1) % 10;
                     if (k == 1)
                     {
@@ -2179,8 +2179,8 @@ namespace TimeManager
                         if (l == 10)
                             l = 0;
                         DigitalFileName4 = l.ToString() + ".bmp";
-                        a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName4);
-                        PictureBox4.Image = a;
+                        digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName4);
+                        PictureBox4.Image = digitImage;
                     }
                 }
                 i = 0;
@@ -2196,11 +2196,11 @@ namespace TimeManager
             // One bitmap instance is shared by all four boxes. PictureBox2 is not touched here or
             // in Timer3_Tick.
             DigitalFileName1 = "0.bmp";
-            a = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName1);
-            PictureBox1.Image = a;
-            PictureBox3.Image = a;
-            PictureBox4.Image = a;
-            PictureBox5.Image = a;
+            digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName1);
+            PictureBox1.Image = digitImage;
+            PictureBox3.Image = digitImage;
+            PictureBox4.Image = digitImage;
+            PictureBox5.Image = digitImage;
             Timer3.Enabled = false;
             // These are the same start values the constructor sets, so a reset behaves like a
             // fresh start.
