@@ -65,7 +65,7 @@ TError: TrapErrors(Err.Number)
     ''' </summary>
     Public Function GetF()
         On Error GoTo TError
-        Dim NewOutputValue As Double
+        Dim LogBaseValue As Double
         Select Case OutputString
             Case "Number"
                 Value = OutputValue
@@ -116,9 +116,9 @@ TError: TrapErrors(Err.Number)
             Case "log"
                 ' The base comes from logbase. For example, log 100 with base 10 is ln 100 / ln 10
                 ' = 2.
-                NewOutputValue = Val(logbase)
+                LogBaseValue = Val(logbase)
                 ExtractToken()
-                GetF = System.Math.Log(GetF()) / System.Math.Log(NewOutputValue)
+                GetF = System.Math.Log(GetF()) / System.Math.Log(LogBaseValue)
             Case "ln"
                 ExtractToken()
                 Value = GetF()
