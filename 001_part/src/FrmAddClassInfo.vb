@@ -1,13 +1,13 @@
 Option Strict Off
 Option Explicit On
 Partial Public Class FrmAddClassInfo
-    Public ADOcmd As System.Data.OleDb.OleDbDataAdapter
+    Public adapter As System.Data.OleDb.OleDbDataAdapter
     Public ds As New DataSet
     Public mytable As DataTable
     Public myrow As DataRow
     Public rownumber As Integer
     Public SearchSQL As String
-    Public cmd As System.Data.OleDb.OleDbCommandBuilder
+    Public builder As System.Data.OleDb.OleDbCommandBuilder
 
     Public Sub New()
         MyBase.New()
@@ -28,8 +28,8 @@ Partial Public Class FrmAddClassInfo
     Private Sub BtOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtOK.Click
         Dim i As Integer
         SearchSQL = "select * from Class_Info "
-        ADOcmd = New System.Data.OleDb.OleDbDataAdapter(SearchSQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
-        ADOcmd.Fill(ds, "Class_Info")
+        adapter = New System.Data.OleDb.OleDbDataAdapter(SearchSQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
+        adapter.Fill(ds, "Class_Info")
         ' Takes Tables(0) as Class_Info, so ds must hold no earlier table.
         mytable = ds.Tables(0)
         ' An empty table skips the check and goes straight to adding.
@@ -51,15 +51,15 @@ Partial Public Class FrmAddClassInfo
         mytable.Rows.Add(NewData)
         ' The builder derives the INSERT command from the adapter's SELECT, so it must exist
         ' before Update or no row is written.
-        cmd = New System.Data.OleDb.OleDbCommandBuilder(ADOcmd)
-        ADOcmd.Update(ds, "Class_Info")
+        builder = New System.Data.OleDb.OleDbCommandBuilder(adapter)
+        adapter.Update(ds, "Class_Info")
         MsgBox("添加班级信息成功！", vbExclamation, "警告")
         Me.Dispose()
     End Sub
     Function ExecuteSQL(ByVal SQL As String, ByVal table As String)
         Try
-            ADOcmd = New System.Data.OleDb.OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
-            ADOcmd.Fill(ds, table)
+            adapter = New System.Data.OleDb.OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
+            adapter.Fill(ds, table)
             mytable = ds.Tables(0)
             rownumber = 0
             ' No rows makes this throw, which shows as a message.

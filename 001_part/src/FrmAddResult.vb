@@ -1,13 +1,13 @@
 Public Class FrmAddResult
     Inherits System.Windows.Forms.Form
     Private tablename As String = "result_Info"
-    Public ADOcmd As System.Data.OleDb.OleDbDataAdapter
+    Public adapter As System.Data.OleDb.OleDbDataAdapter
     Public ds As New DataSet
     Public mytable As DataTable
     Public myrow As DataRow
     Public rownumber As Integer
     Public SearchSQL As String
-    Public cmd As System.Data.OleDb.OleDbCommandBuilder
+    Public builder As System.Data.OleDb.OleDbCommandBuilder
 
     
 
@@ -48,8 +48,8 @@ Public Class FrmAddResult
 
             ' The builder derives the INSERT from the adapter's select; without it Update cannot
             ' write the added row.
-            cmd = New System.Data.OleDb.OleDbCommandBuilder(ADOcmd)
-            ADOcmd.Update(ds, tablename)
+            builder = New System.Data.OleDb.OleDbCommandBuilder(adapter)
+            adapter.Update(ds, tablename)
             MsgBox("添加成绩信息成功！", MsgBoxStyle.Exclamation, "警告")
             Me.Dispose()    '关闭添加成绩信息窗口
         End If
@@ -61,9 +61,9 @@ Public Class FrmAddResult
 
     Public Function ExecuteSQL(ByVal SQL As String, ByVal table As String)
         Try
-            ADOcmd = New System.Data.OleDb.OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
+            adapter = New System.Data.OleDb.OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
 
-            ADOcmd.Fill(ds, table)
+            adapter.Fill(ds, table)
             ' Takes the first table in ds, which is the one just filled only while ds holds no
             ' other.
             mytable = ds.Tables(0)

@@ -1,11 +1,11 @@
 Imports System.Data.OleDb
 Public Class FrmAddUser
 
-    Public ADOcmd As OleDbDataAdapter
+    Public adapter As OleDbDataAdapter
     Public ds As New DataSet
     Public mytable As DataTable
     Public SearchSQL As String
-    Public cmd As OleDbCommandBuilder
+    Public builder As OleDbCommandBuilder
 
     Public Sub New()
         MyBase.New()
@@ -21,10 +21,10 @@ Public Class FrmAddUser
             Exit Sub
         End If
         SearchSQL = "SELECT 用户名, 密码 FROM userID WHERE (用户名 = ?)"
-        ADOcmd = New OleDbDataAdapter(SearchSQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
-        ADOcmd.SelectCommand.Parameters.AddWithValue("?", Trim(TxtUserName.Text))
+        adapter = New OleDbDataAdapter(SearchSQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
+        adapter.SelectCommand.Parameters.AddWithValue("?", Trim(TxtUserName.Text))
         ds.Clear()
-        ADOcmd.Fill(ds, "userID")
+        adapter.Fill(ds, "userID")
         mytable = ds.Tables(0)
         If mytable.Rows.Count > 0 Then
             MsgBox("该用户已存在！", vbOKOnly + vbExclamation, "警告")
@@ -36,8 +36,8 @@ Public Class FrmAddUser
         newrow(1) = HashPassword(TxtUserPassword.Text)
         mytable.Rows.Add(newrow)
         ' The builder derives the INSERT, with parameters, from the adapter's select.
-        cmd = New OleDbCommandBuilder(ADOcmd)
-        ADOcmd.Update(ds, "userID")
+        builder = New OleDbCommandBuilder(adapter)
+        adapter.Update(ds, "userID")
         MsgBox("添加管理员成功！", vbOKOnly + vbExclamation, "警告")
         Me.Dispose()
     End Sub

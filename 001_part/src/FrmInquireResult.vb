@@ -1,13 +1,13 @@
 Option Explicit On 
 Imports System.Data.OleDb
 Public Class FrmInquireResult
-    Public ADOcmd As OleDbDataAdapter
+    Public adapter As OleDbDataAdapter
     Public ds As New DataSet
     Public mytable As DataTable
     Public myrow As DataRow
     Public rownumber As Integer
     Public SearchSQL As String
-    Public cmd As OleDbCommandBuilder
+    Public builder As OleDbCommandBuilder
 
     Public Sub New()
         MyBase.New()
@@ -45,13 +45,13 @@ Public Class FrmInquireResult
     Private Function ExecuteSQL(ByVal SQL As String, ByVal table As String, ByVal values() As String)
 
         Try
-            ADOcmd = New OleDbDataAdapter(SQL, _
+            adapter = New OleDbDataAdapter(SQL, _
                                 "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
             For Each value As String In values
-                ADOcmd.SelectCommand.Parameters.AddWithValue("?", value)
+                adapter.SelectCommand.Parameters.AddWithValue("?", value)
             Next
             ds.Clear()
-            ADOcmd.Fill(ds, table)
+            adapter.Fill(ds, table)
             '下面创建一个数据表对象：
             mytable = ds.Tables(0)
             '下面设置当前行为数据表的第一行：

@@ -15,13 +15,13 @@ Public Class FrmModifyClassInfo
 
 #End Region
     Public tablename As String = "class_Info"
-    Public ADOcmd As OleDbDataAdapter
+    Public adapter As OleDbDataAdapter
     Public ds As New DataSet
     Public mytable As DataTable
     Public myrow As DataRow
     Public rownumber As Integer
     Public SearchSQL As String
-    Public cmd As OleDbCommandBuilder
+    Public builder As OleDbCommandBuilder
 
 
     Private Sub FrmModifyClassInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -82,8 +82,8 @@ Public Class FrmModifyClassInfo
         ' An empty table has no record to delete.
         If mytable.Rows.Count > 0 AndAlso (MsgBox("确定要删除改记录吗？", 49, "警告") = 1) Then
             mytable.Rows(rownumber).Delete()
-            cmd = New OleDbCommandBuilder(ADOcmd)
-            ADOcmd.Update(ds, "class_Info")
+            builder = New OleDbCommandBuilder(adapter)
+            adapter.Update(ds, "class_Info")
             ' Shows the row that now stands at this place, or the new last row.
             rownumber = Math.Min(rownumber, mytable.Rows.Count - 1)
             ShowData()
@@ -136,8 +136,8 @@ Public Class FrmModifyClassInfo
         mytable.GetChanges()
         ' The builder derives the UPDATE and DELETE commands from the select, which needs the
         ' table to return a primary key or unique column.
-        cmd = New OleDbCommandBuilder(ADOcmd)
-        ADOcmd.Update(ds, "class_Info")
+        builder = New OleDbCommandBuilder(adapter)
+        adapter.Update(ds, "class_Info")
         MsgBox("修改班级信息成功！", 0 + 48, ("警告"))
         TxtClassno.Enabled = False
         ComboGrade.Enabled = False
@@ -159,9 +159,9 @@ Public Class FrmModifyClassInfo
     ''' </summary>
     Function ExecuteSQL(ByVal SQL As String, ByVal table As String)
         Try
-            ADOcmd = New OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
+            adapter = New OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
             ds.Clear()
-            ADOcmd.Fill(ds, table)
+            adapter.Fill(ds, table)
             mytable = ds.Tables(0)
             rownumber = 0
             If mytable.Rows.Count > 0 Then myrow = mytable.Rows(rownumber)

@@ -3,13 +3,13 @@ Imports System.Data.OleDb
 Public Class FrmModifyUserPassword
 
     Public tablename As String = "userID"
-    Public ADOcmd As OleDbDataAdapter
+    Public adapter As OleDbDataAdapter
     Public ds As New DataSet
     Public mytable As DataTable
     Public myrow As DataRow
     Public rownumber As Integer
     Public SearchSQL As String
-    Public cmd As OleDbCommandBuilder
+    Public builder As OleDbCommandBuilder
 
     Public Sub New()
         MyBase.New()
@@ -28,8 +28,8 @@ Public Class FrmModifyUserPassword
             If PasswordMatches(myrow(1), TxtUserPassword.Text) Then
                 myrow(1) = HashPassword(TxtNewPassword.Text)
                 mytable.GetChanges()
-                cmd = New OleDbCommandBuilder(ADOcmd)
-                ADOcmd.Update(ds, table) '更新数据源。
+                builder = New OleDbCommandBuilder(adapter)
+                adapter.Update(ds, table) '更新数据源。
 
                 MsgBox("密码修改成功！", vbOKOnly + vbExclamation, "警告")
                 Me.Hide()
@@ -56,13 +56,13 @@ Public Class FrmModifyUserPassword
     Private Function ExecuteSQL(ByVal SQL As String, ByVal table As String, ByVal values() As String)
 
         Try
-            ADOcmd = New OleDbDataAdapter(SQL, _
+            adapter = New OleDbDataAdapter(SQL, _
                    "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
             For Each value As String In values
-                ADOcmd.SelectCommand.Parameters.AddWithValue("?", value)
+                adapter.SelectCommand.Parameters.AddWithValue("?", value)
             Next
             ds.Clear()
-            ADOcmd.Fill(ds, table)
+            adapter.Fill(ds, table)
             '下面创建一个数据表对象：
             mytable = ds.Tables(0)
             '下面设置当前行为数据表的第一行：

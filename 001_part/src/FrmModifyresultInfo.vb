@@ -11,13 +11,13 @@ Public Class FrmModifyResultInfo
     End Sub
 
     Dim tablename As String = "result_Info"
-    Public ADOcmd As OleDbDataAdapter
+    Public adapter As OleDbDataAdapter
     Public ds As New DataSet
     Public mytable As DataTable
     Public myrow As DataRow
     Public rownumber As Integer
     Public SearchSQL As String
-    Public cmd As OleDbCommandBuilder
+    Public builder As OleDbCommandBuilder
 
     Private Sub FrmModifyresultInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The fields stay read-only until BtModify. Update and Cancel lock them again.
@@ -83,8 +83,8 @@ Public Class FrmModifyResultInfo
             mytable.Rows(rownumber).Delete()
             ' The builder generates the DELETE command from the adapter's select. Update needs
             ' that command to write the removed row.
-            cmd = New OleDbCommandBuilder(ADOcmd)
-            ADOcmd.Update(ds, "result_Info")
+            builder = New OleDbCommandBuilder(adapter)
+            adapter.Update(ds, "result_Info")
             rownumber = Math.Min(rownumber, mytable.Rows.Count - 1)
             ShowData()
 
@@ -126,8 +126,8 @@ Public Class FrmModifyResultInfo
             mytable.GetChanges()
             ' The builder generates the UPDATE command from the select so that Update can write
             ' the edited row.
-            cmd = New OleDbCommandBuilder(ADOcmd)
-            ADOcmd.Update(ds, tablename)
+            builder = New OleDbCommandBuilder(adapter)
+            adapter.Update(ds, tablename)
             MsgBox("修改课程信息成功！", 48, "警告")
             TxtCourseno.Enabled = False
             TxtCourseno.Enabled = False
@@ -147,8 +147,8 @@ Public Class FrmModifyResultInfo
     End Sub
     Public Function ExecuteSQL(ByVal SQL As String, ByVal table As String)
         Try
-            ADOcmd = New OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
-            ADOcmd.Fill(ds, table)
+            adapter = New OleDbDataAdapter(SQL, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=c:\student.mdb")
+            adapter.Fill(ds, table)
             mytable = ds.Tables(0)
             rownumber = 0
             ' Only a table with rows sets myrow. An error is shown in a message box and gives False.
