@@ -23,7 +23,7 @@ Module modStatistics
 	''' </summary>
 	Function Mode()
 		Dim valuesAndCnts(0) As Integer
-		Dim valueArraySize As Integer, alreadyincludedfound As Boolean, most, indxofmost As Integer, modeStr As String
+		Dim valueIndex As Integer, alreadyincludedfound As Boolean, most, indxofmost As Integer, modeStr As String
 		Dim valuesArray(0) As Double
 		Dim OutputArray() As Object
 		valuesArray(0) = MainArray(0)
@@ -31,9 +31,9 @@ Module modStatistics
 		valuesAndCnts(0) = 1
 		For i = 1 To UBound(MainArray)
 			alreadyincludedfound = False
-			For valueArraySize = 0 To UBound(valuesArray)
-				If MainArray(i) = valuesArray(valueArraySize) Then
-					valuesAndCnts(valueArraySize) = valuesAndCnts(valueArraySize) + 1
+			For valueIndex = 0 To UBound(valuesArray)
+				If MainArray(i) = valuesArray(valueIndex) Then
+					valuesAndCnts(valueIndex) = valuesAndCnts(valueIndex) + 1
 					alreadyincludedfound = True
 					Exit For
 				End If
@@ -114,9 +114,9 @@ Module modStatistics
 	''' Divides by n, not n-1. For 1,2,3 the squares of -1, 0, 1 sum to 2, and 2/3 gives 0.667.
 	''' </summary>
 	Function Variance()
-		Dim MeanStr As String
+		Dim DeviationStr As String
 		' Deviations must run first because it fills DeviationArray.
-		MeanStr = Deviations
+		DeviationStr = Deviations
 		Value = 0
 		For i = 0 To UBound(DeviationArray)
 			Value = Value + DeviationArray(i) ^ 2
@@ -215,20 +215,20 @@ Module modStatistics
 	''' Each value minus the mean, so 1,2,3 gives "-1, 0, 1".
 	''' </summary>
 	Function Deviations()
-		Dim MeanStr As String, j As Integer, X As Double
+		Dim DeviationStr As String, j As Integer, X As Double
 		X = Mean
 		ReDim DeviationArray(UBound(MainArray))
 		For j = 0 To UBound(DeviationArray)
 			DeviationArray(j) = CDbl(MainArray(j) - Mean)
 		Next
-		MeanStr = ""
+		DeviationStr = ""
 		For i = 0 To UBound(DeviationArray)
 			If i = UBound(DeviationArray) Then
-				MeanStr = MeanStr & CStr(DeviationArray(i))
+				DeviationStr = DeviationStr & CStr(DeviationArray(i))
 			Else
-				MeanStr = MeanStr & CStr(DeviationArray(i)) & ", "
+				DeviationStr = DeviationStr & CStr(DeviationArray(i)) & ", "
 			End If
 		Next 
-		Deviations = MeanStr
+		Deviations = DeviationStr
 	End Function
 End Module
