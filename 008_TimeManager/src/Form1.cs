@@ -26,12 +26,12 @@ namespace TimeManager
             KeyPress += new KeyPressEventHandler(Form1_KeyPress);
             Load += new EventHandler(Form1_Load);
             flag = false;
-            i = 0;
-            // j and k start at 1 while i and l start at 0, which is the starting state Timer3_Tick
-            // expects; BtReset_Click restores the same values.
-            j = 1;
-            k = 1;
-            l = 0;
+            hundredths = 0;
+            // tenths and seconds start at 1 while hundredths and tenSeconds start at 0, which is the
+            // starting state Timer3_Tick expects; BtReset_Click restores the same values.
+            tenths = 1;
+            seconds = 1;
+            tenSeconds = 0;
 
             //This call is required by the Windows Form Designer.
             InitializeComponent();
@@ -40,10 +40,10 @@ namespace TimeManager
         private bool flag;
         private bool BirdieLoaded;
         private System.Drawing.Bitmap digitImage;
-        private int i;
-        private int j;
-        private int k;
-        private int l;
+        private int hundredths;
+        private int tenths;
+        private int seconds;
+        private int tenSeconds;
         private string DigitalFileName1;
         private string DigitalFileName2;
         private string DigitalFileName3;
@@ -2147,43 +2147,43 @@ namespace TimeManager
         {
             // Digit images are read as "<n>.bmp" from the application folder. If a file is
             // missing, Image.FromFile throws FileNotFoundException on this tick.
-            DigitalFileName1 = ((i + 1) % 10).ToString() + ".bmp";
+            DigitalFileName1 = ((hundredths + 1) % 10).ToString() + ".bmp";
             digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName1);
-            // PictureBox1 is the rightmost box (x = 194), so i drives the fastest digit. It shows
+            // PictureBox1 is the rightmost box (x = 194), so hundredths drives the fastest digit. It shows
             // the count this tick reaches, so the tenth tick shows 0 there as the carry shows 1.
             PictureBox1.Image = digitImage;
-            i += 1;
-            // When i reaches 10, the next digit, in PictureBox5 (x = 148), advances and i resets
-            // to 0 below. For example, the tenth tick shows 1.bmp there.
-            if (i == 10)
+            hundredths += 1;
+            // When hundredths reaches 10, the next digit, in PictureBox5 (x = 148), advances and
+            // hundredths resets to 0 below. For example, the tenth tick shows 1.bmp there.
+            if (hundredths == 10)
             {
-                // j starts at 1 and is shown before it is incremented, so the first carry displays
+                // tenths starts at 1 and is shown before it is incremented, so the first carry displays
                 // 1.bmp. It wraps after 9, and comes back to 1 just after its 0 is shown.
-                DigitalFileName2 = j.ToString() + ".bmp";
+                DigitalFileName2 = tenths.ToString() + ".bmp";
                 digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName2);
                 PictureBox5.Image = digitImage;
-                j = (j + 1) % 10;
-                if (j == 1)
+                tenths = (tenths + 1) % 10;
+                if (tenths == 1)
                 {
-                    // The third digit sits in PictureBox3 (x = 56) and carries when j has shown 0;
-                    // k counts the same way.
-                    DigitalFileName3 = k.ToString() + ".bmp";
+                    // The third digit sits in PictureBox3 (x = 56) and carries when tenths has shown 0;
+                    // seconds counts the same way.
+                    DigitalFileName3 = seconds.ToString() + ".bmp";
                     digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName3);
                     PictureBox3.Image = digitImage;
-                    k = (k + 1) % 10;
-                    if (k == 1)
+                    seconds = (seconds + 1) % 10;
+                    if (seconds == 1)
                     {
-                        // l is incremented before its image is loaded, so the leftmost box,
+                        // tenSeconds is incremented before its image is loaded, so the leftmost box,
                         // PictureBox4 (x = 10), shows the new value.
-                        l += 1;
-                        if (l == 10)
-                            l = 0;
-                        DigitalFileName4 = l.ToString() + ".bmp";
+                        tenSeconds += 1;
+                        if (tenSeconds == 10)
+                            tenSeconds = 0;
+                        DigitalFileName4 = tenSeconds.ToString() + ".bmp";
                         digitImage = (Bitmap)Image.FromFile(Application.StartupPath + "/" + DigitalFileName4);
                         PictureBox4.Image = digitImage;
                     }
                 }
-                i = 0;
+                hundredths = 0;
             }
         }
         private void BtStop_Click(object sender, EventArgs e)
@@ -2204,10 +2204,10 @@ namespace TimeManager
             Timer3.Enabled = false;
             // These are the same start values the constructor sets, so a reset behaves like a
             // fresh start.
-            i = 0;
-            j = 1;
-            k = 1;
-            l = 0;
+            hundredths = 0;
+            tenths = 1;
+            seconds = 1;
+            tenSeconds = 0;
         }
 
         /// <summary>
