@@ -45,12 +45,12 @@ Partial Public Class Form1
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Static keeps the count between ticks, so the label blinks without a field.
-        Static intT As Integer
+        Static intTicks As Integer
         LbFlash.Text = ""
-        intT += 1
+        intTicks += 1
         ' Ticks 1 to 4 leave the label blank and tick 5 shows "Playing", so it flashes once every
         ' five ticks.
-        If intT = 5 Then LbFlash.Text = "Playing" : intT = 0
+        If intTicks = 5 Then LbFlash.Text = "Playing" : intTicks = 0
         Dim intCurrentPosition As Integer
         Dim intDuration As Integer
         intCurrentPosition = AxMediaPlayer1.CurrentPosition
