@@ -7,8 +7,8 @@ Module modScanning
 	''' word, or "EOS". Any other character gives "" and the index does not move.
 	''' </summary>
 	Sub ExtractToken()
-		' This procedure shows how the program is capable of taking a logical expression represen
-		' ted as a string and extracting variables from it.
+		' This procedure shows how the program is capable of taking a logical expression
+		' represented as a string and extracting variables from it.
 		OutputString = ""
 		OutputValue = 0
 		ValueString = ""
