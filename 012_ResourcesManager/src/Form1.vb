@@ -128,7 +128,7 @@ Public Class Form1
     ''' Runs before a node expands. For My Computer it fills empty drive nodes with their root folders;
     ''' for a folder node it adds the subfolders of each empty child so it shows an expand button, once.
     ''' </summary>
-    Private Sub TvFolder_AfterExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TvResourcesManager.BeforeExpand
+    Private Sub TvResourcesManager_BeforeExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TvResourcesManager.BeforeExpand
 
         drvs = fso.Drives
         Dim intIndex As Integer = 0
@@ -185,7 +185,7 @@ Public Class Form1
     ''' For a path node, lists subfolders first (image 0, blank size), then files (image 8, size in
     ''' bytes).
     ''' </summary>
-    Private Sub TvwFile_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TvResourcesManager.AfterSelect
+    Private Sub TvResourcesManager_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TvResourcesManager.AfterSelect
 
         ' The desktop row lists the My Computer text alone, without a Tag.
         If e.Node.Tag = "" Then
@@ -577,7 +577,7 @@ Public Class Form1
         MenuItem18.PerformClick()
     End Sub
 
-    Private Sub Status_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LvResourcesManager.Click
+    Private Sub LvResourcesManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LvResourcesManager.Click
         ' A row without a Tag, like the desktop's My Computer row, has a Tag of Nothing, which VB
         ' compares equal to "", so it is skipped, as is a click that leaves no row selected.
         If LvResourcesManager.SelectedItems.Count <> 1 OrElse LvResourcesManager.SelectedItems(0).Tag = "" Then
