@@ -2035,12 +2035,12 @@ namespace TimeManager
             if (!BirdieLoaded)
                 AxAgent1.Characters.Load("BIRDIE", "BIRDIE.ACS");
             BirdieLoaded = true;
-            AgentObjects.IAgentCtlCharacterEx _Agent = AxAgent1.Characters["BIRDIE"];
+            AgentObjects.IAgentCtlCharacterEx character = AxAgent1.Characters["BIRDIE"];
             // 1033 is the Windows locale ID for US English, so speech uses the English engine.
-            _Agent.LanguageID = 1033;
+            character.LanguageID = 1033;
             // Missing.Value fills the optional COM parameters that C# cannot leave out.
-            _Agent.Show(System.Reflection.Missing.Value);
-            _Agent.Speak(ComboAlarmTxt.Text, System.Reflection.Missing.Value);
+            character.Show(System.Reflection.Missing.Value);
+            character.Speak(ComboAlarmTxt.Text, System.Reflection.Missing.Value);
         }
 
         private void NumericUpDown1_Click(object sender, EventArgs e)
