@@ -49,7 +49,7 @@ Public Class Service1
     ''' </summary>
     <WebMethod()> _
     Public Function CalculateEntry(ByVal InputExpression As String, ByVal AngMod As Boolean, ByVal RadMod As Boolean, ByVal InputLogBase As String, ByVal TxtDecimal As String, ByVal BaseMod As String) As String
-        Dim i As Integer, valueofDigitsrequired As Short, decimalpointlocn As Integer, DecDigits As Integer
+        Dim valueofDigitsrequired As Short, decimalpointlocn As Integer, DecDigits As Integer
         Dim result As String, conveyoutputmsg As String, j As Short
 
         SyncLock ParserLock
@@ -69,8 +69,7 @@ Public Class Service1
             ' A token other than "EOS" after GetE returns means the input was not fully used, and
             ' TrapErrors is called with code 0.
             If InError = False And OutputString <> "EOS" Then
-                i = 0
-                TrapErrors(i)
+                TrapErrors(0)
             End If
 
             If InError = True Then
