@@ -78,9 +78,8 @@ Public Class FrmModifyClassInfo
     End Sub
 
     Private Sub BtDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDelete.Click
-        ' 49 is 1 (OK and Cancel) plus 48 (warning icon). A result of 1 means OK was pressed.
         ' An empty table has no record to delete.
-        If mytable.Rows.Count > 0 AndAlso (MsgBox("确定要删除改记录吗？", 49, "警告") = 1) Then
+        If mytable.Rows.Count > 0 AndAlso (MsgBox("确定要删除改记录吗？", vbOKCancel + vbExclamation, "警告") = vbOK) Then
             mytable.Rows(rownumber).Delete()
             builder = New OleDbCommandBuilder(adapter)
             adapter.Update(ds, "class_Info")
@@ -102,21 +101,21 @@ Public Class FrmModifyClassInfo
         ' Grade and head teacher must pass Testtxt. Class number and classroom must be numeric
         ' after trimming.
         If Not Testtxt(ComboGrade.Text) Then
-            MsgBox("请选择班号！", 0 + 48, "警告")
+            MsgBox("请选择班号！", vbOKOnly + vbExclamation, "警告")
             TxtClassno.Focus()
             Exit Sub
         End If
         If Not IsNumeric(Trim(TxtClassno.Text)) Then
-            MsgBox("请输入数字！", 0 + 48, "警告")
+            MsgBox("请输入数字！", vbOKOnly + vbExclamation, "警告")
             Exit Sub
         End If
         If Not Testtxt(TxtInspector.Text) Then
-            MsgBox("请选择班号！", 0 + 48, "警告")
+            MsgBox("请选择班号！", vbOKOnly + vbExclamation, "警告")
             TxtClassno.Focus()
             Exit Sub
         End If
         If Not IsNumeric(Trim(TxtClassroom.Text)) Then
-            MsgBox("请输入数字！", 0 + 48, "警告")
+            MsgBox("请输入数字！", vbOKOnly + vbExclamation, "警告")
             Exit Sub
         End If
         ' ExecuteSQL resets rownumber to 0, so the position is saved and restored. If it is past
@@ -138,7 +137,7 @@ Public Class FrmModifyClassInfo
         ' table to return a primary key or unique column.
         builder = New OleDbCommandBuilder(adapter)
         adapter.Update(ds, "class_Info")
-        MsgBox("修改班级信息成功！", 0 + 48, ("警告"))
+        MsgBox("修改班级信息成功！", vbOKOnly + vbExclamation, "警告")
         TxtClassno.Enabled = False
         ComboGrade.Enabled = False
         TxtInspector.Enabled = False

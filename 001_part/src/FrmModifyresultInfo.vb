@@ -78,8 +78,8 @@ Public Class FrmModifyResultInfo
     End Sub
 
     Private Sub BtDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDelete.Click
-        ' Style 49 shows OK and Cancel, so only OK deletes. An empty table has no record to delete.
-        If mytable.Rows.Count > 0 AndAlso MsgBox("确定要删除改记录吗？", 49, "警告") = MsgBoxResult.Ok Then
+        ' The box shows OK and Cancel, so only OK deletes. An empty table has no record to delete.
+        If mytable.Rows.Count > 0 AndAlso MsgBox("确定要删除改记录吗？", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "警告") = MsgBoxResult.Ok Then
             mytable.Rows(rownumber).Delete()
             ' The builder generates the DELETE command from the adapter's select. Update needs
             ' that command to write the removed row.
@@ -105,16 +105,16 @@ Public Class FrmModifyResultInfo
         ' An empty table has no record to write.
         If mytable.Rows.Count = 0 Then Exit Sub
         If Not IsNumeric(TxtCourseno.Text) Then
-            MsgBox("请输入课程编号！", 48, "警告")
+            MsgBox("请输入课程编号！", MsgBoxStyle.Exclamation, "警告")
             TxtCourseno.Focus()
         ElseIf Not IsDate(Txtdate.Text) Then
-            MsgBox("考试日期！", 48, "警告")
+            MsgBox("考试日期！", MsgBoxStyle.Exclamation, "警告")
             Txtdate.Focus()
         ElseIf Not IsNumeric(TxtSID.Text) Then
-            MsgBox("请输入学号", 48, "警告")
+            MsgBox("请输入学号", MsgBoxStyle.Exclamation, "警告")
             TxtSID.Focus()
         ElseIf Not IsNumeric(Txtresult.Text) Then
-            MsgBox("请输入分数", 48, "警告")
+            MsgBox("请输入分数", MsgBoxStyle.Exclamation, "警告")
             Txtresult.Focus()
 
 
@@ -128,7 +128,7 @@ Public Class FrmModifyResultInfo
             ' the edited row.
             builder = New OleDbCommandBuilder(adapter)
             adapter.Update(ds, tablename)
-            MsgBox("修改课程信息成功！", 48, "警告")
+            MsgBox("修改课程信息成功！", MsgBoxStyle.Exclamation, "警告")
             TxtCourseno.Enabled = False
             TxtCourseno.Enabled = False
             Txtdate.Enabled = False
