@@ -1784,7 +1784,7 @@ namespace TimeManager
             Pen pMinute = new Pen(Color.Red, 3F);
             gh.DrawLine(pMinute, mPt[0], mPt[1]);
             //模拟秒针，由于秒针每秒钟只走动一下，因此需平均划分60份，用于构造角度   
-            dblRadians = -0.5236 * checked(75 - DateAndTime.Second(DateAndTime.Now));
+            dblRadians = -0.5236 * (75 - DateAndTime.Second(DateAndTime.Now));
             PointF[] sPt = new PointF[2];
             sPt[0].X = aCenter.X;
             sPt[0].Y = aCenter.Y;
