@@ -55,26 +55,26 @@ Partial Public Class Form1
         Dim intDuration As Integer
         intCurrentPosition = AxMediaPlayer1.CurrentPosition
         intDuration = AxMediaPlayer1.Duration
-        Dim I, J, K, L As Integer
-        ' Splits seconds into minutes and seconds, e.g. 125 gives I = 2 and J = 5, shown as
+        Dim positionMinutes, positionSeconds, minutes, seconds As Integer
+        ' Splits seconds into minutes and seconds, e.g. 125 gives 2 and 5, shown as
         ' "02:05.0".
-        I = intCurrentPosition \ 60
-        J = intCurrentPosition Mod 60
-        K = intDuration \ 60
-        L = intDuration Mod 60
+        positionMinutes = intCurrentPosition \ 60
+        positionSeconds = intCurrentPosition Mod 60
+        minutes = intDuration \ 60
+        seconds = intDuration Mod 60
         LbRate.Text = "速度 " & (AxMediaPlayer1.Rate * 16).ToString & "Kbps" & "  " & _
-        Format(I, "00") & ":" & _
-        Format(J, "00.0") & "/" & _
-        Format(K, "00") & ":" & _
-        Format(L, "00.0")
+        Format(positionMinutes, "00") & ":" & _
+        Format(positionSeconds, "00.0") & "/" & _
+        Format(minutes, "00") & ":" & _
+        Format(seconds, "00.0")
         ' Maximum is set before Value on every tick. A TrackBar throws if Value falls outside
         ' Minimum..Maximum.
         TKProgress.Maximum = AxMediaPlayer1.Duration
         TKProgress.Minimum = 0
         TKProgress.Value = AxMediaPlayer1.CurrentPosition
-        K = StartPoint \ 60
-        L = StartPoint Mod 60
-        LbStart.Text = Format(K, "00") & ":" & Format(L, "00.0")
+        minutes = StartPoint \ 60
+        seconds = StartPoint Mod 60
+        LbStart.Text = Format(minutes, "00") & ":" & Format(seconds, "00.0")
         ' Only reached after MenuOpen has enabled the timer and set EndPoint to Duration, so the
         ' initial zero EndPoint never triggers this.
         If AxMediaPlayer1.CurrentPosition >= EndPoint Then
@@ -84,9 +84,9 @@ Partial Public Class Form1
                 AxMediaPlayer1.Stop()
             End If
         End If
-        K = EndPoint \ 60
-        L = EndPoint Mod 60
-        LbEnd.Text = Format(K, "00") & ":" & Format(L, "00.0")
+        minutes = EndPoint \ 60
+        seconds = EndPoint Mod 60
+        LbEnd.Text = Format(minutes, "00") & ":" & Format(seconds, "00.0")
         ' Set again because the branch above may have jumped back to StartPoint.
         TKProgress.Value = AxMediaPlayer1.CurrentPosition
         ' Places the segment bar under the track bar. For example, Width 240, Duration 120 and
@@ -289,18 +289,18 @@ Partial Public Class Form1
         End Try
 
 
-        Dim I, J, K, L As Integer
+        Dim startMinutes, startSeconds, minutes, seconds As Integer
         Dim m_Start As Single
         ' The whole file is the default segment.
         StartPoint = 0
         EndPoint = AxMediaPlayer1.Duration
         ' m_Start is never assigned, so it is 0 and LbStart shows "00:00.0".
-        I = m_Start \ 60
-        J = m_Start Mod 60
-        LbStart.Text = Format(I, "00") & ":" & Format(J, "00.0")
-        K = EndPoint \ 60
-        L = EndPoint Mod 60
-        LbEnd.Text = Format(K, "00") & ":" & Format(L, "00.0")
+        startMinutes = m_Start \ 60
+        startSeconds = m_Start Mod 60
+        LbStart.Text = Format(startMinutes, "00") & ":" & Format(startSeconds, "00.0")
+        minutes = EndPoint \ 60
+        seconds = EndPoint Mod 60
+        LbEnd.Text = Format(minutes, "00") & ":" & Format(seconds, "00.0")
         TKProgress.Minimum = 0
         TKProgress.Maximum = AxMediaPlayer1.Duration
         ' The timer is only enabled here, so Timer1_Tick runs only after a file has been opened.
