@@ -608,7 +608,7 @@ Public Class Form1
     ''' x is in the sender's coordinates. The tree's Left is 0 (who = 1), and the list adds its Left
     ''' (who = 2) to convert to form coordinates. Values left of the form or past its width are ignored.
     ''' </summary>
-    Private Sub MouseMove1(ByVal x As Single, ByVal who As Integer)
+    Private Sub MoveSplitter(ByVal x As Single, ByVal who As Integer)
 
         If x > IIf(who = 2, -LvResourcesManager.Left, 0) And x < Me.Width Then
             If who = 1 Then
@@ -635,7 +635,7 @@ Public Class Form1
         End If
 
         If e.Button = MouseButtons.Left And m_bMove Then
-            Call MouseMove1(e.X, 1)
+            Call MoveSplitter(e.X, 1)
         End If
     End Sub
 
@@ -650,7 +650,7 @@ Public Class Form1
         End If
 
         If e.Button = MouseButtons.Left And m_bMove Then
-            Call MouseMove1(e.X, 2)
+            Call MoveSplitter(e.X, 2)
         End If
         If e.Button = MouseButtons.Right Then
         End If
