@@ -57,7 +57,7 @@ Partial Public Class Form1
     ''' A DomainUpDown holds a list of items, so its Text and SelectedItem are strings, not numbers.
     ''' Any decimal-place count taken from it has to be parsed.
     ''' </summary>
-    Friend WithEvents DemcialUpDown As System.Windows.Forms.DomainUpDown
+    Friend WithEvents DecimalUpDown As System.Windows.Forms.DomainUpDown
     Public WithEvents fraAnsType As System.Windows.Forms.GroupBox
     Public WithEvents RbtHex As System.Windows.Forms.RadioButton
     Public WithEvents RbtOct As System.Windows.Forms.RadioButton
@@ -232,7 +232,7 @@ Partial Public Class Form1
         Me.BtReset = New System.Windows.Forms.Button
         Me.BtCalculate = New System.Windows.Forms.Button
         Me.fraDecimal = New System.Windows.Forms.GroupBox
-        Me.DemcialUpDown = New System.Windows.Forms.DomainUpDown
+        Me.DecimalUpDown = New System.Windows.Forms.DomainUpDown
         Me.fraAnsType = New System.Windows.Forms.GroupBox
         Me.RbtHex = New System.Windows.Forms.RadioButton
         Me.RbtOct = New System.Windows.Forms.RadioButton
@@ -466,7 +466,7 @@ Partial Public Class Form1
         'fraDecimal
         '
         Me.fraDecimal.BackColor = System.Drawing.SystemColors.Control
-        Me.fraDecimal.Controls.Add(Me.DemcialUpDown)
+        Me.fraDecimal.Controls.Add(Me.DecimalUpDown)
         Me.fraDecimal.ForeColor = System.Drawing.SystemColors.ControlText
         Me.fraDecimal.Location = New System.Drawing.Point(304, 120)
         Me.fraDecimal.Name = "fraDecimal"
@@ -476,23 +476,23 @@ Partial Public Class Form1
         Me.fraDecimal.TabStop = False
         Me.fraDecimal.Text = "有效数字"
         '
-        'DemcialUpDown
+        'DecimalUpDown
         '
-        Me.DemcialUpDown.Items.Add("10")
-        Me.DemcialUpDown.Items.Add("9")
-        Me.DemcialUpDown.Items.Add("8")
-        Me.DemcialUpDown.Items.Add("7")
-        Me.DemcialUpDown.Items.Add("6")
-        Me.DemcialUpDown.Items.Add("5")
-        Me.DemcialUpDown.Items.Add("4")
-        Me.DemcialUpDown.Items.Add("3")
-        Me.DemcialUpDown.Items.Add("2")
-        Me.DemcialUpDown.Items.Add("1")
-        Me.DemcialUpDown.Location = New System.Drawing.Point(24, 17)
-        Me.DemcialUpDown.Name = "DemcialUpDown"
-        Me.DemcialUpDown.Size = New System.Drawing.Size(32, 21)
-        Me.DemcialUpDown.TabIndex = 0
-        Me.DemcialUpDown.Text = "10"
+        Me.DecimalUpDown.Items.Add("10")
+        Me.DecimalUpDown.Items.Add("9")
+        Me.DecimalUpDown.Items.Add("8")
+        Me.DecimalUpDown.Items.Add("7")
+        Me.DecimalUpDown.Items.Add("6")
+        Me.DecimalUpDown.Items.Add("5")
+        Me.DecimalUpDown.Items.Add("4")
+        Me.DecimalUpDown.Items.Add("3")
+        Me.DecimalUpDown.Items.Add("2")
+        Me.DecimalUpDown.Items.Add("1")
+        Me.DecimalUpDown.Location = New System.Drawing.Point(24, 17)
+        Me.DecimalUpDown.Name = "DecimalUpDown"
+        Me.DecimalUpDown.Size = New System.Drawing.Size(32, 21)
+        Me.DecimalUpDown.TabIndex = 0
+        Me.DecimalUpDown.Text = "10"
         '
         'fraAnsType
         '
@@ -2192,7 +2192,7 @@ Partial Public Class Form1
     ' Here angmod goes to the AngMod parameter and radmod to RadMod, so swapping them flips the
     ' angle mode. The call blocks the form until the service replies, and a service or network
     ' failure throws here before anything is shown.
-    answer = Func.CalculateEntry(txtEntry.Text, angmod, radmod, txtLogBase.Text, DemcialUpDown.Text, Basemod)
+    answer = Func.CalculateEntry(txtEntry.Text, angmod, radmod, txtLogBase.Text, DecimalUpDown.Text, Basemod)
     ' The newest result goes on top, with earlier results kept below it.
     txtAnswer.Text = "计算结果为：" & answer & vbCrLf & txtAnswer.Text
 

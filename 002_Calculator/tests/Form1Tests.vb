@@ -31,7 +31,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub CalculatePutsTheAnswerOnTopAndResetClears()
         Using form = OpenForm()
-            form.DemcialUpDown.Text = "2"
+            form.DecimalUpDown.Text = "2"
             Assert.Equal("计算结果为：14.00", Calculate(form, "2+3*4"))
             Assert.Equal("计算结果为：计算错误", Calculate(form, "3!!"))
             Assert.Equal("计算结果为：14.00", form.txtAnswer.Lines(1))
@@ -44,7 +44,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub TheAnswerFollowsTheAngleModeBaseLogBaseAndDecimalPlaces()
         Using form = OpenForm()
-            form.DemcialUpDown.Text = "3"
+            form.DecimalUpDown.Text = "3"
             Assert.Equal("计算结果为：0.500", Calculate(form, "sin 30"))
             Assert.Equal("计算结果为：30.000", Calculate(form, "isin 0.5"))
             form.RbtRadian.Checked = True
@@ -59,7 +59,7 @@ Public Class Form1Tests
             form.RbtOct.Checked = True
             Assert.Equal("计算结果为：10 (oct)", Calculate(form, "8"))
             form.RbtDec.Checked = True
-            form.DemcialUpDown.Text = "1"
+            form.DecimalUpDown.Text = "1"
             Assert.Equal("计算结果为：2.5", Calculate(form, "5/2"))
         End Using
     End Sub
