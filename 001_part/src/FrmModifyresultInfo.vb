@@ -130,7 +130,6 @@ Public Class FrmModifyResultInfo
             adapter.Update(ds, tablename)
             MsgBox("修改课程信息成功！", MsgBoxStyle.Exclamation, "警告")
             TxtCourseno.Enabled = False
-            TxtCourseno.Enabled = False
             Txtdate.Enabled = False
             TxtSID.Enabled = False
             Txtresult.Enabled = False
