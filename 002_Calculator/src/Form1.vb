@@ -2187,12 +2187,12 @@ Partial Public Class Form1
 
   '点击计算时，向服务器发送请求
   Private Sub BtCalculate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtCalculate.Click
-    Dim Func As New LocalHost.Service1
+    Dim Service As New LocalHost.Service1
     Dim answer As String
     ' Here angmod goes to the AngMod parameter and radmod to RadMod, so swapping them flips the
     ' angle mode. The call blocks the form until the service replies, and a service or network
     ' failure throws here before anything is shown.
-    answer = Func.CalculateEntry(txtEntry.Text, angmod, radmod, txtLogBase.Text, DecimalUpDown.Text, Basemod)
+    answer = Service.CalculateEntry(txtEntry.Text, angmod, radmod, txtLogBase.Text, DecimalUpDown.Text, Basemod)
     ' The newest result goes on top, with earlier results kept below it.
     txtAnswer.Text = "计算结果为：" & answer & vbCrLf & txtAnswer.Text
 
