@@ -1997,7 +1997,7 @@ namespace TimeManager
                 // The single & evaluates all three comparisons every time. The date test only
                 // matches if ComboDate holds the same short date text that ToShortDateString gives
                 // under the current culture, which is how Form1_Load fills it.
-                if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0 & StringType.StrCmp(DateAndTime.Now.Date.ToShortDateString(), Strings.Trim(ComboDate.Text), false) == 0)
+                if (DateAndTime.Hour(DateAndTime.Now).ToString() == NumericUpDown1.Text & DateAndTime.Minute(DateAndTime.Now).ToString() == NumericUpDown2.Text & DateAndTime.Now.Date.ToShortDateString() == Strings.Trim(ComboDate.Text))
                 {
                     Alarm();
                     Timer2.Interval = 60000;
@@ -2008,7 +2008,7 @@ namespace TimeManager
                 //
                 //星期几的判断要复杂一些有一个转换关系
                 //
-                if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0 & StringType.StrCmp(EngWeektoChina(DateTime.Now.Date.DayOfWeek.ToString()), Strings.Trim(ComboWeek.Text), false) == 0)
+                if (DateAndTime.Hour(DateAndTime.Now).ToString() == NumericUpDown1.Text & DateAndTime.Minute(DateAndTime.Now).ToString() == NumericUpDown2.Text & EngWeektoChina(DateTime.Now.Date.DayOfWeek.ToString()) == Strings.Trim(ComboWeek.Text))
                 {
                     Alarm();
                     Timer2.Interval = 60000;
@@ -2017,7 +2017,7 @@ namespace TimeManager
             if (RBtNo.Checked == true)
             {
                 // With no date set, this matches on every day at the chosen hour and minute.
-                if (StringType.StrCmp(DateAndTime.Hour(DateAndTime.Now).ToString(), NumericUpDown1.Text, false) == 0 & StringType.StrCmp(DateAndTime.Minute(DateAndTime.Now).ToString(), NumericUpDown2.Text, false) == 0)
+                if (DateAndTime.Hour(DateAndTime.Now).ToString() == NumericUpDown1.Text & DateAndTime.Minute(DateAndTime.Now).ToString() == NumericUpDown2.Text)
                 {
                     Alarm();
                     Timer2.Interval = 60000;
@@ -2046,18 +2046,18 @@ namespace TimeManager
         private void NumericUpDown1_Click(object sender, EventArgs e)
         {
             //设置小时取数范围
-            if (StringType.StrCmp(NumericUpDown1.Text, "23", false) == 0)
+            if (NumericUpDown1.Text == "23")
                 NumericUpDown1.Text = "0";
-            else if (StringType.StrCmp(NumericUpDown1.Text, "0", false) == 0)
+            else if (NumericUpDown1.Text == "0")
                 NumericUpDown1.Text = "23";
         }
 
         private void NumericUpDown2_Click(object sender, EventArgs e)
         {
             //设置分钟数范围
-            if (StringType.StrCmp(NumericUpDown2.Text, "59", false) == 0)
+            if (NumericUpDown2.Text == "59")
                 NumericUpDown2.Text = "0";
-            else if (StringType.StrCmp(NumericUpDown2.Text, "0", false) == 0)
+            else if (NumericUpDown2.Text == "0")
                 NumericUpDown2.Text = "59";
         }
 
