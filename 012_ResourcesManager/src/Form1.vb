@@ -118,7 +118,7 @@ Public Class Form1
             End If
             ' intCount is the index of the node just added, since drives are appended in order;
             ' the Tag is the drive path, e.g. "C:", so child tags become "C:\Windows".
-            TvResourcesManager.Nodes(0).Nodes(0).Nodes(intCount).Tag = drv.Path.ToString
+            TvResourcesManager.Nodes(0).Nodes(0).Nodes(intCount).Tag = drv.Path
             intCount += 1
         Next
 
@@ -256,10 +256,10 @@ Public Class Form1
                     mySouce = """" + CType(litem.Tag, String) + """"
                     WinExec(mySouce, 1)
                 Case "txt"
-                    mySouce = CType("notepad """ + CType(litem.Tag, String) + """", String)
+                    mySouce = "notepad """ + CType(litem.Tag, String) + """"
                     WinExec(mySouce, 1)
                 Case "doc"
-                    mySouce = CType("/Program Files/Microsoft Office/Office/winword """ + CType(litem.Tag, String) + """", String)
+                    mySouce = "/Program Files/Microsoft Office/Office/winword """ + CType(litem.Tag, String) + """"
                     WinExec(mySouce, 1)
                 Case Else
                     MsgBox("文件类型不对")
