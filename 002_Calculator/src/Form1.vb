@@ -2176,13 +2176,6 @@ End Class
 Partial Public Class Form1
   Inherits System.Windows.Forms.Form
 
-#Region " Decimation specification "
-#End Region
-
-#Region " Windows Form Designer generated code "
-
-#End Region
-
 #Region " Control "
 
   '点击计算时，向服务器发送请求
