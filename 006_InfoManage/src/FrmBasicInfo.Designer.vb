@@ -10,7 +10,7 @@ Partial Class FrmBasicInfo
         End If
         MyBase.Dispose(disposing)
     End Sub
-    Friend WithEvents TabPage1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
 
     '必需的设计器变量。
     Private components As System.ComponentModel.IContainer
@@ -21,8 +21,8 @@ Partial Class FrmBasicInfo
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(FrmBasicInfo))
-        Me.TabPage1 = New System.Windows.Forms.TabControl()
-        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.BtUpdate = New System.Windows.Forms.Button()
         Me.BtEdit = New System.Windows.Forms.Button()
         Me.BtDelete = New System.Windows.Forms.Button()
@@ -46,33 +46,33 @@ Partial Class FrmBasicInfo
         Me.BtUp = New System.Windows.Forms.Button()
         Me.lbname = New System.Windows.Forms.Label()
         Me.PbFace = New System.Windows.Forms.PictureBox()
+        Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
-        Me.TabPage2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.SuspendLayout()
         '
+        'TabControl1
+        '
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Location = New System.Drawing.Point(16, 16)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(440, 248)
+        Me.TabControl1.TabIndex = 0
+        '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.TabPage2)
-        Me.TabPage1.Location = New System.Drawing.Point(16, 16)
+        Me.TabPage1.Controls.Add(Me.BtUpdate)
+        Me.TabPage1.Controls.Add(Me.BtEdit)
+        Me.TabPage1.Controls.Add(Me.BtDelete)
+        Me.TabPage1.Controls.Add(Me.BtClose)
+        Me.TabPage1.Controls.Add(Me.GroupBox1)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 21)
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.SelectedIndex = 0
-        Me.TabPage1.Size = New System.Drawing.Size(440, 248)
+        Me.TabPage1.Size = New System.Drawing.Size(432, 223)
         Me.TabPage1.TabIndex = 0
-        '
-        'TabPage2
-        '
-        Me.TabPage2.Controls.Add(Me.BtUpdate)
-        Me.TabPage2.Controls.Add(Me.BtEdit)
-        Me.TabPage2.Controls.Add(Me.BtDelete)
-        Me.TabPage2.Controls.Add(Me.BtClose)
-        Me.TabPage2.Controls.Add(Me.GroupBox1)
-        Me.TabPage2.Location = New System.Drawing.Point(4, 21)
-        Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Size = New System.Drawing.Size(432, 223)
-        Me.TabPage2.TabIndex = 0
-        Me.TabPage2.Text = "基本资料"
+        Me.TabPage1.Text = "基本资料"
         '
         'BtUpdate
         '
@@ -289,11 +289,11 @@ Partial Class FrmBasicInfo
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
         Me.ClientSize = New System.Drawing.Size(472, 294)
-        Me.Controls.Add(Me.TabPage1)
+        Me.Controls.Add(Me.TabControl1)
         Me.Name = "FrmBasicInfo"
         Me.Text = "基本资料"
+        Me.TabControl1.ResumeLayout(False)
         Me.TabPage1.ResumeLayout(False)
-        Me.TabPage2.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.ResumeLayout(False)
@@ -307,7 +307,7 @@ Partial Class FrmBasicInfo
     Friend WithEvents BtUpdate As System.Windows.Forms.Button
     Friend WithEvents PbFace As System.Windows.Forms.PictureBox
     Friend WithEvents lbname As System.Windows.Forms.Label
-    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents BtUp As System.Windows.Forms.Button
     Friend WithEvents BtDown As System.Windows.Forms.Button
     Friend WithEvents TxtName As System.Windows.Forms.TextBox
