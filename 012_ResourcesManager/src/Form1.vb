@@ -73,7 +73,6 @@ Public Class Form1
         End If
     End Sub
     Private Sub ReadDir()
-        Dim MyNamePath As String()
         Dim intImageIndex As Integer
         ' Tag convention used by every handler: "" is the desktop, "1" is My Computer, anything
         ' else is a filesystem path.
