@@ -239,7 +239,7 @@ Public Class Form1
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Dim afterPath As String
         Dim strName As String
-        Dim mySouce As String
+        Dim myCommand As String
         For Each litem In LvResourcesManager.SelectedItems
             strName = CType(litem.Tag, String)
             ' The extension is the text after the last dot, lowercased: "C:\a\Readme.TXT" gives
@@ -249,17 +249,17 @@ Public Class Form1
             Select Case afterPath
                 Case "exe"
                     ' Quotes keep a path containing spaces as one command-line token.
-                    mySouce = """" + CType(litem.Tag, String) + """"
-                    WinExec(mySouce, 1)
+                    myCommand = """" + CType(litem.Tag, String) + """"
+                    WinExec(myCommand, 1)
                 Case "bat"
-                    mySouce = """" + CType(litem.Tag, String) + """"
-                    WinExec(mySouce, 1)
+                    myCommand = """" + CType(litem.Tag, String) + """"
+                    WinExec(myCommand, 1)
                 Case "txt"
-                    mySouce = "notepad """ + CType(litem.Tag, String) + """"
-                    WinExec(mySouce, 1)
+                    myCommand = "notepad """ + CType(litem.Tag, String) + """"
+                    WinExec(myCommand, 1)
                 Case "doc"
-                    mySouce = "/Program Files/Microsoft Office/Office/winword """ + CType(litem.Tag, String) + """"
-                    WinExec(mySouce, 1)
+                    myCommand = "/Program Files/Microsoft Office/Office/winword """ + CType(litem.Tag, String) + """"
+                    WinExec(myCommand, 1)
                 Case Else
                     MsgBox("文件类型不对")
             End Select
