@@ -45,9 +45,9 @@ Public Class FrmBasicInfo
         TxtPhone.Text = InfoRec.Fields(6).Value.ToString
         TxtSpecial.Text = InfoRec.Fields(7).Value.ToString
         ImagPath = Application.StartupPath & "/face/" & InfoRec.Fields(3).Value.ToString & ".bmp"
-        Dim flowerimg As Bitmap
-        flowerimg = Bitmap.FromFile(ImagPath)
-        PbFace.Image = flowerimg
+        Dim faceImg As Bitmap
+        faceImg = Bitmap.FromFile(ImagPath)
+        PbFace.Image = faceImg
         Me.Text = "这是" & TxtName.Text & "的信息"
     End Sub
 
@@ -127,10 +127,10 @@ Public Class FrmBasicInfo
 
             BtDown.Enabled = True
             ImagPath = Application.StartupPath & "/face/" & i.ToString & ".bmp"
-            Dim flowerimg As Bitmap
-            flowerimg = Bitmap.FromFile(ImagPath)
+            Dim faceImg As Bitmap
+            faceImg = Bitmap.FromFile(ImagPath)
             PbFace.Image.Dispose()
-            PbFace.Image = flowerimg
+            PbFace.Image = faceImg
         End If
 
 
@@ -150,10 +150,10 @@ Public Class FrmBasicInfo
             BtUp.Enabled = True
 
             ImagPath = Application.StartupPath & "/face/" & i.ToString & ".bmp"
-            Dim flowerimg As Bitmap
-            flowerimg = Bitmap.FromFile(ImagPath)
+            Dim faceImg As Bitmap
+            faceImg = Bitmap.FromFile(ImagPath)
             PbFace.Image.Dispose()
-            PbFace.Image = flowerimg
+            PbFace.Image = faceImg
 
         End If
 
