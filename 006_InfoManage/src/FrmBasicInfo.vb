@@ -67,8 +67,8 @@ Public Class FrmBasicInfo
 
     Private Sub BtDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDelete.Click
 
-        ' Style 1 gives OK and Cancel, and 1 is the OK result. The form is disposed either way.
-        If MsgBox("确定删除信息吗?", 1, "信息框") = 1 Then
+        ' The form is disposed either way.
+        If MsgBox("确定删除信息吗?", MsgBoxStyle.OkCancel, "信息框") = MsgBoxResult.Ok Then
             rec.Delete()
             Updateflag = True
         End If
