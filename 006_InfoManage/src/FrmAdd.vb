@@ -2,7 +2,7 @@ Public Class FrmAdd
     ''' <summary>
     ''' Index of the chosen face picture; 0 means none chosen yet.
     ''' </summary>
-    Dim i As Integer = 0
+    Dim faceNo As Integer = 0
 
     Public Sub New()
         MyBase.New()
@@ -30,8 +30,8 @@ Public Class FrmAdd
                 InfoRec.Fields(1).Value = "女"
             End If
             ' With no face chosen, field 3 is left unset rather than storing "0".
-            If i <> 0 Then
-                InfoRec.Fields(3).Value = Me.i.ToString
+            If faceNo <> 0 Then
+                InfoRec.Fields(3).Value = Me.faceNo.ToString
             End If
             InfoRec.Fields(4).Value = Me.TxtTeam.Text
             InfoRec.Fields(5).Value = Me.TxtCell.Text
@@ -52,15 +52,15 @@ Public Class FrmAdd
     End Sub
 
     Private Sub BtUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtUp.Click
-        Me.i = Me.i + 1
+        Me.faceNo = Me.faceNo + 1
         ' Face files are named 1.bmp to 85.bmp in the face folder; past 85 the button is disabled
         ' and the index stays at 85.
-        If Me.i > 85 Then
+        If Me.faceNo > 85 Then
             Me.BtUp.Enabled = False
-            Me.i = 85
+            Me.faceNo = 85
         Else
             Me.BtDown.Enabled = True
-            ImagPath = Application.StartupPath & "/face/" & Me.i.ToString & ".bmp"
+            ImagPath = Application.StartupPath & "/face/" & Me.faceNo.ToString & ".bmp"
             Dim bitMap As Bitmap = CType(System.Drawing.Image.FromFile(ImagPath), Bitmap)
             If Me.PbFace.Image IsNot Nothing Then Me.PbFace.Image.Dispose()
             Me.PbFace.Image = bitMap
@@ -68,13 +68,13 @@ Public Class FrmAdd
     End Sub
 
     Private Sub BtDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDown.Click
-        Me.i = Me.i - 1
-        If Me.i < 1 Then
+        Me.faceNo = Me.faceNo - 1
+        If Me.faceNo < 1 Then
             Me.BtDown.Enabled = False
-            Me.i = 1
+            Me.faceNo = 1
         Else
             Me.BtUp.Enabled = True
-            ImagPath = Application.StartupPath & "/face/" & Me.i.ToString & ".bmp"
+            ImagPath = Application.StartupPath & "/face/" & Me.faceNo.ToString & ".bmp"
             Dim bitMap As Bitmap = CType(System.Drawing.Image.FromFile(ImagPath), Bitmap)
             If Me.PbFace.Image IsNot Nothing Then Me.PbFace.Image.Dispose()
             Me.PbFace.Image = bitMap

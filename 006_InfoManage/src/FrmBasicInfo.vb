@@ -5,7 +5,7 @@ Public Class FrmBasicInfo
     ''' Avatar number being browsed. 0 means not browsed yet, so Up and Down start from the stored
     ''' number and Update leaves the stored number unchanged.
     ''' </summary>
-    Dim i As Integer = 0
+    Dim faceNo As Integer = 0
 
     ''' <summary>
     ''' This player's record set. InfoRec is shared: another form or the list's rebuild replaces it.
@@ -84,8 +84,8 @@ Public Class FrmBasicInfo
         Else
             InfoRec.Fields(1).Value = "女"
         End If
-        If i <> 0 Then
-            InfoRec.Fields(3).Value = i.ToString
+        If faceNo <> 0 Then
+            InfoRec.Fields(3).Value = faceNo.ToString
         End If
         InfoRec.Fields(7).Value = TxtSpecial.Text
         InfoRec.Fields(6).Value = TxtPhone.Text
@@ -112,21 +112,21 @@ Public Class FrmBasicInfo
     End Sub
 
     Private Sub BtUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtUp.Click
-        If i = 0 Then
+        If faceNo = 0 Then
             ' Avatars are face\1.bmp to face\85.bmp. For example, a stored 5 shows 6.bmp on the
             ' first Up click.
-            i = Int(rec.Fields(3).Value)
+            faceNo = Int(rec.Fields(3).Value)
         End If
-        i = i + 1
+        faceNo = faceNo + 1
 
-        If i > 85 Then
+        If faceNo > 85 Then
             BtUp.Enabled = False
-            i = 85
+            faceNo = 85
 
         Else
 
             BtDown.Enabled = True
-            ImagPath = Application.StartupPath & "/face/" & i.ToString & ".bmp"
+            ImagPath = Application.StartupPath & "/face/" & faceNo.ToString & ".bmp"
             Dim faceImg As Bitmap
             faceImg = Bitmap.FromFile(ImagPath)
             PbFace.Image.Dispose()
@@ -137,19 +137,19 @@ Public Class FrmBasicInfo
     End Sub
 
     Private Sub BtDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtDown.Click
-        If i = 0 Then
-            i = Int(rec.Fields(3).Value)
+        If faceNo = 0 Then
+            faceNo = Int(rec.Fields(3).Value)
         End If
-        i = i - 1
-        If i < 1 Then
+        faceNo = faceNo - 1
+        If faceNo < 1 Then
 
             BtDown.Enabled = False
-            i = 1
+            faceNo = 1
         Else
 
             BtUp.Enabled = True
 
-            ImagPath = Application.StartupPath & "/face/" & i.ToString & ".bmp"
+            ImagPath = Application.StartupPath & "/face/" & faceNo.ToString & ".bmp"
             Dim faceImg As Bitmap
             faceImg = Bitmap.FromFile(ImagPath)
             PbFace.Image.Dispose()
